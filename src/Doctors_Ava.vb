@@ -1,0 +1,3 @@
+Module Doctors_Ava
+    Public allEmp As String = ""
+End Module

@@ -1,0 +1,512 @@
+Imports System.Data.OleDb
+Imports Microsoft.VisualBasic
+Imports System
+Imports Crystaldecisions.CrystalReports.Engine
+
+Imports System.Math
+Imports System.Management
+
+Partial Public Class frmInvoice
+    Inherits System.Windows.Forms.Form
+
+
+    Private Sub AddAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddAll.Click
+        Dim Records As Integer
+        Dim Tests As Boolean
+        Dim ID, Amounts As Integer
+
+        If CmbMenu.Items.Count = 2 Or CmbMenu.Items.Count = 0 Then
+            MsgBox("No Items Found!!!", MsgBoxStyle.Information, Clinic)
+            CmbMenu.Focus()
+            Exit Sub
+        End If
+
+        State()
+        If TxtAmount.Text = "0" Then
+            MsgBox("Please Enter the Amount First!!!", MsgBoxStyle.Information, Clinic)
+            TxtAmount.Focus()
+            Exit Sub
+        End If
+        If txtFees.Text = "" Then txtFees.Text = "0"
+        ' Index 0 and the last combo entry are not menu items: the loop stops at Count - 2 and
+        ' skips x = 0. A count of 0 or 2 therefore means nothing is orderable.
+        For x = 0 To CmbMenu.Items.Count - 2
+            If x = 0 Then GoTo y
+            Amounts = 0
+            Records = 0
+            ID = 0
+            ' One row per item in TeMP_Treate: an item already listed gets its quantity and amount
+            ' raised; otherwise a new row is inserted under the next invoice id.
+            Sql = "Select * from TeMP_Treate where inv_treatid=" & ATreatId(x)
+            cmd.CommandText = Sql
+            Dr = cmd.ExecuteReader
+            If Dr.HasRows = False Then
+                Tests = True
+                Amounts = Val(TxtAmount.Text) * APrice(x)
+            Else
+                Dr.Read()
+                ID = Dr("id")
+                Records = Dr("inv_qty")
+                Records += Val(TxtAmount.Text)
+                Amounts = Dr("Amount")
+                Amounts += Val(TxtAmount.Text) * ATPrice(x)
+                Tests = False
+                inv_ID = Dr("inv_id")
+            End If
+            Dr.Close()
+
+            If Clicks Then
+                If Tests = True Then
+                    Try
+                        Sql = "Select max(inv_id) from invoices"
+                        cmd.CommandText = Sql
+                        ' MAX over an empty Invoices table returns DBNull, and assigning that to
+                        ' an Integer throws InvalidCastException. Only that case recreates the
+                        ' table and restarts numbering, so the first new invoice gets id 1.
+                        inv_ID = cmd.ExecuteScalar()
+                    Catch ex As InvalidCastException
+                        CreateInv()
+                        inv_ID = 0
+                    End Try
+                    inv_ID += 1
+                    Sql = "Insert Into TeMP_Treate(inv_id,inv_treatid,inv_qty,inv_price,Amount) values(" & inv_ID & "," & ATreatId(x) & ",'" & Val(TxtAmount.Text) & "'," & ATPrice(x) & "," & Val(TxtAmount.Text) * ATPrice(x) & ")"
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                Else
+                    Sql = "Update TeMP_Treate set inv_qty=" & Records & ",inv_price=" & ATPrice(x) & ",Amount= " & Amounts & " where Id=" & ID
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                End If
+            Else
+                If Tests = True Then
+                    Try
+                        Sql = "Select max(inv_id) from invoices"
+                        cmd.CommandText = Sql
+                        inv_ID = cmd.ExecuteScalar()
+                    Catch ex As InvalidCastException
+                        CreateInv()
+                        inv_ID = 0
+                    End Try
+                    inv_ID += 1
+                    Sql = "Insert Into TeMP_Treate(inv_id,inv_treatid,inv_qty,inv_price,Amount) values(" & inv_ID & "," & ATreatId(x) & ",'" & Val(TxtAmount.Text) & "'," & APrice(x) & "," & Val(TxtAmount.Text) * APrice(x) & ")"
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                Else
+                    Sql = "Update TeMP_Treate set inv_qty=" & Records & ",inv_price=" & ATPrice(x) & ",Amount= " & Amounts & " where Id=" & ID
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                End If
+            End If
+
+            ' txtFees must hold a number before Val adds this line's amount. Example: quantity 2
+            ' at price 15 adds 30.
+            If txtFees.Text = "" Then txtFees.Text = "0"
+            txtFees.Text = Val(txtFees.Text) + Val(TxtAmount.Text) * ATPrice(x)
+y:
+        Next
+
+        LoadGredT()
+
+        ' Quantity goes back to 1 and price and total to 0, ready for the next item.
+        TxtAmount.Text = "1"
+        TxtPrice.Text = "0"
+        TxtTotal.Text = "0"
+
+        State()
+        Sql = "Select Sum(Amount) from TeMP_Treate"
+        cmd.CommandText = Sql
+        ' The stored total replaces the running sum built in the loop, so txtFees always matches
+        ' the sum of Amount over all TeMP_Treate rows.
+        txtFees.Text = cmd.ExecuteScalar()
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Invoices is dropped and rebuilt empty with the column set that the rest of the screen reads,
+    ''' including Inv_NetTotal and the tax, delivery and service values.
+    ''' </summary>
+    Private Sub CreateInv()
+
+        State()
+        Sql = "Drop Table Invoices"
+        cmd.CommandText = Sql
+        cmd.ExecuteNonQuery()
+
+        Sql = "Create Table Invoices(inv_id Identity PRIMARY KEY, inv_number varchar(50), inv_patientid integer,inv_doctorid integer, inv_gropid integer, inv_insid integer, inv_date date, inv_modeid integer, inv_madeby integer, inv_discount double, inv_paid double, inv_ins_paid integer, inv_notes varchar(255), inv_status integer, inv_datecreated date,inv_datemodified date,Inv_Inv byte,Inv_Paid_App integer,Inv_Order_Type byte,Inv_TablId integer,Inv_Balance Double,Inv_Delivery Byte,Inv_Service Byte,Inv_NetTotal double,Inv_Tax1Val Double,Inv_Tax2Val Double,Inv_DeliveryVal Double,Inv_ServiceVal Double)"
+        cmd.CommandText = Sql
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Sub CmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim strSQL As String
+
+        If dtpFrom.Value >= dtpTo.Value Then
+            MsgBox("Please select Date From Less Than Date To!", MsgBoxStyle.Exclamation, Clinic)
+            dtpFrom.Focus()
+            Exit Sub
+        End If
+
+        'Start with the SELECT statement portion of the SQL
+        'statement followed by the all important WHERE clause
+        strSQL = "SELECT invoices.inv_number, " & _
+        "EMPLOYEES.emp_firstname+' '+EMPLOYEES.emp_lastname AS DocName, " & _
+        "PATIENT_DETAILS.patient_firstname+' '+PATIENT_DETAILS.patient_mi+' '+PATIENT_DETAILS.patient_lastname AS PatName, " & _
+        "inv_amounts.inv_amount, " & _
+        "invoices.inv_discount, " & _
+        "(inv_amounts.inv_amount-((inv_amounts.inv_amount*invoices.inv_discount)/100)) AS NetFees, " & _
+        "inv_payments.inv_pay_pat, inv_payments.inv_pay_ins, invoices.inv_id,(NetFees -( inv_payments.inv_pay_pat+ inv_payments.inv_pay_ins)) as Balance," & _
+        "invoices.inv_date, invoices.inv_notes, invoices.inv_modeid, invoices.inv_madeby, EMPLOYEES.emp_firstname+' '+EMPLOYEES.emp_lastname as empname" & _
+        ", invoices.inv_insid FROM (((invoices LEFT JOIN EMPLOYEES ON invoices.inv_doctorid = EMPLOYEES.empId) LEFT JOIN PATIENT_DETAILS ON invoices.inv_patientid = PATIENT_DETAILS.patientId) LEFT JOIN inv_amounts ON invoices.inv_id = inv_amounts.inv_id) LEFT JOIN inv_payments ON invoices.inv_id = inv_payments.inv_id where "
+
+        If cmbSePatient2.SelectedIndex <> 0 Then
+            strSQL = strSQL & ""
+        Else
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Combo indexes are 0 Invoice, 1 Quotation, 2 Receipt, 3 Balance Payment, and the Mods values
+    ''' are compared to and assigned as these indexes. Assigning SelectedIndex here raises this
+    ''' handler again with the restored index.
+    ''' </summary>
+    Private Sub cmbScrType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbScrType.SelectedIndexChanged
+        Dim POint As New System.Drawing.Point
+        ' While cmdSave is enabled, Receipt and Balance Payment are refused and the combo falls
+        ' back to Invoice.
+        If cmbScrType.SelectedIndex = 2 And cmdSave.Enabled = True Then
+            MsgBox("You cannot make a new Reciept without making it's Invoice!", MsgBoxStyle.Information, Clinic)
+            cmbScrType.SelectedIndex = 0
+            Exit Sub
+        End If
+        If cmbScrType.SelectedIndex = 3 And cmdSave.Enabled = True Then
+            MsgBox("Please Select The Record You want to pay for!", MsgBoxStyle.Information, Clinic)
+            cmbScrType.SelectedIndex = 0
+            Exit Sub
+        End If
+        If cmbScrType.SelectedIndex = 3 Then
+            If Inv = Mods.Quotation Then
+                cmbScrType.SelectedIndex = Mods.Quotation
+                Exit Sub
+            ElseIf Inv = Mods.Receipt Then
+                MsgBox("Balance now is (0), No payment needed", MsgBoxStyle.Information, Clinic)
+                cmbScrType.SelectedIndex = Inv
+                Exit Sub
+            ElseIf txtBalance.Text = "0" Then
+                MsgBox("Balance now is (0), No payment needed", MsgBoxStyle.Information, Clinic)
+                cmbScrType.SelectedIndex = Inv
+                Exit Sub
+            End If
+
+            ' The balance panel takes GroupBox4's place on the form, so the two are never shown
+            ' together.
+            GrpBalance.Visible = True
+            GroupBox4.Visible = False
+            POint.Y = GroupBox4.Location.Y
+            POint.X = GroupBox4.Location.X
+            GrpBalance.Location = POint
+            cmbScrTypeB.Items.Clear()
+
+            Select Case Inv
+                Case 0
+                    Label7.Text = "Invoice"
+                    cmdPrintInvo.Text = "Print Invoice"
+                Case 1
+                    Label7.Text = "Qoutation"
+                    cmdPrintInvo.Text = "Print Qoutation"
+                Case 2
+                    Label7.Text = "Receipt"
+                    cmdPrintInvo.Text = "Print Receipt"
+            End Select
+            cmbScrTypeB.Items.Add("Invoice")
+            cmbScrTypeB.Items.Add("Quotation")
+            cmbScrTypeB.Items.Add("Receipt")
+            cmbScrTypeB.Items.Add("Balance Payment")
+            ' Type must be Payment before index 3 is selected below. That selection fires
+            ' cmbScrTypeB_SelectedIndexChanged, which leaves the balance panel open only when Type
+            ' is Payment and "Balance Payment" is selected.
+            Type = Mods.Payment
+            cmbScrTypeB.SelectedIndex = 3
+            TxtInv.Text = txtBalance.Text
+            TxtInv.Text = Balance
+            TxtBalanceB.Text = txtBalance.Text
+            PnlPay.Visible = False
+        Else
+            ' A saved invoice becomes a receipt only once Balance is zero or less.
+            If Inv = Mods.Invoice And cmdSave.Enabled = False And cmbScrType.SelectedIndex = Mods.Receipt Then
+                If Balance > 0 Then
+                    MsgBox("Balnance is " & txtStatus.Text & ", System cannot make Reciept", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Invoice
+                End If
+            End If
+
+            Select Case cmbScrType.SelectedIndex
+                Case 0
+                    Label7.Text = "Invoice"
+                    cmdPrintInvo.Text = "Print Invoice"
+                Case 1
+                    Label7.Text = "Qoutation"
+                    cmdPrintInvo.Text = "Print Qoutation"
+                Case 2
+                    Label7.Text = "Receipt"
+                    cmdPrintInvo.Text = "Print Receipt"
+            End Select
+            ' Saved receipts cannot go back to Invoice or Quotation. Saved invoices cannot become
+            ' quotations. Saved quotations cannot become receipts.
+            If Inv = Mods.Receipt And cmdSave.Enabled = False Then
+                If cmbScrType.SelectedIndex = Mods.Invoice Or cmbScrType.SelectedIndex = Mods.Quotation Then
+                    MsgBox("Invalid Conversion!", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Receipt
+                    Exit Sub
+                End If
+            End If
+            If Inv = Mods.Invoice And cmdSave.Enabled = False Then
+                If cmbScrType.SelectedIndex = Mods.Quotation Then
+                    MsgBox("Invalid Conversion!", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Invoice
+                    Exit Sub
+                End If
+            End If
+            GrpBalance.Visible = False
+            GroupBox4.Visible = True
+
+            If Inv = Mods.Invoice And inv_ID <> 0 And cmdSave.Enabled = False Then
+                If cmbScrType.SelectedIndex = Mods.Quotation Then
+                    MsgBox("Invalid Conversion!", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Invoice
+                    Exit Sub
+                End If
+            End If
+            If Inv = Mods.Quotation And inv_ID <> 0 And cmdSave.Enabled = False Then
+                If cmbScrType.SelectedIndex = Mods.Receipt Then
+                    MsgBox("Invalid Conversion!", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Quotation
+                    Exit Sub
+                End If
+                If cmbScrType.SelectedIndex = Mods.Invoice Then txtPaid.Enabled = True
+            End If
+        End If
+        ' A quotation carries no payment, so the paid and balance fields are hidden for it.
+        If cmbScrType.SelectedIndex = Mods.Quotation Then
+            txtPaid.Visible = False
+            Label5.Visible = False
+            txtBalance.Visible = False
+            Label21.Visible = False
+            Label22.Visible = False
+        Else
+            txtPaid.Visible = True
+            Label5.Visible = True
+            txtBalance.Visible = True
+            Label21.Visible = True
+            Label22.Visible = True
+        End If
+        TxtPpaid.Enabled = True
+        If cmdSave.Enabled = False Then
+            ' Turning a saved invoice or quotation into a receipt freezes the paid amount and the
+            ' discount.
+            If (Inv = Mods.Invoice Or Inv = Mods.Quotation) And cmbScrType.SelectedIndex = Mods.Receipt Then
+                txtPaid.Enabled = False
+                txtDiscount.Enabled = False
+            ElseIf Inv = Mods.Quotation And inv_ID <> 0 And cmdSave.Enabled = False Then
+                If cmbScrType.SelectedIndex = Mods.Invoice Then txtPaid.Enabled = True
+            End If
+        End If
+    End Sub
+
+    Private Sub PriceInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PriceInfo.Click
+        If PnlPrice.Visible = True Then PnlPrice.Visible = False Else PnlPrice.Visible = True
+
+    End Sub
+
+
+    Private Sub cmbScrTypeB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbScrTypeB.SelectedIndexChanged
+        ' Choosing anything but Balance Payment leaves the payment panel. The conversion rules are
+        ' checked again, then cmbScrType goes back to the document's own type, Inv.
+        If Type <> Mods.Payment Or cmbScrTypeB.SelectedItem <> "Balance Payment" Then
+            GrpBalance.Visible = False
+            GroupBox4.Visible = True
+            If Inv = Mods.Receipt Then
+                If (cmbScrType.SelectedIndex = Mods.Invoice Or cmbScrType.SelectedIndex = Mods.Quotation) And cmdSave.Enabled = False Then
+                    MsgBox("Invalid Conversion!", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Receipt
+                    Exit Sub
+                End If
+            End If
+            If Inv = Mods.Quotation Then
+                If cmbScrType.SelectedIndex = Mods.Invoice And inv_ID <> 0 And cmdSave.Enabled = False Then
+                    MsgBox("Invalid Conversion!", MsgBoxStyle.Critical, Clinic)
+                    cmbScrType.SelectedIndex = Mods.Quotation
+                    Exit Sub
+                End If
+            End If
+            cmbScrType.SelectedIndex = Inv
+        End If
+    End Sub
+
+    Private Sub ChkInsPaid_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkInsPaid.CheckedChanged
+        ' Only one payer field is enabled at a time. The amount moves to the newly enabled field
+        ' and the other is cleared; each change reruns the balance calculation.
+        If ChkInsPaid.Checked = True Then
+            TxtInsPaid.Enabled = True
+            TxtPpaid.Enabled = False
+            TxtInsPaid.Focus()
+            TxtInsPaid.Text = TxtPpaid.Text
+            TxtPpaid.Text = ""
+        Else
+            TxtInsPaid.Enabled = False
+            TxtPpaid.Enabled = True
+            TxtPpaid.Focus()
+            TxtPpaid.Text = TxtInsPaid.Text
+            TxtInsPaid.Text = ""
+        End If
+    End Sub
+
+    Private Sub TxtInsPaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtInsPaid.TextChanged
+        TxtBalanceB.Text = Val(TxtInv.Text) - Val(TxtInsPaid.Text)
+        txtBalance.Text = TxtBalanceB.Text
+    End Sub
+
+    Private Sub TxtPpaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPpaid.TextChanged
+        ' Val treats empty text as 0. Example: TxtInv 100 and TxtPpaid 40 give a balance of 60,
+        ' copied to both balance boxes.
+        TxtBalanceB.Text = Val(TxtInv.Text) - Val(TxtPpaid.Text)
+        txtBalance.Text = TxtBalanceB.Text
+    End Sub
+
+    Private Sub TxtInv_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtInv.TextChanged
+        TxtBalanceB.Text = Val(TxtInv.Text) - Val(TxtInsPaid.Text)
+        TxtBalanceB.Text = Val(TxtInv.Text) - Val(TxtPpaid.Text)
+        txtBalance.Text = TxtBalanceB.Text
+    End Sub
+
+    Private Sub CmdSearch_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSearch.Click
+        Cursor = Cursors.WaitCursor
+        gridView()
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub cmbpinvoice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbpinvoice.SelectedIndexChanged
+        lblptype.Text = ""
+        lblptype.Visible = False
+        Dim Indexer, BlnaceT As Integer
+        Dim Selecter As String
+        Dim Spaya As New ArrayList
+        ' Indexer 0 means all invoices of CustomerID. Their ids are joined into an IN list, e.g.
+        ' ids 12 and 15 give "(12,15)".
+        Selecter = "("
+        If ds.Tables.Contains("Paid") Then ds.Tables.Remove("Paid")
+        ' IsClosed is compared as 0, meaning False. The shared reader is closed before the command
+        ' runs again.
+        If Dr.IsClosed = 0 Then Dr.Close()
+        Indexer = GetItemData(cmbpinvoice, -1)
+        If Indexer <> 0 Then
+            Sql = "SELECT * from inv_payments where inv_id = " & Indexer
+        Else
+            State()
+            Sql = "Select * from Invoices where inv_patientid=" & CustomerID
+            cmd.CommandText = Sql
+            Dr = cmd.ExecuteReader
+            Do While Dr.Read
+                Spaya.Add(Dr("inv_id"))
+            Loop
+            Dr.Close()
+
+            For t = 0 To Spaya.Count - 1
+                Selecter = Selecter & Spaya.Item(t) & ","
+            Next
+            If Selecter.EndsWith(",") Then Selecter = Selecter.Substring(0, Selecter.Length - 1)
+            Selecter = Selecter & ")"
+            ' With no invoices the list would be "()", which is not valid SQL. "(0)" keeps the
+            ' query valid and matches no rows.
+            If Selecter = "()" Then Selecter = "(0)"
+            Sql = "SELECT * from inv_payments where inv_id in " & Selecter
+        End If
+        cmd.CommandText = Sql
+        ad.SelectCommand = cmd
+        ad.Fill(ds, "Paid")
+        GrdPay.DataSource = ""
+        GrdPay.DataSource = ds.Tables("Paid")
+        GrdPay.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+        ' Columns are addressed by position, so this depends on the column order of inv_payments.
+        ' Only date, notes and customer-paid stay visible.
+        With GrdPay
+            .Columns(0).Visible = False
+            .Columns(1).Visible = False
+            .Columns(2).HeaderText = "Date"
+            .Columns(2).DefaultCellStyle.Format = "D"
+            .Columns(3).HeaderText = "Notes"
+            .Columns(4).HeaderText = "Customer Paid"
+            .Columns(5).Visible = False
+            .Columns(6).Visible = False
+            .Columns(7).Visible = False
+            .Columns(8).Visible = False
+            .Columns(9).Visible = False
+        End With
+
+        If Indexer = 0 Then
+            Sql = "SELECT sum(Inv_NetTotal) as Total from invoices where inv_id in " & Selecter
+        Else
+            Sql = "SELECT Inv_NetTotal as Total from invoices where inv_id = " & Indexer
+        End If
+        State()
+        If Dr.IsClosed = 0 Then Dr.Close()
+        cmd.CommandText = Sql
+        Dr = cmd.ExecuteReader
+        If Not Dr.HasRows Then
+            lblPamount.Text = "0"
+        Else
+            Dr.Read()
+            ' SUM over no matching rows gives DBNull, which cannot be assigned to Text. The catch
+            ' shows 0 instead.
+            Try
+                lblPamount.Text = Dr("total")
+            Catch ex As Exception
+                lblPamount.Text = "0"
+            End Try
+            If Indexer = 0 Then
+                Sql = "SELECT sum(inv_pay_pat)  as Total from inv_payments where inv_id in " & Selecter
+            Else
+                Sql = "SELECT sum(inv_pay_pat) as Total from inv_payments where inv_id = " & Indexer
+            End If
+            State()
+            If Dr.IsClosed = 0 Then Dr.Close()
+            cmd.CommandText = Sql
+            Dr = cmd.ExecuteReader
+            If Not Dr.HasRows Then
+                lblPamount.Text = "0"
+            Else
+                Dr.Read()
+                Try
+                    lblppaid.Text = Dr("total")
+                Catch ex As Exception
+                    lblppaid.Text = "0"
+                End Try
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' This runs for both labels. Replacing empty text with "0" raises it again before the status
+    ''' is worked out.
+    ''' </summary>
+    Private Sub lblppaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblppaid.TextChanged, lblPamount.TextChanged
+        lblptype.Visible = True
+        If lblPamount.Text = "" Then lblPamount.Text = "0"
+        If lblppaid.Text = "" Then lblppaid.Text = "0"
+        ' Example: net total 200 and paid 150 give a balance of 50 and "Partially Paid". Paid 200
+        ' gives "paid", and paid 250 gives "Advance Paid".
+        lblpBalance.Text = Val(lblPamount.Text) - Val(lblppaid.Text)
+        Dim x As Double
+        x = Val(lblppaid.Text)
+        ' Zero paid is tested first, so a zero total with nothing paid shows "Unpaid", not "paid".
+        If x = 0 Then lblptype.Text = "Unpaid" : Exit Sub
+        If x = Val(lblPamount.Text) Then lblptype.Text = "paid" : Exit Sub
+        If x < Val(lblPamount.Text) Then lblptype.Text = "Partially Paid" : Exit Sub
+        If x > Val(lblPamount.Text) Then lblptype.Text = "Advance Paid" : Exit Sub
+    End Sub
+
+
+End Class
