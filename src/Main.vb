@@ -1,0 +1,15 @@
+Public Class Main
+
+    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        insLogin = New frmLogin
+        If insLogin.ShowDialog() <> DialogResult.OK Then
+            Me.Close()
+            Exit Sub
+        End If
+        Me.Text = ClinicTitelAD & Employee
+    End Sub
+
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+    End Sub
+End Class
