@@ -1,11 +1,6 @@
 Public Class Main
 
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        insLogin = New frmLogin
-        If insLogin.ShowDialog() <> DialogResult.OK Then
-            Me.Close()
-            Exit Sub
-        End If
         Me.Text = ClinicTitelAD & Employee
     End Sub
 
