@@ -4,6 +4,11 @@ Public Class Main
         Me.Text = ClinicTitelAD & Employee
     End Sub
 
+    Private Sub mnuUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
+        UpdateReady.MdiParent = Me
+        UpdateReady.Show()
+    End Sub
+
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub

@@ -8,6 +8,7 @@ Module MainModule
     Public ds As New DataSet
     Public dbs As New DataSet
     Public Employer As String
+    Public UpdateFilePath As String
 
     Public Sub Connect(ByVal cmd As OleDbCommand, ByVal ad As OleDbDataAdapter, ByVal dt As DataTable, ByVal strTable As String)
         State()
@@ -23,6 +24,13 @@ Module MainModule
         cmd.Connection = cn
         ad.SelectCommand = cmd
         If Not Dr.IsClosed Then Dr.Close()
+    End Sub
+
+    ' Closes every window open inside Main.
+    Public Sub closeall()
+        For Each f As Form In Main.MdiChildren
+            f.Close()
+        Next
     End Sub
 
     Public Class MyList
