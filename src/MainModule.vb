@@ -25,6 +25,17 @@ Module MainModule
         If Not Dr.IsClosed Then Dr.Close()
     End Sub
 
+    ' Reports: the values of the report parameters frmReport sets, filled by the print buttons.
+    Public CrptDateFrom, CrptDateTo As Date
+    Public CrptDoctor As String = ""
+
+    ' Every print button calls this first: a report still open is closed, so that the next
+    ' frmReport.Show() loads the report then chosen, and the shared formulas are cleared.
+    Public Sub ReportState()
+        If Application.OpenForms("frmReport") IsNot Nothing Then frmReport.Close()
+        ClearReport()
+    End Sub
+
     Public Class MyList
         Public Name As String
         Public ItemData As Double

@@ -223,6 +223,93 @@ Module RMadule
         remind_advanexpenses
         remind_reorder
         BALANCES_reminder
+        testCRT_INVOICE_BRITISH
+        grapg_PatientInsurance
+        ' frmReport's names for the reports above: each equals the member its callers set.
+        ZonesTables = Zone
+        ZoneName = Zone_Zone
+        ZoneTable = Zone_Table
+        ZoneStyle = Zone_Style
+        ZoneSeates = Zone_Seates
+        insurance = InsuranceCompanies
+        specilities = Specialities
+        CustomerFiles_bytype = CustomerFilesType
+        CustomerFiles_bycity = CustomerFilesCity
+        graph_CustomerTypes = Customer_Type
+        graph_CustomerCities = Customer_City
+        graph_CustomerSex = Customer_Sex
+        APPWEL = Appointments
+        AppWellZone = AppointmentsZone
+        CustomerFileEmployee = Patient_Doctor
+        CustomerFileByCity = Patient_City
+        CustomerFileByRef = Patients_Referral
+        CustomerFileByDesignation = Customer_Designation
+        CustomerFileByDepartment = Customer_Department
+        CustomerFileByGrade = Customer_Grade
+        Presc = pres
+        Approntment = Appointment
+        AppointmentPatntl = AppointmentPatnt
+        DocMedicalreport = DoctorPatientMedReportttt
+        Diff_patnt_pres = DocPresDiffPatnt
+        PatientsBystate = PatFileStateName
+        PatietnMedicalAllNames = PatMidAllNames
+        DoctorsStuffMedical = DocMidAllNames
+        graph_Expenses = GRExp
+        grapg_ExpensesByYear = GRExpYear
+        invoice = Invoices
+        CRT_BALANCES = PBalance
+        CRT_BALANCES_reminder = BALANCES_reminder
+        Usergroups = groups
+        graph_expensesBycate_month = GRExpcateg_month
+        grapg_AppOneDoc = GROneDocApp
+        grapg_AppDoctor = GRDoctorApp
+        grapg_PatientSexes = GRSex
+        grapg_PatientProvider = GrProviderpat
+        grapg_PatientWeight = GRWeight
+        grapg_PatientTreatment = GRTreatment
+        grapg_PatientNationality = GrNationality
+        grapg_PatientCity = Grpat_City
+        grapg_PatientGrade = GrCustomer_Grade
+        grapg_PatientDisease = GRDisease
+        Product_cat = ProdCat
+        Product_form = ProdForm
+        Product_size = ProdSize
+        Product_strength = ProdStrength
+        Product_price = ProdPrice
+        Despense = Dispense
+        DespenseInfo = Dispense_Info
+        despense_balance = Dispense_Balance
+        purchaseInfo = Purchase_Info
+        ProfitLoss = Profit
+        Product_RetailPrice = ProdRetailPrice
+        Product_Supplier = Prodsupp
+        Diff_patnt_pres_logo = DocPresDiffPatnt_logo
+        purchaseInfo_logo = Purchase_Info_logo
+        DespenseInfo_logo = Dispense_Info_logo
+        CRT_INVOICE_BRITISH_logo = INVOICE_BRITISH_logo
+        CRT_Qoutation_BRITISH_logo = Qoutation_BRITISH_logo
+        grapg_PatientPres = graph_pres_prod
+        invoice_Patient = invoices_patient
+        invoice_type = invoices_type
+        invoice_pay_mode = invoices_pay
+        invoice_status = invoices_status
+        purchase_all_supplier = Purchase_supplier
+        purchase_all_doctor = Purchase_doctor
+        Despense_Doctor_all_order = Despense_doctor
+        Despense_patient_order = Despense_patient
+        Despense_product_order = Dis_product
+        Remind_expenses = remind_unpaidexpenses
+        Remind_advancedexpenses = remind_advanexpenses
+        Remind_reorders = remind_reorder
+        CrptInv_ByZone_Type = Invoices_ZoneType
+        CrptInv_ByZone_Name = Invoices_Zone
+        CrptPurchase_ByCategory_Invoie_Category_item = Invoices_MCategory
+        CrptPurchase_ByCategory_Invoie_Item = Invoices_MItem
+        CrptInv_Ord_Type_Graph = Inv_OrderType_Graph
+        CrptInv_ByZone_Name_Graph = Inv_Zone_Graph
+        CrptInv_Category_Graph = Inv_Category_Graph
+        CrptInv_Item_Graph = Inv_Items_Graph
+        CrptInv_OneItem_Graph = Inv_OneItem_Graph
     End Enum
 
 #Region "Functions"

@@ -1,0 +1,3 @@
+Public Class frmphotoreport
+
+End Class

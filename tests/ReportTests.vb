@@ -1,0 +1,55 @@
+Public Class ReportTests
+    Public Sub New()
+        FreshDatabase("reports")
+    End Sub
+
+    ' The program's default instance of frmReport, the one its print buttons show.
+    Private ReadOnly Property Viewer As frmReport
+        Get
+            Return Global.RestaurantGate.My.MyProject.Forms.frmReport
+        End Get
+    End Property
+
+    ' As frmApp's print buttons set them: the report, the date range formula and the dates.
+    <Theory>
+    <InlineData(ReportsType.Appointments, "crptApp", "Appointments Report")>
+    <InlineData(ReportsType.AppointmentsZone, "crptAppZone", "Appointments By Zone Report")>
+    <InlineData(ReportsType.AppointmentA, "CrptGrAppointmentA", "Appointments Report")>
+    Public Sub AnAppointmentPrintShowsItsReportWithTheFormulaAndTheDates(ByVal report As Integer, ByVal name As String, ByVal title As String)
+        ReportState()
+        Gs_SelectionFormula = "{appointments.app_date_modified} >=#5/1/2026 00:00:00# and {appointments.app_date_modified} <= #5/31/2026 23:59:59 # "
+        Gd_Report = report
+        CrptDateFrom = New Date(2026, 5, 1)
+        CrptDateTo = New Date(2026, 5, 31)
+        Viewer.Show()
+        Dim shown As String = Viewer.rptViewer.Text
+        Assert.Equal(title, Viewer.Text)
+        Assert.Contains("Report: " & name, shown)
+        Assert.Contains("Parameter DateFrom: " & CStr(CrptDateFrom), shown)
+        Assert.Contains("Parameter DateTo: " & CStr(CrptDateTo), shown)
+        Assert.Contains("Selection formula: " & Gs_SelectionFormula, shown)
+        Viewer.Close()
+    End Sub
+
+    ' Every report a print button of the program asks for opens a report of its own.
+    <Fact>
+    Public Sub EveryReportTheCallersSetOpensAReport()
+        Dim last As Object = Nothing
+        For Each report As ReportsType In {ReportsType.AppointmentGR, ReportsType.AppointmentA, ReportsType.AppointmentsZone,
+                ReportsType.Appointments, ReportsType.DoctorStuff, ReportsType.GRTreatment, ReportsType.Inv_OrderType_Graph,
+                ReportsType.Inv_Zone_Graph, ReportsType.Inv_Category_Graph, ReportsType.Inv_Items_Graph, ReportsType.Inv_OneItem_Graph,
+                ReportsType.Invoices, ReportsType.Invoices_ZoneType, ReportsType.Invoices_Zone, ReportsType.Invoices_MCategory,
+                ReportsType.Invoices_MItem, ReportsType.INVOICE_BRITISH_logo, ReportsType.PBalance, ReportsType.CustomerFiles,
+                ReportsType.CustomerFilesType, ReportsType.CustomerFilesCity, ReportsType.Customer, ReportsType.Customer_Type,
+                ReportsType.Customer_City, ReportsType.Customer_Sex, ReportsType.Treatment, ReportsType.TreatmentTR,
+                ReportsType.Treatmentspec, ReportsType.remind_follow}
+            ReportState()
+            Gd_Report = report
+            Viewer.Show()
+            Assert.NotNull(Viewer.rptViewer.ReportSource)
+            Assert.NotSame(last, Viewer.rptViewer.ReportSource)
+            last = Viewer.rptViewer.ReportSource
+        Next
+        Viewer.Close()
+    End Sub
+End Class
