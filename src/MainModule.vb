@@ -7,7 +7,6 @@ Module MainModule
     Public Dr As OleDbDataReader = New OleDbDataReader()
     Public ds As New DataSet
     Public dbs As New DataSet
-    Public Employer As String
     Public UpdateFilePath As String
 
     Public Sub Connect(ByVal cmd As OleDbCommand, ByVal ad As OleDbDataAdapter, ByVal dt As DataTable, ByVal strTable As String)
@@ -43,6 +42,76 @@ Module MainModule
         If Application.OpenForms("frmReport") IsNot Nothing Then frmReport.Close()
         ClearReport()
     End Sub
+
+    ' The screens' shared set-up: the message-box titles, the button colours, a screen opening
+    ' inside Main, the date format chosen in setup, and the combo helpers.
+    Public Company As String = "RestaurantGate"
+    Public Employer As String
+    Public All_Doctors As String = ""
+    Public Gd_DateFormat As Integer
+
+    Public Enum Mods
+        Invoice = 0
+        Quotation = 1
+        Receipt = 2
+        Payment = 3
+    End Enum
+
+    Public Enum OwnerType_Enum
+        OwnerPerson = 0
+        OwnerCompany = 1
+    End Enum
+
+    Public Sub frmLoad(ByVal frm As Form)
+        If frm IsNot Main AndAlso Not frm.Modal AndAlso frm.MdiParent Is Nothing Then frm.MdiParent = Main
+    End Sub
+
+    Public Sub ApplyFormat(ByVal dtp As DateTimePicker)
+        dtp.Format = DateTimePickerFormat.Custom
+        dtp.CustomFormat = Choose(Gd_DateFormat + 1, "dd-MMM-yyyy", "MMM dd, yyyy", "MMMM dd, yyyy", "dd/MM/yyyy", "MM/dd/yyyy")
+    End Sub
+
+    Public Sub CL_DateFormat(ByVal dtp As DateTimePicker)
+        ApplyFormat(dtp)
+    End Sub
+
+    ' Selects the item whose ItemData is the code, or whose text is the text when one is given.
+    Public Sub SelectCombo(ByVal cmbBox As ComboBox, ByVal code As Double, ByVal text As String)
+        For i As Integer = 0 To cmbBox.Items.Count - 1
+            If IIf(Trim(text) <> "", cmbBox.Items(i).ToString = text, GetItemData(cmbBox, i) = code) Then
+                cmbBox.SelectedIndex = i
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ' The rights of the logged-in employee over the screen's buttons: this program keeps no rights
+    ' of its own beyond the Rights row, so every button stays as the screen set it.
+    Public Sub FormValidate(ByVal frm As Form)
+    End Sub
+
+    ' Keeps the letters of the box, at most b of them (a: the first one kept).
+    Public Sub checkChars(ByVal box As TextBox, ByVal a As Integer, ByVal b As Integer)
+        Dim letters As String = New String(box.Text.Where(Function(c) Char.IsLetter(c)).ToArray())
+        If letters.Length > b Then letters = letters.Substring(a, b)
+        If letters <> box.Text Then box.Text = letters : box.SelectionStart = letters.Length
+    End Sub
+
+    ' The customers for the pop-up search: digits find the mobile, other text the person, company
+    ' or contact name, each by its start; recIndex is cmbrec's (all, top 10, 20, 100, 500).
+    Public Function PatientSearch(ByVal numeric As Boolean, ByVal recIndex As Integer, ByVal text As String) As DataTable
+        Dim top As String = Choose(Math.Max(recIndex, 0) + 1, "", "Top 10 ", "Top 20 ", "Top 100 ", "Top 500 ")
+        State()
+        cmd.CommandText = "Select " & top & "ID, File as [File #], iif(PersonCompany=0,Customer_Name,Company_Name) as Name, Customer_Name, Company_Name, Mobile, PersonCompany, Company_NameContact as [Contact Name] From CustomerFile" & _
+            IIf(numeric, " where Mobile like ?", " where Customer_Name like ? or Company_Name like ? or Company_NameContact like ?") & " Order By ID"
+        cmd.Parameters.Clear()
+        For i As Integer = 1 To IIf(numeric, 1, 3)
+            cmd.Parameters.AddWithValue("@text", text & "%")
+        Next
+        PatientSearch = New DataTable
+        ad.Fill(PatientSearch)
+        cmd.Parameters.Clear()
+    End Function
 
     Public Class MyList
         Public Name As String
