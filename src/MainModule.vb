@@ -50,6 +50,14 @@ Module MainModule
     Public All_Doctors As String = ""
     Public Gd_DateFormat As Integer
 
+    ' The numbering modes as Setup stores them (0 when Setup has no row).
+    Public Enum FileNoType
+        FileNoNone = 0
+        FileNoAutomatic = 1
+        FileNoPrefix = 2
+        FileNoManual = 3
+    End Enum
+
     Public Enum Mods
         Invoice = 0
         Quotation = 1
