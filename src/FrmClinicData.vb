@@ -69,11 +69,64 @@ Partial Public Class frmClinicData
     Friend WithEvents Label39 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' This method has no Handles clause, so it runs only where it is attached with AddHandler. As
-    ''' a FormClosed handler it fires after the close has happened and can no longer be cancelled,
-    ''' so Normalizeall never runs for a close that a FormClosing handler stops.
+    ''' The setup row into the fields: its id is the row Save updates, the numbering modes 1, 2, 3
+    ''' are the combos' indices 0, 1, 2, the break is chosen among the slots LoadTime lists.
     ''' </summary>
-    Private Sub frmClinicData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmClinicData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        loadCMB()
+        cmdCancel_Click(sender, e)
+        State()
+        cmd.CommandText = "select * from setup"
+        Dr = cmd.ExecuteReader
+        If Dr.Read() Then
+            clinicID = Dr("setupId")
+            txtClinicName.Text = Dr("setup_clinic") & ""
+            txtPhone.Text = Dr("setup_phone") & ""
+            txtFax.Text = Dr("setup_fax") & ""
+            txtEmail.Text = Dr("setup_email") & ""
+            txtAddress.Text = Dr("setup_address") & ""
+            txtCity.Text = Dr("setup_city") & ""
+            txtState.Text = Dr("setup_state") & ""
+            txtCountry.Text = Dr("setup_country") & ""
+            txtPostal.Text = Dr("setup_zip") & ""
+            FilePath = Dr("setup_logo") & ""
+            If FilePath <> "" And FilePath <> "0" Then pbLogo.ImageLocation = FilePath
+            cmbPatient.SelectedIndex = Dr("setup_patient_file_no") - 1
+            txtNum.Text = Dr("setup_patient_file_prefix")
+            cmbInvoice.SelectedIndex = Dr("setup_invoice_file_no") - 1
+            txtNumInvo.Text = Dr("setup_invoice_file_prefix")
+            cmbDispense.SelectedIndex = Dr("setup_Dispense_file_no") - 1
+            txtNumDisp.Text = Dr("setup_Dispense_file_prefix")
+            cmbPurchase.SelectedIndex = Dr("setup_Purchase_file_no") - 1
+            txtNumPurc.Text = Dr("setup_Purchase_file_prefix")
+            cmbmenu.SelectedIndex = Dr("setup_menu_file_no") - 1
+            txtmenu.Text = Dr("setup_menu_file_prefix")
+            cmbDateformat.SelectedIndex = Dr("setup_Dateformat")
+            If Dr("setup_currency") < cmbCurrency.Items.Count Then cmbCurrency.SelectedIndex = Dr("setup_currency")
+            cmbFinanceMonth.SelectedIndex = Dr("setup_financial")
+            cmbAppontment.SelectedIndex = Dr("Setup_Interval")
+            dtpStartTime.Value = Dr("setup_clinic_start")
+            dtpClosingTime.Value = Dr("setup_clinic_end")
+            Tax10.Text = Dr("Setup_Tax1") & ""
+            Tax20.Text = Dr("Setup_Tax2") & ""
+            Alias1.Text = Dr("Setup_Alias1") & ""
+            Alias2.Text = Dr("Setup_Alias2") & ""
+            RDTaxAll.Checked = (Dr("Setup_Tax_Type") = 1)
+            TxtDelivery.Text = Dr("Setup_Delivery") & ""
+            TxtService.Text = Dr("Setup_Service") & ""
+            TxtPublicNotes.Text = Dr("Setup_PublicNotes") & ""
+            LoadTime()
+            If Dr("setup_Break_from") & "" <> "" Then CmbFrom.SelectedIndex = CmbFrom.Items.IndexOf(Format(CDate(Dr("setup_Break_from")), "HH:mm"))
+            If Dr("setup_Break_to") & "" <> "" Then CmbTo.SelectedIndex = CmbTo.Items.IndexOf(Format(CDate(Dr("setup_Break_to")), "HH:mm"))
+        End If
+        Dr.Close()
+    End Sub
+
+    ''' <summary>
+    ''' As a FormClosed handler it fires after the close has happened and can no longer be
+    ''' cancelled, so Normalizeall never runs for a close that a FormClosing handler stops.
+    ''' </summary>
+    Private Sub frmClinicData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Nothing on the form is read or saved here; anything still typed in the fields is left as
         ' it is when the main window's state is restored.
         Normalizeall()

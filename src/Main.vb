@@ -1,7 +1,12 @@
 Public Class Main
 
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = ClinicTitelAD & Employee
+        frmClinicData.ReLoadData()
+    End Sub
+
+    Private Sub mnuSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetup.Click
+        frmClinicData.MdiParent = Me
+        frmClinicData.Show()
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click

@@ -193,14 +193,14 @@ Partial Public Class frmClinicData
             ' example, "C:\App\bin\Debug" splits into 4 parts, the loop keeps parts 0 to 1, and
             ' the result is "C:\App\". An empty part, as from a doubled backslash, adds a single
             ' "\".
-            Dim parts As Object = Split(appPath, "\")
+            Dim parts As Object = Split(appPath, IO.Path.DirectorySeparatorChar)
             Dim refinedDP As String = ""
             Dim i As Object
             For i = 0 To parts.Length - 3 Step 1
                 If parts(i) = "" Then
-                    refinedDP = refinedDP & "\"
+                    refinedDP = refinedDP & IO.Path.DirectorySeparatorChar
                 Else
-                    refinedDP = refinedDP & parts(i) & "\"
+                    refinedDP = refinedDP & parts(i) & IO.Path.DirectorySeparatorChar
                 End If
             Next i
 
@@ -212,8 +212,8 @@ Partial Public Class frmClinicData
                 End If
                 ' The file name is cut at its last "\", backslash included, so the target becomes
                 ' refinedDP & "images\name.ext". An existing file of that name is overwritten.
-                IO.File.Copy(ofdUploadlogo.FileName, refinedDP & "images" + ofdUploadlogo.FileName.Substring(ofdUploadlogo.FileName.LastIndexOf("\")), True)
-                FilePath = (refinedDP & "images" + ofdUploadlogo.FileName.Substring(ofdUploadlogo.FileName.LastIndexOf("\")))
+                IO.File.Copy(ofdUploadlogo.FileName, refinedDP & "images" + ofdUploadlogo.FileName.Substring(ofdUploadlogo.FileName.LastIndexOf(IO.Path.DirectorySeparatorChar)), True)
+                FilePath = (refinedDP & "images" + ofdUploadlogo.FileName.Substring(ofdUploadlogo.FileName.LastIndexOf(IO.Path.DirectorySeparatorChar)))
             Catch ex As Exception
             End Try
 
@@ -316,9 +316,9 @@ Partial Public Class frmClinicData
 
     ''' <summary>
     ''' Reads the first row of setup with no filter, while the save updates only the row whose
-    ''' setupId equals clinicID.
+    ''' setupId equals clinicID. Main's Load runs it too, at start.
     ''' </summary>
-    Private Sub ReLoadData()
+    Friend Sub ReLoadData()
         Call State()
         Sql = "select * from setup"
         cmd.CommandText = Sql

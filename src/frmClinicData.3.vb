@@ -24,19 +24,19 @@ Partial Public Class frmClinicData
         ' application folder. The copy goes beside that database, replaces any file with the same
         ' name, and FilePath then points at the copy.
         If appPath <> System.AppDomain.CurrentDomain.BaseDirectory & "database\CompanyGate08.mdb" Then
-            fname = Split(appPath, "\")
+            fname = Split(appPath, IO.Path.DirectorySeparatorChar)
             name = ""
             ' Rebuilds the folder of appPath by joining every segment except the last. An empty
             ' segment adds a lone "\" so a UNC prefix survives; for example, "\\srv\data\db.mdb"
             ' gives "\\srv\data\".
             For i = 0 To fname.Length - 2
                 If fname(i) = "" Then
-                    name = name & "\"
+                    name = name & IO.Path.DirectorySeparatorChar
                 Else
-                    name = name & fname(i) & "\"
+                    name = name & fname(i) & IO.Path.DirectorySeparatorChar
                 End If
             Next
-            fname = Split(FilePath, "\")
+            fname = Split(FilePath, IO.Path.DirectorySeparatorChar)
             lastPart = fname(fname.Length - 1)
             name = name & lastPart
             System.IO.File.Copy(FilePath, name, True)

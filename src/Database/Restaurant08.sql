@@ -1,5 +1,12 @@
 -- RestaurantGate database: the tables the program's SQL uses and the fixed rows it expects.
 CREATE TABLE EMPLOYEES (empId INTEGER PRIMARY KEY AUTOINCREMENT, emp_title INTEGER, emp_firstname TEXT, emp_lastname TEXT, emp_designation INTEGER, emp_dept TEXT, emp_degree TEXT, emp_appointment INTEGER, Emp_StartDay INTEGER, SSN TEXT, Joining_Date DATETIME, strspecialitys TEXT, emp_email TEXT, emp_dayoff TEXT, emp_mobileno TEXT);
 INSERT INTO EMPLOYEES (empId, emp_title, emp_firstname, emp_lastname, emp_designation, emp_dept, emp_appointment, Emp_StartDay, strspecialitys) VALUES (1, 1, 'Admin', 'User', 3, '', 0, 0, '');
-CREATE TABLE Setup (setupId INTEGER PRIMARY KEY AUTOINCREMENT, setup_clinic TEXT);
-INSERT INTO Setup (setupId, setup_clinic) VALUES (1, 'RestaurantGate');
+CREATE TABLE Setup (setupId INTEGER PRIMARY KEY AUTOINCREMENT, setup_clinic TEXT NOT NULL, setup_logo TEXT, setup_email TEXT, setup_phone TEXT, setup_state TEXT, setup_fax TEXT, setup_city TEXT, setup_country TEXT, setup_address TEXT, setup_zip TEXT,
+  setup_patient_file_no INTEGER NOT NULL, setup_patient_file_prefix TEXT NOT NULL, setup_invoice_file_no INTEGER NOT NULL, setup_invoice_file_prefix TEXT NOT NULL, setup_Dispense_file_no INTEGER NOT NULL, setup_Dispense_file_prefix TEXT NOT NULL,
+  setup_Purchase_file_no INTEGER NOT NULL, setup_Purchase_file_prefix TEXT NOT NULL, setup_menu_file_no INTEGER NOT NULL, setup_menu_file_prefix TEXT NOT NULL, setup_Dateformat INTEGER NOT NULL, setup_currency INTEGER, setup_financial INTEGER,
+  setup_clinic_start DATETIME NOT NULL, setup_clinic_end DATETIME NOT NULL, setup_Break_from TEXT, setup_Break_to TEXT, Setup_Interval INTEGER NOT NULL, Setup_Tax1 DOUBLE, Setup_Tax2 DOUBLE, Setup_Alias1 TEXT, Setup_Alias2 TEXT,
+  Setup_Tax_Type INTEGER, Setup_Delivery DOUBLE, Setup_Service DOUBLE, Setup_PublicNotes TEXT, setup_show_reminder INTEGER NOT NULL);
+INSERT INTO Setup VALUES (1, 'RestaurantGate', '', '', '', '', '', '', '', '', '', 1, '', 1, '', 1, '', 1, '', 1, '', 2, 0, 0,
+  '1899-12-30 09:00:00', '1899-12-30 23:00:00', '', '', 3, 0, 0, '', '', 0, 0, 0, '', 0);
+CREATE TABLE currencies (currency_id INTEGER PRIMARY KEY AUTOINCREMENT, currency_name TEXT, currency_symbol TEXT);
+INSERT INTO currencies VALUES (1, 'US Dollar', '$');
