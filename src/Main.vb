@@ -14,6 +14,11 @@ Public Class Main
         UpdateReady.Show()
     End Sub
 
+    Private Sub mnuMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMenu.Click
+        frmTreatment.MdiParent = Me
+        frmTreatment.Show()
+    End Sub
+
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub

@@ -181,4 +181,19 @@ Module MainModule
             f.WindowState = FormWindowState.Normal
         Next
     End Sub
+
+    ' The next number of table.column in Setup's numbering mode: one past the highest number that
+    ' ends its values, after the prefix in prefix mode; blank in manual mode, where it is typed.
+    Public Function Gfn_GenerateFileNo(ByVal table As String, ByVal column As String, ByVal type As FileNoType, ByVal prefix As String) As String
+        If type = FileNoType.FileNoManual Then Return ""
+        Dim last As Long = 0
+        State()
+        cmd.CommandText = "select " & column & " from " & table
+        Dr = cmd.ExecuteReader
+        While Dr.Read
+            last = Math.Max(last, Val(System.Text.RegularExpressions.Regex.Match(Dr(0).ToString, "\d*$").Value))
+        End While
+        Dr.Close()
+        Return IIf(type = FileNoType.FileNoPrefix, prefix, "") & (last + 1)
+    End Function
 End Module

@@ -349,7 +349,7 @@ Partial Public Class frmTreatment
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         ReportState()
-        ' The selection formula is cleared, so the report is not filtered.
+        ' The selection formula is cleared; subGridView makes it again from the search filters.
         Gs_SelectionFormula = ""
 
         Me.Cursor = Cursors.WaitCursor
@@ -527,7 +527,7 @@ Partial Public Class frmTreatment
 
     End Sub
 
-    Private Sub gridTreatment_CellClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub gridTreatment_CellClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridTreatment.CellClick
         Dim bool As Boolean = True
         Try
             ' Grid columns are read by position: 0 id, 1 gat, 2 category name, 3 code, 4 name, 5
@@ -539,6 +539,7 @@ Partial Public Class frmTreatment
                 treatmentID = CInt(.Rows(i).Cells(0).Value.ToString)
 
                 gat = CInt(.Rows(i).Cells(1).Value.ToString)
+                Exp_Code = ""
 
                 txtTreatment.Text = .Rows(i).Cells(4).Value.ToString
 
@@ -618,7 +619,7 @@ Partial Public Class frmTreatment
 
     End Sub
 
-    Private Sub cmdCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCat.Click
         Dim nodesType
         ' With nodesCount at -1, each ReDim gives an empty array, so the tree is rebuilt from
         ' scratch every time it opens.
@@ -647,7 +648,7 @@ Partial Public Class frmTreatment
 
     End Sub
 
-    Private Sub tvExpenses_NodeMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+    Private Sub tvExpenses_NodeMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvExpenses.NodeMouseClick
 
         catName.Text = e.Node.Text
         ' Exp_Code holds the codes of the clicked node and its parents. cmdSave_Click uses it to

@@ -92,4 +92,90 @@ Partial Public Class frmTreatment
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    ' The order types, the search lists (the hidden clinic lists get their "-Select-" alone), then
+    ' the new-item state with the first Item #, as Clear gives it.
+    Private Sub frmTreatment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frmLoad(Me)
+        LoadCombo(clbSpiciality, "items_menu", "select iditems as code,items as name from items_menu order by items", "", 0)
+        LoadCombo(CbSeService, "Treatments", "select treatid as code,treat_name as name from Treatments order by treat_name", "-Select-", 0)
+        LoadCombo(cmbSeSpeciality, "menu_category", "select CatId as code,Exp_Name as name from menu_category order by Exp_Name", "-Select-", 0)
+        LoadCombo(cmorder, "items_menu", "select iditems as code,items as name from items_menu order by items", "-Select-", 0)
+        For Each c As ComboBox In New ComboBox() {cmbIns, cmbSeIns, cmbGroups, cmbSeGroups}
+            c.Items.Add(New MyList("-Select-", 0))
+        Next
+        cmdClear_Click(sender, e)
+    End Sub
+
+    Private Sub frmTreatment_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Normalizeall()
+    End Sub
+
+    ' The menu items with the search filters (item, category, order type), in the columns
+    ' gridTreatment_CellClick1 reads; the report's selection formula follows the same filters.
+    Private Sub subGridView()
+        Dim Wh As String = ""
+        Gs_SelectionFormula = ""
+        If CbSeService.SelectedIndex > 0 Then
+            Wh = " and Treatments.treatId=" & GetItemData(CbSeService)
+            Gs_SelectionFormula = " and {Treatments.treatId}=" & GetItemData(CbSeService)
+        End If
+        If cmbSeSpeciality.SelectedIndex > 0 Then
+            Wh = Wh & " and Treatments.Category=" & GetItemData(cmbSeSpeciality)
+            Gs_SelectionFormula = Gs_SelectionFormula & " and {Treatments.Category}=" & GetItemData(cmbSeSpeciality)
+        End If
+        If cmorder.SelectedIndex > 0 Then
+            Wh = Wh & " and Treatments.treatId in (select Treate_Id from Treate_Spec where Spec_Id=" & GetItemData(cmorder) & ")"
+            Gs_SelectionFormula = Gs_SelectionFormula & " and {Treate_Spec.Spec_Id}=" & GetItemData(cmorder)
+        End If
+        If Gs_SelectionFormula <> "" Then Gs_SelectionFormula = Mid(Gs_SelectionFormula, 6)
+        Dim dt As New DataTable
+        State()
+        cmd.CommandText = "select Treatments.treatId as ID, Treatments.Category as CatId, menu_category.Exp_Name as Category, Treatments.Code as [Item #], " & _
+            "Treatments.treat_name as Menu, Treatments.treat_price as Price, Treatments.T_S_Id as [Order Types] " & _
+            "from Treatments left join menu_category on Treatments.Category = menu_category.CatId where 1=1" & Wh & " order by Treatments.treat_name"
+        ad.Fill(dt)
+        gridTreatment.DataSource = dt
+    End Sub
+
+    ' The category tree: each menu_category row into the node arrays and its node under its
+    ' parent's (a parent's code begins its children's, so it sorts first); a node's Tag is its own
+    ' part of the code.
+    Private Sub Fill_TreeView(ByVal tv As TreeView)
+        State()
+        cmd.CommandText = "select CatId, Exp_Name, Exp_Code, Exp_Parent from menu_category order by Exp_Code"
+        Dr = cmd.ExecuteReader
+        While Dr.Read
+            nodesCount += 1
+            ReDim Preserve nodesID(nodesCount), nodesParentID(nodesCount), nodesText(nodesCount), nodesCode(nodesCount)
+            nodesID(nodesCount) = Dr("CatId")
+            nodesParentID(nodesCount) = Dr("Exp_Parent")
+            nodesText(nodesCount) = Dr("Exp_Name")
+            nodesCode(nodesCount) = Dr("Exp_Code")
+            Dim node As New TreeNode(nodesText(nodesCount)) With {.Name = nodesID(nodesCount), .Tag = nodesCode(nodesCount).Split("."c).Last}
+            Dim parents() As TreeNode = tv.Nodes.Find(nodesParentID(nodesCount), True)
+            If parents.Length > 0 Then parents(0).Nodes.Add(node) Else tv.Nodes.Add(node)
+        End While
+        Dr.Close()
+        tv.ExpandAll()
+    End Sub
+
+    ' The category's Exp_Code: the parts of its own code and its parents', from the top down.
+    Private Function getAllParentsCode(ByVal node As TreeNode) As String
+        getAllParentsCode = node.Tag
+        Do While node.Parent IsNot Nothing
+            node = node.Parent
+            getAllParentsCode = node.Tag & "." & getAllParentsCode
+        Loop
+    End Function
+
+    ' Blanks the boxes, ticks and lists of the container and of the groups and panels inside it.
+    Private Sub Clear(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is TextBox Then c.Text = ""
+            If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = False
+            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).Items.Count > 0 Then CType(c, ComboBox).SelectedIndex = 0
+            Clear(c)
+        Next
+    End Sub
 End Class

@@ -40,6 +40,7 @@ Partial Public Class frmTreatment
         CbSeService.SelectedIndex = 0
         cmbSeIns.SelectedIndex = 0
         catName.Text = Nothing
+        Exp_Code = ""
         txtTreatment.Text = ""
         txtPrice.Text = ""
         cbTax.Checked = False
@@ -364,7 +365,7 @@ Partial Public Class frmTreatment
         Dim bln As Boolean = True
         Dim eDis As Integer
         Dim CatGRP As String
-        Dim catId As Object
+        Dim catId As Object = gat
         Dim Seq
         bln = TextValidation(Me)
         If bln = False Then Exit Sub
@@ -435,7 +436,7 @@ Partial Public Class frmTreatment
             cmd.CommandText = Sql
             cmd.ExecuteNonQuery()
         Next
-        Sql = "update Treatments set treat_name=@treat_name,Code=@code,Category=" & gat & ",treat_price=@treat_price" & _
+        Sql = "update Treatments set treat_name=@treat_name,Code=@code,Category=" & catId & ",treat_price=@treat_price" & _
                 ",T_S_Id=@t_s_id" & " " & " where treatId=" & treatmentID
         cmd.CommandText = Sql
         cmd.Parameters.Clear()

@@ -11,3 +11,13 @@ INSERT INTO Setup VALUES (1, 'RestaurantGate', '', '', '', '', '', '', '', '', '
 CREATE TABLE currencies (currency_id INTEGER PRIMARY KEY AUTOINCREMENT, currency_name TEXT, currency_symbol TEXT);
 INSERT INTO currencies VALUES (1, 'US Dollar', '$');
 CREATE TABLE CustomerFile (ID INTEGER PRIMARY KEY AUTOINCREMENT, File TEXT, PersonCompany INTEGER, Customer_Name TEXT, Customer_Title INTEGER, Email TEXT, Customer_Sex INTEGER, Address TEXT, Mobile TEXT, Phone TEXT, Fax TEXT, Zip TEXT, State TEXT, City TEXT, Country INTEGER, Company_Name TEXT, Company_NameContact TEXT, Company_EmailContact TEXT, Area TEXT, Sec TEXT, House TEXT, Floor TEXT, Apt TEXT, Date_Created DATETIME, Notes TEXT);
+CREATE TABLE Treatments (treatId INTEGER PRIMARY KEY AUTOINCREMENT, treat_name TEXT, treat_price DOUBLE, Category INTEGER, T_S_Id TEXT, Code TEXT);
+CREATE TABLE menu_category (CatId INTEGER PRIMARY KEY AUTOINCREMENT, Exp_Name TEXT, Exp_Code TEXT, Exp_Parent INTEGER DEFAULT 0);
+INSERT INTO menu_category (CatId, Exp_Name, Exp_Code, Exp_Parent) VALUES (1, 'Starters', '1', 0), (2, 'Main Dishes', '2', 0), (3, 'Grills', '2.3', 2), (4, 'Pasta', '2.4', 2), (5, 'Desserts', '5', 0), (6, 'Drinks', '6', 0);
+CREATE TABLE Treate_Spec (Treate_Id INTEGER, Spec_Id INTEGER);
+CREATE TABLE items_menu (iditems INTEGER PRIMARY KEY AUTOINCREMENT, items TEXT);
+INSERT INTO items_menu (iditems, items) VALUES (1, 'Table'), (2, 'Take Away'), (3, 'Delivery');
+CREATE TABLE Invoices (inv_id INTEGER PRIMARY KEY AUTOINCREMENT);
+CREATE TABLE inv_treatments (inv_id INTEGER, inv_treatid INTEGER);
+CREATE TABLE inv_payments (inv_id INTEGER);
+CREATE TABLE inv_amounts (inv_id INTEGER);
