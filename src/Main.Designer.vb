@@ -25,12 +25,13 @@ Partial Class Main
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -47,6 +48,12 @@ Partial Class Main
         Me.mnuExit.Name = "mnuExit"
         Me.mnuExit.Size = New System.Drawing.Size(37, 20)
         Me.mnuExit.Text = "Exit"
+        '
+        'mnuFollowUp
+        '
+        Me.mnuFollowUp.Name = "mnuFollowUp"
+        Me.mnuFollowUp.Size = New System.Drawing.Size(103, 20)
+        Me.mnuFollowUp.Text = "Follow-up Calls"
         '
         'Main
         '
@@ -68,4 +75,5 @@ Partial Class Main
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
 End Class

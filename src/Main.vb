@@ -12,4 +12,9 @@ Public Class Main
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub
+
+    Private Sub mnuFollowUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFollowUp.Click
+        frmfollowupcall.MdiParent = Me
+        frmfollowupcall.Show()
+    End Sub
 End Class

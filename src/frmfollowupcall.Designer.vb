@@ -116,6 +116,7 @@ Partial Class frmfollowupcall
         '
         'GrdCustomer
         '
+        Me.GrdCustomer.AllowUserToAddRows = False
         Me.GrdCustomer.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.GrdCustomer.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.GrdCustomer.Location = New System.Drawing.Point(4, 4)
@@ -368,6 +369,7 @@ Partial Class frmfollowupcall
         '
         'gridfollowup
         '
+        Me.gridfollowup.AllowUserToAddRows = False
         Me.gridfollowup.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridfollowup.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridfollowup.Location = New System.Drawing.Point(6, 10)

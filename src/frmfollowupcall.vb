@@ -20,6 +20,7 @@ Public Class frmfollowupcall
         Call gridfollowups()
         FormValidate(Me)
         dttime.Value = Date.Now
+        Dtdate.Value = Date.Today
         dttime.Format = DateTimePickerFormat.Time
         Call ApplyFormat(Dtdate)
         ' Index 1 is "10 Record"; the change runs PASESR, which stops at once while the customer
@@ -117,6 +118,7 @@ Public Class frmfollowupcall
         ' A loaded call can then be changed only through Edit or Delete; ClearFrm enables Save
         ' again.
         cmdsave.Enabled = False
+        cmdedit.Enabled = True
         dttime.Format = DateTimePickerFormat.Time
         ' Filling TxtCustomer above runs the customer search and shows PnlCustomer; hiding it here
         ' must stay after the field assignments.
@@ -163,7 +165,7 @@ Public Class frmfollowupcall
             Err.Clear()
         End If
         ' Dtdate.Value keeps a time of day, so equality with Date.Today holds only when that time
-        ' is midnight, as ClearFrm sets it.
+        ' is midnight, as Load and ClearFrm set it.
         If Dtdate.Value < Date.Today Then
             MsgBox("Cannot enter date before today", MsgBoxStyle.Information, msgTitle)
             Exit Sub
@@ -275,6 +277,7 @@ Public Class frmfollowupcall
     Private Sub ClearFrm()
         ApplyFormat(Dtdate)
         CustomerID = 0
+        folloid = 0
         TxtCustomer.Text = ""
         PnlCustomer.Visible = False
         cmbdoctor.SelectedIndex = 0

@@ -227,7 +227,7 @@ Namespace Global.System.Data.OleDb
                 End If
             Next
             Dim s As String = out.ToString
-            s = Regex.Replace(s, "('(?:[^']|'')*')\s*\+|\+\s*('(?:[^']|'')*')", Function(x) If(x.Groups(1).Success, x.Groups(1).Value & " ||", "|| " & x.Groups(2).Value))
+            s = Regex.Replace(s, "('(?:[^']|'')*')(\s*\+)?|\+(?=\s*')", Function(x) If(x.Groups(1).Success, x.Groups(1).Value & If(x.Groups(2).Success, " ||", ""), "||"))
             s = Regex.Replace(s, "\bDelete\s+\*\s+from\b", "Delete from", RegexOptions.IgnoreCase)
             Dim top As Match = Regex.Match(s, "\bselect\s+(distinct\s+)?top\s+(\d+)\s", RegexOptions.IgnoreCase)
             If top.Success Then s = s.Remove(top.Groups(2).Index - 4, top.Groups(2).Length + 5).TrimEnd().TrimEnd(";"c) & " LIMIT " & top.Groups(2).Value
