@@ -24,6 +24,7 @@ Partial Class Main
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
@@ -31,7 +32,7 @@ Partial Class Main
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -42,6 +43,12 @@ Partial Class Main
         Me.mnuUpdate.Name = "mnuUpdate"
         Me.mnuUpdate.Size = New System.Drawing.Size(57, 20)
         Me.mnuUpdate.Text = "Update"
+        '
+        'mnuSetup
+        '
+        Me.mnuSetup.Name = "mnuSetup"
+        Me.mnuSetup.Size = New System.Drawing.Size(104, 20)
+        Me.mnuSetup.Text = "Company Setup"
         '
         'mnuExit
         '
@@ -74,6 +81,7 @@ Partial Class Main
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
 End Class
