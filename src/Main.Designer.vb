@@ -27,12 +27,13 @@ Partial Class Main
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUpdate, Me.mnuSetup, Me.mnuMenu, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuMenu, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -43,6 +44,7 @@ Partial Class Main
         Me.mnuUpdate.Name = "mnuUpdate"
         Me.mnuUpdate.Size = New System.Drawing.Size(57, 20)
         Me.mnuUpdate.Text = "Update"
+        '
         'mnuSetup
         '
         Me.mnuSetup.Name = "mnuSetup"
@@ -60,6 +62,12 @@ Partial Class Main
         Me.mnuMenu.Name = "mnuMenu"
         Me.mnuMenu.Size = New System.Drawing.Size(50, 20)
         Me.mnuMenu.Text = "Menu"
+        '
+        'mnuFollowUp
+        '
+        Me.mnuFollowUp.Name = "mnuFollowUp"
+        Me.mnuFollowUp.Size = New System.Drawing.Size(103, 20)
+        Me.mnuFollowUp.Text = "Follow-up Calls"
         '
         'Main
         '
@@ -83,4 +91,5 @@ Partial Class Main
     Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -21,3 +21,4 @@ CREATE TABLE Invoices (inv_id INTEGER PRIMARY KEY AUTOINCREMENT);
 CREATE TABLE inv_treatments (inv_id INTEGER, inv_treatid INTEGER);
 CREATE TABLE inv_payments (inv_id INTEGER);
 CREATE TABLE inv_amounts (inv_id INTEGER);
+CREATE TABLE followup_call (follow_id INTEGER PRIMARY KEY AUTOINCREMENT, follow_patientid INTEGER, follow_doctorid INTEGER, follow_date DATETIME, follow_time DATETIME, follow_notes TEXT);
