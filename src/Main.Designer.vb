@@ -25,6 +25,7 @@ Partial Class Main
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuBooking = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
@@ -32,7 +33,7 @@ Partial Class Main
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuFollowUp, Me.mnuBooking, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -49,6 +50,12 @@ Partial Class Main
         Me.mnuSetup.Name = "mnuSetup"
         Me.mnuSetup.Size = New System.Drawing.Size(104, 20)
         Me.mnuSetup.Text = "Company Setup"
+        '
+        'mnuBooking
+        '
+        Me.mnuBooking.Name = "mnuBooking"
+        Me.mnuBooking.Size = New System.Drawing.Size(92, 20)
+        Me.mnuBooking.Text = "Table Booking"
         '
         'mnuExit
         '
@@ -84,4 +91,5 @@ Partial Class Main
     Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBooking As System.Windows.Forms.ToolStripMenuItem
 End Class

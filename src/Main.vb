@@ -14,6 +14,11 @@ Public Class Main
         UpdateReady.Show()
     End Sub
 
+    Private Sub mnuBooking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBooking.Click
+        frmApp.MdiParent = Me
+        frmApp.Show()
+    End Sub
+
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub

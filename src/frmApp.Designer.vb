@@ -236,6 +236,7 @@ Partial Class frmApp
         '
         'GrdCustomer
         '
+        Me.GrdCustomer.AllowUserToAddRows = False
         Me.GrdCustomer.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.GrdCustomer.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.GrdCustomer.Location = New System.Drawing.Point(4, 4)

@@ -41,7 +41,7 @@ Public Class frmApp
   Sub Lsub_Refresh()
     Cursor = Cursors.WaitCursor
     LoadCombo(cmbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones", "--Select-", 0)
-    If cmbZone.Items.Count > 0 Then
+    If cmbZone.Items.Count > 1 Then
       ' Index 1 is the first zone after "--Select-"; when the index changes, the zone handler
       ' rebuilds the grid.
       cmbZone.SelectedIndex = 1
@@ -75,7 +75,7 @@ Public Class frmApp
     btn2.BackColor = colors.cmd_print
     State()
     ' Selecting index 1 draws the first zone's grid when the form opens.
-    If cmbZone.Items.Count > 0 Then cmbZone.SelectedIndex = 1
+    If cmbZone.Items.Count > 1 Then cmbZone.SelectedIndex = 1
     TMRAPPRefresh.Start()
     RDONEDOC.Checked = True
     Dim p As Point
@@ -261,6 +261,7 @@ Public Class frmApp
     Dim Options As Byte
     Dim ApplyTo As Object
     Dim Res As Object
+    Dim r As Integer
     If Dr.IsClosed Then Dr.Close()
     Sql = "select * from employees where empid=" & ZoneID
     cmd.CommandText = Sql
@@ -802,7 +803,7 @@ ERR_Renamed:
         If Not CommId = 0 Then
           State()
           If Not Dr.IsClosed Then Dr.Close()
-          cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & "and App_Zone_Id=" & TableZoneId & " and app_date_modified= #" & Date.Today.ToShortDateString & "# and app_time_from=#" & TimeF & " #"
+          cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & " and App_Zone_Id=" & TableZoneId & " and app_date_modified= #" & DtPicker.Value.ToShortDateString & "# and app_time_from=#" & TimeF & " #"
           Dr = cmd.ExecuteReader
           While Dr.Read
             FrmAPP_Info.AppID = Dr("appId")
@@ -818,7 +819,7 @@ ERR_Renamed:
           If SelectedCombo = 0 Then
             State()
             If Not Dr.IsClosed Then Dr.Close()
-            cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & "and App_Zone_Id=" & TableZoneId & " and app_date_modified= #" & Date.Today.ToShortDateString & "#"
+            cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & " and App_Zone_Id=" & TableZoneId & " and app_date_modified= #" & DtPicker.Value.ToShortDateString & "#"
             Dr = cmd.ExecuteReader
             While Dr.Read
               FrmAPP_Info.AppID = Dr("appId")

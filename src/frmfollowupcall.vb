@@ -1,9 +1,9 @@
 Public Class frmfollowupcall
-    Private ptid, docid As Integer
+    Friend ptid, docid As Integer
     Private selstr As String
     Private folloid As Integer
     Private [Type] As Byte
-    Private CustomerID As Integer
+    Friend CustomerID As Integer
     Private Sub frmfollowupcall_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call frmLoad(Me)
 

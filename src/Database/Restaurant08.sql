@@ -12,3 +12,18 @@ CREATE TABLE currencies (currency_id INTEGER PRIMARY KEY AUTOINCREMENT, currency
 INSERT INTO currencies VALUES (1, 'US Dollar', '$');
 CREATE TABLE CustomerFile (ID INTEGER PRIMARY KEY AUTOINCREMENT, File TEXT, PersonCompany INTEGER, Customer_Name TEXT, Customer_Title INTEGER, Email TEXT, Customer_Sex INTEGER, Address TEXT, Mobile TEXT, Phone TEXT, Fax TEXT, Zip TEXT, State TEXT, City TEXT, Country INTEGER, Company_Name TEXT, Company_NameContact TEXT, Company_EmailContact TEXT, Area TEXT, Sec TEXT, House TEXT, Floor TEXT, Apt TEXT, Date_Created DATETIME, Notes TEXT);
 CREATE TABLE followup_call (follow_id INTEGER PRIMARY KEY AUTOINCREMENT, follow_patientid INTEGER, follow_doctorid INTEGER, follow_date DATETIME, follow_time DATETIME, follow_notes TEXT);
+-- Table booking: one zone with its tables (no screen adds them); statuses with their colour as a packed ARGB,
+-- none Khaki (an invoiced booking) or LightGray (the break).
+CREATE TABLE Zones (Zone_Id INTEGER PRIMARY KEY AUTOINCREMENT, Zone_Name TEXT, Zone_Type INTEGER);
+INSERT INTO Zones VALUES (1, 'Main Hall', 1);
+CREATE TABLE Tables (Table_Id INTEGER PRIMARY KEY AUTOINCREMENT, Table_Name TEXT UNIQUE, Zone_Id INTEGER, Table_Seates INTEGER);
+INSERT INTO Tables VALUES (1, 'Table 1', 1, 2), (2, 'Table 2', 1, 4), (3, 'Table 3', 1, 4), (4, 'Table 4', 1, 6);
+CREATE TABLE Employee_Zone (Emp_ID INTEGER, Zone_ID INTEGER);
+INSERT INTO Employee_Zone VALUES (1, 1);
+CREATE TABLE App_Status (StatusId INTEGER PRIMARY KEY AUTOINCREMENT, Status TEXT, Color INTEGER);
+INSERT INTO App_Status VALUES (1, 'Booked', -7278960), (2, 'Waiting', -5247250), (3, 'Canceled', -18751);
+CREATE TABLE appointments (appId INTEGER PRIMARY KEY AUTOINCREMENT, app_made_by INTEGER, app_status INTEGER, App_Zone_Id INTEGER, App_Table_Id INTEGER, app_CustomerID INTEGER, app_date_created DATETIME, app_date_modified DATETIME, app_time_from DATETIME, app_time_to DATETIME, Notes TEXT);
+CREATE TABLE Holidays (ID INTEGER PRIMARY KEY AUTOINCREMENT, Holidays TEXT, DateFrom DATETIME, DateTo DATETIME, ApplyTo TEXT, Options INTEGER);
+CREATE TABLE TIMINGS (Id INTEGER PRIMARY KEY AUTOINCREMENT, Time_From DATETIME, Time_To DATETIME);
+CREATE TABLE Invoices (Inv_Paid_App INTEGER);
+ALTER TABLE Setup ADD COLUMN Setup_StartUp_Doc_App INTEGER;

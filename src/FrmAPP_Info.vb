@@ -1,0 +1,185 @@
+Public Class FrmAPP_Info
+    ' What the board hands over: the booking (0 for a new one), its customer (0 for one typed in),
+    ' the zone's employees, the booked times, and whether the slot holds a booking.
+    Public AppID As Integer
+    Public CustomerID As Integer
+    Public EmployeesIDS As String = ""
+    Public TXTFORM, TXTTO As String
+    Public ISEDIT As Boolean
+
+    Private Sub FrmAPP_Info_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frmLoad(Me)
+        cmdSave.BackColor = colors.cmd_save
+        cmdEdit.BackColor = colors.cmd_edit
+        cmdClose.BackColor = colors.cmd_close
+        LoadCombo(CmbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones", "-Select-", 0)
+        LoadCombo(CmbStatus, "App_Status", "Select StatusId as code,Status as name from App_Status order by StatusId")
+        cmbrec.SelectedIndex = 1
+    End Sub
+
+    ' The board shows this same form for every slot it opens and fills it afterwards, so each
+    ' showing starts as a new booking.
+    Public Shadows Sub Show()
+        MyBase.Show()
+        AppID = 0
+        ISEDIT = False
+        TXTFORM = ""
+        TXTTO = ""
+        TxtCustomer.Text = ""
+        TxtMobile.Text = ""
+        ChkPerson.Checked = True
+        CmbType.SelectedIndex = 0
+        CmbZone.SelectedIndex = 0
+        TxtSeates.Text = ""
+        CmbFrom.Text = ""
+        CmbTo.Text = ""
+        CmbStatus.SelectedIndex = 0
+        TxtNotes.Text = ""
+        PnlCustomer.Visible = False
+        ErrProvider.Clear()
+        cmdSave.Enabled = True
+        FormValidate(Me)
+        cmdEdit.Enabled = False
+        CmdFollow.Enabled = False
+        CmdInvoice.Enabled = False
+    End Sub
+
+    Private Sub CmbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbZone.SelectedIndexChanged
+        LoadCombo(CmbTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables where Zone_Id=" & GetItemData(CmbZone, -1), "-Select-", 0)
+    End Sub
+
+    ' A booking needs a customer, a table, and times that start before they end.
+    Private Function CheckBooking() As Boolean
+        ErrProvider.Clear()
+        If Not TextValidation(Me) Then Return False
+        If Trim(TxtCustomer.Text) = "" Then
+            ErrProvider.SetError(TxtCustomer, "Cannot leave this Field blank")
+        ElseIf CmbTable.SelectedIndex <= 0 Then
+            ErrProvider.SetError(CmbTable, "Cannot leave this Field blank")
+        ElseIf Not IsDate(CmbFrom.Text) OrElse Not IsDate(CmbTo.Text) OrElse CDate(CmbFrom.Text) >= CDate(CmbTo.Text) Then
+            ErrProvider.SetError(CmbTo, "The booking must end after it starts")
+        Else
+            Return True
+        End If
+        Return False
+    End Function
+
+    ' A customer typed in rather than picked is added as a person or a company, its File numbered
+    ' as its record; the trial keeps its limit of 10 customers.
+    Private Function AddCustomer() As Boolean
+        State()
+        If MoSch.ISTrial Then
+            cmd.CommandText = "Select Count(ID) from CustomerFile"
+            If CInt(cmd.ExecuteScalar) >= 10 Then
+                MsgBox("Only 10 Records  allowed in the trial version!", MsgBoxStyle.Information, Clinic)
+                Return False
+            End If
+        End If
+        Dim FileNo As String = getSerialRecordId("CustomerFile", "ID")
+        State()
+        cmd.CommandText = "insert into CustomerFile(File," & IIf(ChkPerson.Checked, "Customer_Name", "Company_Name") & ",Mobile,PersonCompany,Date_Created) values(?,?,?,?,?)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@File", FileNo)
+        cmd.Parameters.AddWithValue("@Name", Trim(TxtCustomer.Text))
+        cmd.Parameters.AddWithValue("@Mobile", Trim(TxtMobile.Text))
+        cmd.Parameters.AddWithValue("@PersonCompany", CInt(IIf(ChkPerson.Checked, OwnerType_Enum.OwnerPerson, OwnerType_Enum.OwnerCompany)))
+        cmd.Parameters.AddWithValue("@Date_Created", Date.Today)
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        cmd.CommandText = "Select Max(ID) from CustomerFile"
+        CustomerID = cmd.ExecuteScalar
+        Return True
+    End Function
+
+    ' The values Save and Edit both write, in the order of their SQL.
+    Private Sub AddBookingParameters()
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@app_status", GetItemData(CmbStatus, -1))
+        cmd.Parameters.AddWithValue("@App_Zone_Id", GetItemData(CmbZone, -1))
+        cmd.Parameters.AddWithValue("@App_Table_Id", GetItemData(CmbTable, -1))
+        cmd.Parameters.AddWithValue("@app_CustomerID", CustomerID)
+        cmd.Parameters.AddWithValue("@app_time_from", Format(CDate(CmbFrom.Text), "HH:mm"))
+        cmd.Parameters.AddWithValue("@app_time_to", Format(CDate(CmbTo.Text), "HH:mm"))
+        cmd.Parameters.AddWithValue("@Notes", TxtNotes.Text)
+    End Sub
+
+    ' A new booking on the board's date, made by the employee logged in.
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        If Not CheckBooking() Then Exit Sub
+        If CustomerID = 0 AndAlso Not AddCustomer() Then Exit Sub
+        State()
+        cmd.CommandText = "insert into appointments(app_status,App_Zone_Id,App_Table_Id,app_CustomerID,app_time_from,app_time_to,Notes,app_made_by,app_date_created,app_date_modified) values(?,?,?,?,?,?,?,?,?,?)"
+        AddBookingParameters()
+        cmd.Parameters.AddWithValue("@app_made_by", EmpId)
+        cmd.Parameters.AddWithValue("@app_date_created", Date.Today)
+        cmd.Parameters.AddWithValue("@app_date_modified", frmApp.DtPicker.Value.Date)
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
+        frmApp.Lsub_Refresh()
+        Close()
+    End Sub
+
+    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
+        If Not ISEDIT OrElse Not CheckBooking() Then Exit Sub
+        If CustomerID = 0 AndAlso Not AddCustomer() Then Exit Sub
+        State()
+        cmd.CommandText = "update appointments set app_status=?,App_Zone_Id=?,App_Table_Id=?,app_CustomerID=?,app_time_from=?,app_time_to=?,Notes=? where appId=?"
+        AddBookingParameters()
+        cmd.Parameters.AddWithValue("@appId", AppID)
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        MsgBox(msgEdited, MsgBoxStyle.OkOnly, msgTitle)
+        frmApp.Lsub_Refresh()
+        Close()
+    End Sub
+
+    ' Opens the follow-up calls with this customer set, as a pick from that screen's own search sets it.
+    Private Sub CmdFollow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFollow.Click
+        frmfollowupcall.MdiParent = Main
+        frmfollowupcall.Show()
+        frmfollowupcall.TxtCustomer.Text = TxtCustomer.Text
+        frmfollowupcall.PnlCustomer.Visible = False
+        frmfollowupcall.CustomerID = CustomerID
+        frmfollowupcall.ptid = CustomerID
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+        Close()
+    End Sub
+
+    ' Typing names a new customer until one is picked from the search.
+    Private Sub TxtCustomer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCustomer.TextChanged
+        CustomerID = 0
+        PASESR()
+    End Sub
+
+    Private Sub cmbrec_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbrec.SelectedIndexChanged
+        PASESR()
+    End Sub
+
+    ' The customers whose name or mobile starts with the text; none found leaves a new one typed.
+    Private Sub PASESR()
+        If Trim(TxtCustomer.Text) = "" Then Exit Sub
+        GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(TxtCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
+        For Each i As Integer In {0, 3, 4, 6, 7}
+            GrdCustomer.Columns(i).Visible = False
+        Next
+        PnlCustomer.Visible = GrdCustomer.Rows.Count > 0
+    End Sub
+
+    Private Sub GrdCustomer_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdCustomer.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        ' Setting the name searches again and clears CustomerID, so the row is read first.
+        Dim picked As DataRowView = GrdCustomer.Rows(e.RowIndex).DataBoundItem
+        TxtCustomer.Text = picked(2).ToString
+        CustomerID = picked(0)
+        TxtMobile.Text = picked(5).ToString
+        ChkPerson.Checked = picked(6) = OwnerType_Enum.OwnerPerson
+        PnlCustomer.Visible = False
+    End Sub
+
+    Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picExit.Click
+        PnlCustomer.Visible = False
+    End Sub
+End Class

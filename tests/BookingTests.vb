@@ -1,0 +1,179 @@
+Imports System.Reflection
+
+' The table-booking board, opened from Main's menu, on the shipped zone (Main Hall: Table 1 to 4)
+' with Setup open 12:00 to 15:00 in 30-minute slots and a break 13:00 to 13:30.
+Public Class BookingTests
+    Implements IDisposable
+    Private ReadOnly Forms As Global.RestaurantGate.My.MyProject.MyForms = Global.RestaurantGate.My.MyProject.Forms
+    Private ReadOnly Tomorrow As Date = Date.Today.AddDays(1)
+
+    Public Sub New()
+        FreshDatabase("booking")
+        EmpId = 1
+        Run("update Setup set setup_clinic_start='12:00', setup_clinic_end='15:00', Setup_Interval=3, setup_Break_from='13:00', setup_Break_to='13:30'")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MoSch.Access_Follow = False
+        If Application.OpenForms("frmReport") IsNot Nothing Then Forms.frmReport.Close()
+        Forms.Main.Close()
+    End Sub
+
+    Private Function Run(ByVal sql As String) As Object
+        State()
+        cmd.CommandText = sql
+        Return cmd.ExecuteScalar()
+    End Function
+
+    ' Ann Lee's booking of Table 2, 12:00 to 13:00 on the day, status Booked.
+    Private Sub BookAnn(ByVal day As Date)
+        Run("insert into CustomerFile(File,Customer_Name,Mobile,PersonCompany) values('1','Ann Lee','0501',0)")
+        Run("insert into appointments(app_made_by,app_status,App_Zone_Id,App_Table_Id,app_CustomerID,app_date_created,app_date_modified,app_time_from,app_time_to) values(1,1,1,2,1,#" & Date.Today.ToShortDateString & "#,#" & day.ToShortDateString & "#,#12:00#,#13:00#)")
+    End Sub
+
+    Private Function OpenBoard(ByVal day As Date) As AxMSFlexGridLib.AxMSFlexGrid
+        Forms.Main.Show()
+        Forms.Main.mnuBooking.PerformClick()
+        Forms.frmApp.DtPicker.Value = day
+        Return Forms.frmApp.grd_Apps
+    End Function
+
+    ' A left click on a cell as the mouse makes it: over the cell, down, up.
+    Private Sub ClickCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim x As Integer = 5, y As Integer = 5
+        For c As Integer = 0 To col - 1 : x += grid.ColWidth(c) \ 15 : Next
+        For r As Integer = 0 To row - 1 : y += grid.RowHeight(r) \ 15 : Next
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+        For Each m As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {e})
+        Next
+    End Sub
+
+    ' A click on the first customer the pop-up search found.
+    Private Sub PickFirst(ByVal grid As DataGridView)
+        grid.CurrentCell = grid.Rows(0).Cells(2)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(2, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub TheBoardShowsTheTablesTheSlotsTheBreakAndABooking()
+        BookAnn(Date.Today)
+        Dim grid = OpenBoard(Date.Today)
+        Assert.Equal("Table Booking for :Main Hall- None Smoking -Admin User", Forms.frmApp.GRbApp.Text)
+        Assert.Equal({"Timing", "Table 1", "Table 2", "Table 3", "Table 4"}, Enumerable.Range(0, grid.Cols).Select(Function(c) grid.TextMatrix(0, c)))
+        Assert.Equal({"12:00", "12:30", "13:00", "13:30", "14:00", "14:30", "15:00"}, Enumerable.Range(1, grid.Rows - 1).Select(Function(r) grid.TextMatrix(r, 0)))
+        Dim booking As String = "Ann Lee" & Chr(13) & "Mobile:0501" & Chr(13) & "Status:Booked" & Chr(13) & " "
+        For Each r As Integer In {1, 2}
+            grid.Row = r : grid.Col = 2
+            Assert.Equal(booking, grid.Text)
+            Assert.Equal(Color.LightGreen.ToArgb, grid.CellBackColor.ToArgb)
+        Next
+        grid.Row = 3
+        Assert.Equal("Break", grid.Text)
+        Assert.Equal(Color.LightGray, grid.CellBackColor)
+        Assert.Equal("", grid.TextMatrix(4, 2))
+    End Sub
+
+    ' The board's day, not today: the booking is made and later found on the day shown.
+    <Fact>
+    Public Sub AClickOnAnEmptySlotOpensItAndSaveAddsTheCustomerAndTheBooking()
+        Dim grid = OpenBoard(Tomorrow)
+        ClickCell(grid, 5, 3)
+        Dim info As FrmAPP_Info = Forms.FrmAPP_Info
+        Assert.True(info.Visible)
+        Assert.Equal({"None Smoking", "Main Hall", "Table 3", "4", "14:00", "14:30"}, {info.CmbType.Text, info.CmbZone.Text, info.CmbTable.Text, info.TxtSeates.Text, info.CmbFrom.Text, info.CmbTo.Text})
+        info.TxtCustomer.Text = "Bob Stone"
+        info.TxtMobile.Text = "0502"
+        info.cmdSave.PerformClick()
+        Assert.Equal(msgSuccess, LastMessage())
+        Assert.Equal("1|Bob Stone|0502|0", Run("select File||'|'||Customer_Name||'|'||Mobile||'|'||PersonCompany from CustomerFile"))
+        Assert.Equal("1|1|3|1|" & Tomorrow.ToString("yyyy-MM-dd") & " 00:00:00|1899-12-30 14:00:00|1899-12-30 14:30:00",
+                     Run("select app_made_by||'|'||App_Zone_Id||'|'||App_Table_Id||'|'||app_CustomerID||'|'||app_date_modified||'|'||app_time_from||'|'||app_time_to from appointments"))
+        Assert.StartsWith("Bob Stone" & Chr(13) & "Mobile:0502", grid.TextMatrix(5, 3))
+    End Sub
+
+    <Fact>
+    Public Sub AClickOnABookingOpensItAndEditChangesItsStatus()
+        BookAnn(Tomorrow)
+        Dim grid = OpenBoard(Tomorrow)
+        ClickCell(grid, 2, 2)
+        Dim info As FrmAPP_Info = Forms.FrmAPP_Info
+        Assert.Equal({"Ann Lee", "0501", "Booked", "12:00", "13:00", "Table 2"}, {info.TxtCustomer.Text, info.TxtMobile.Text, info.CmbStatus.Text, info.CmbFrom.Text, info.CmbTo.Text, info.CmbTable.Text})
+        Assert.Equal({1, 1}, {info.AppID, info.CustomerID})
+        Assert.True(info.ISEDIT And info.cmdEdit.Enabled And Not info.cmdSave.Enabled)
+        SelectCombo(info.CmbStatus, 2, "")
+        info.cmdEdit.PerformClick()
+        Assert.Equal(msgEdited, LastMessage())
+        Assert.Equal(2L, Run("select app_status from appointments where appId=1"))
+        grid.Row = 1 : grid.Col = 2
+        Assert.Equal(Color.PaleTurquoise.ToArgb, grid.CellBackColor.ToArgb)
+    End Sub
+
+    ' Follow Up hands the booking's customer to the follow-up calls (open here for the test).
+    <Fact>
+    Public Sub FollowUpSchedulesACallForTheBookingsCustomer()
+        BookAnn(Date.Today)
+        ClickCell(OpenBoard(Date.Today), 1, 2)
+        Forms.FrmAPP_Info.CmdFollow.PerformClick()
+        MoSch.Access_Follow = True
+        With Forms.frmfollowupcall
+            Assert.Equal("Ann Lee", .TxtCustomer.Text)
+            .cmbdoctor.SelectedIndex = 1
+            .Dtdate.Value = Tomorrow
+            .dttime.Value = Tomorrow.AddHours(10)
+            .cmdsave.PerformClick()
+        End With
+        Assert.Equal(msgSuccess, LastMessage())
+        Assert.Equal(1L, Run("select follow_patientid from followup_call"))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerPickedFromTheSearchIsBookedWithoutAddingOne()
+        BookAnn(Date.Today)
+        ClickCell(OpenBoard(Date.Today), 5, 1)
+        Dim info As FrmAPP_Info = Forms.FrmAPP_Info
+        info.TxtCustomer.Text = "Ann"
+        PickFirst(info.GrdCustomer)
+        Assert.Equal({"Ann Lee", "0501"}, {info.TxtCustomer.Text, info.TxtMobile.Text})
+        Assert.False(info.PnlCustomer.Visible)
+        info.cmdSave.PerformClick()
+        Assert.Equal({1L, 1L}, {Run("select count(*) from CustomerFile"), Run("select app_CustomerID from appointments where appId=2")})
+    End Sub
+
+    <Fact>
+    Public Sub SaveRefusesABookingWithNoCustomer()
+        Dim grid = OpenBoard(Date.Today)
+        ClickCell(grid, 1, 1)
+        Forms.FrmAPP_Info.cmdSave.PerformClick()
+        Assert.Equal("Cannot leave this Field blank", Forms.FrmAPP_Info.ErrProvider.GetError(Forms.FrmAPP_Info.TxtCustomer))
+        Assert.Equal(0L, Run("select count(*) from appointments"))
+    End Sub
+
+    ' The customer is picked from the pop-up search, as on the booking form.
+    <Fact>
+    Public Sub PrintOpensTheAppointmentsReportForTheDatesTheTableAndTheCustomer()
+        BookAnn(Date.Today)
+        OpenBoard(Date.Today)
+        With Forms.frmApp
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(.LblGraph, {EventArgs.Empty})
+            .DTFrom.Value = New Date(2026, 5, 1)
+            .DtTo.Value = New Date(2026, 5, 31)
+            SelectCombo(.CmbPrintTables, 2, "")
+            .TxtSeCustomer.Text = "Ann"
+            PickFirst(.GrdCustomer)
+            .CmdPrint.PerformClick()
+        End With
+        Assert.Equal("Appointments Report", Forms.frmReport.Text)
+        Assert.Contains("Selection formula: {appointments.app_date_modified} >=#" & New Date(2026, 5, 1).ToShortDateString & " 00:00:00# and {appointments.app_date_modified} <= #" &
+                        New Date(2026, 5, 31).ToShortDateString & " 23:59:59 #  and {appointments.app_CustomerID}=1 and {appointments.App_Table_Id}=2", Forms.frmReport.rptViewer.Text)
+    End Sub
+
+    ' With no zone the combo holds only its "--Select-" entry: the board opens blank.
+    <Fact>
+    Public Sub WithNoZoneTheBoardOpensBlank()
+        Run("delete from Zones")
+        Dim grid = OpenBoard(Date.Today)
+        Assert.Equal("Table Booking", Forms.frmApp.GRbApp.Text)
+        Assert.Equal(1, Forms.frmApp.cmbZone.Items.Count)
+    End Sub
+End Class
