@@ -98,12 +98,12 @@ Partial Public Class frmInvoice
         Try
             txtBalance.Text = TxtBalanceB.Text
             If Val(txtBalance.Text) = 0 And (txtNetFees.Text <> "" Or txtNetFees.Text <> "0") Then
-                txtStatus.Text = "Unpaid"
-            ElseIf Val(txtBalance.Text) = Val(txtNetFees.Text) Then
                 txtStatus.Text = "paid"
-            ElseIf Val(txtBalance.Text) < Val(txtNetFees.Text) Then
+            ElseIf Val(txtBalance.Text) = Val(txtNetFees.Text) Then
+                txtStatus.Text = "Unpaid"
+            ElseIf Val(txtBalance.Text) > 0 Then
                 txtStatus.Text = "Partially Paid"
-            ElseIf Val(txtBalance.Text) > Val(txtNetFees.Text) Then
+            ElseIf Val(txtBalance.Text) < 0 Then
                 txtStatus.Text = "Advance Paid"
             End If
         Catch ex As Exception
@@ -125,7 +125,95 @@ Partial Public Class frmInvoice
             LoadCombo(CmbSeZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones ", "--Select-", 0)
         End If
     End Sub
-    Private Sub TxtCustomer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCustomer.TextChanged
+    Private Sub CmbSeZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbSeZone.SelectedIndexChanged
+        If CmbSeZone.SelectedIndex < 0 Then Exit Sub
+        LoadCombo(CmbSeTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables" & IIf(CmbSeZone.SelectedIndex > 0, " where Zone_Id=" & GetItemData(CmbSeZone), ""), "--Select-", 0)
+    End Sub
+
+    ' Zones and tables are the "Table" order's: for another order type their filters are left unset.
+    Private Sub cmbSeorderType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeorderType.SelectedIndexChanged
+        Dim Tables As Boolean = cmbSeorderType.SelectedIndex < 1 OrElse cmbSeorderType.Text = "Table"
+        If Not Tables Then cmbsezoneType.SelectedIndex = 0 : CmbSeZone.SelectedIndex = 0
+        cmbsezoneType.Enabled = Tables : CmbSeZone.Enabled = Tables : CmbSeTable.Enabled = Tables
+    End Sub
+
+    ' The customer filter of the search: the text finds customers in Panel1's grid, a click picks one.
+    Private Sub TextBox10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox10.TextChanged, ComboBox1.SelectedIndexChanged
+        TextBox10.Tag = 0
+        Panel1.Visible = Trim(TextBox10.Text) <> ""
+        If Panel1.Visible Then DataGridView1.DataSource = PatientSearch(IsNumeric(Trim(TextBox10.Text)), ComboBox1.SelectedIndex, Trim(TextBox10.Text))
+    End Sub
+
+    Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        TextBox10.Text = DataGridView1.Rows(e.RowIndex).Cells(2).Value.ToString
+        TextBox10.Tag = DataGridView1.Rows(e.RowIndex).Cells(0).Value
+        Panel1.Visible = False
+    End Sub
+
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+        Panel1.Visible = False
+    End Sub
+
+    ' A "Table" order is served at a table: its zone and table are chosen in the details panel.
+    Private Sub cmbOrder_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOrder.SelectedIndexChanged
+        PnlTypeDetails.Visible = cmbOrder.Text = "Table"
+        CmdTableDetails.Visible = PnlTypeDetails.Visible
+    End Sub
+
+    Private Sub CmdTableDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTableDetails.Click
+        PnlTypeDetails.Visible = Not PnlTypeDetails.Visible
+    End Sub
+
+    Private Sub Label77_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label77.Click
+        PnlTypeDetails.Visible = False
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        CmbType.SelectedIndex = 0 : CmbZone.SelectedIndex = 0 : CmbTable.SelectedIndex = 0
+    End Sub
+
+    Private Sub CmbType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbType.SelectedIndexChanged
+        LoadCombo(CmbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones" & IIf(CmbType.SelectedIndex > 0, " where Zone_Type=" & CmbType.SelectedIndex - 1, ""), "--Select-", 0)
+    End Sub
+
+    ' A zone lists its tables; no zone, every table.
+    Private Sub CmbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbZone.SelectedIndexChanged
+        If CmbZone.SelectedIndex < 0 Then Exit Sub
+        LoadCombo(CmbTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables" & IIf(CmbZone.SelectedIndex > 0, " where Zone_Id=" & GetItemData(CmbZone), ""), "--Select-", 0)
+    End Sub
+
+    Private Sub CmbTable_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTable.SelectedIndexChanged
+        TxtSeates.Text = ""
+        If CmbTable.SelectedIndex < 1 Then Exit Sub
+        cmd.CommandText = "Select Table_Seates from Tables where Table_Id=?"
+        cmd.Parameters.Clear() : AddSqlParam(GetItemData(CmbTable))
+        TxtSeates.Text = cmd.ExecuteScalar & ""
+        cmd.Parameters.Clear()
+    End Sub
+
+    Private Sub CmdCustomerDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCustomerDetails.Click
+        PnlCustomerDetails.Visible = Not PnlCustomerDetails.Visible
+    End Sub
+
+    Private Sub Label60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label60.Click
+        PnlCustomerDetails.Visible = False
+    End Sub
+
+    Private Sub CmdDetails_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdDetails_Clear.Click
+        ClearDetails()
+    End Sub
+
+    Private Sub TxtMenuQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtMenuQty.TextChanged
+        IsNumber(TxtMenuQty)
+    End Sub
+
+    ' A category chosen whole, or none, filters the menu lists as Search does.
+    Private Sub TxtSearchCat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSearchCat.TextChanged
+        If Trim(TxtSearchCat.Text) = "" OrElse ColMenuCat.Contains(Trim(TxtSearchCat.Text)) Then Button2_Click(sender, e)
+    End Sub
+
+    Private Sub TxtCustomer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCustomer.TextChanged, cmbrec.SelectedIndexChanged
         PASESR()
         State()
         If Not Dr.IsClosed Then Dr.Close()
@@ -150,7 +238,7 @@ Partial Public Class frmInvoice
         Dim VN As Boolean = False
         Try
             If Trim(TxtCustomer.Text) = "" Then
-                patientId = 0
+                CustomerID = 0
                 Exit Sub
             Else
                 VN = IsNumeric(Trim(TxtCustomer.Text))

@@ -119,7 +119,7 @@ Partial Public Class frmInvoice
         TXtTax1.Text = PublicTax1
         TxtTax2.Text = PublicTax2
         ' Type is a Byte, so the tax type must lie between 0 and 255.
-        Type = PublicTaxType
+        TaxType = PublicTaxType
         TxtCustomer.Focus()
         Cursor = Cursors.Default
         ' cmbrec and ComboBox1 are filled by the designer and need at least two items, or setting
@@ -129,7 +129,7 @@ Partial Public Class frmInvoice
 
     End Sub
 
-    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
 

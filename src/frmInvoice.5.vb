@@ -57,6 +57,7 @@ Partial Public Class frmInvoice
         End If
       End If
     End If
+    Out = False
     ' Index 0 is the placeholder entry, so it counts as blank.
     If cmbOrder.SelectedIndex = 0 Then
       Err.SetError(cmbOrder, "Cannot leave this Field blank")

@@ -66,7 +66,7 @@ Partial Public Class frmInvoice
         PnlPrice.Visible = False
         PnlPay.Visible = False
         txtPaid.Enabled = True
-
+        txtDiscount.Enabled = True
 
         CmbMenu.Enabled = True
 
@@ -147,23 +147,23 @@ Partial Public Class frmInvoice
         TxtService.Text = publicService
         TXtTax1.Text = PublicTax1
         TxtTax2.Text = PublicTax2
-        Type = PublicTaxType
+        TaxType = PublicTaxType
 
     End Sub
 
-    Private Sub txtFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFees.TextChanged
         IsNumber(txtFees)
     End Sub
-    Private Sub txtDiscount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDiscount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDiscount.TextChanged
         IsNumber(txtDiscount)
     End Sub
-    Private Sub txtNetFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNetFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNetFees.TextChanged
         IsNumber(txtNetFees)
     End Sub
-    Private Sub txtPaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPaid.TextChanged
         IsNumber(txtPaid)
     End Sub
-    Private Sub txtBalance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBalance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBalance.TextChanged
         IsNumber(txtBalance)
     End Sub
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
@@ -481,6 +481,77 @@ Partial Public Class frmInvoice
         LoadCombo(ChkMenuCustomer, "Treatments", "SELECT Treatments.treatId AS Code, Treatments.treat_name & ' (' &  Temp_Menu.Temp_qty & ')'  AS Name FROM Temp_Menu INNER JOIN Treatments ON Temp_Menu.Temp_MenuID = Treatments.treatId GROUP BY Treatments.treatId, Treatments.treat_name, Temp_Menu.Temp_qty", "", 0)
         LoadCombo(CheckedListBox1, "Treatments", "SELECT Treatments.treatId as Code, Treatments.Code as Name FROM Temp_Menu INNER JOIN Treatments ON Temp_Menu.Temp_MenuID = Treatments.treatId GROUP BY Treatments.treatId, Treatments.Code ", "", 0)
     End Sub
+    ' The items checked in the menu lists join the order (Temp_Menu) at their menu price with the
+    ' quantity in TxtMenuQty; an item already in the order takes the quantity on.
+    Private Sub CmdAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAddItem.Click
+        If Val(TxtMenuQty.Text) <= 0 Then TxtMenuQty.Text = "1"
+        State()
+        For Each i As Integer In ChkMenu.CheckedIndices.Cast(Of Integer).ToList()
+            cmd.Parameters.Clear() : AddSqlParam(inv_ID) : AddSqlParam(GetItemData(ChkMenu, i))
+            cmd.CommandText = "insert into Temp_Menu (inv_id,Temp_MenuID,Temp_qty,Temp_price,Temp_Amount) select ?,treatId,0,treat_price,0 from Treatments where treatId=? and treatId not in (select Temp_MenuID from Temp_Menu)"
+            cmd.ExecuteNonQuery()
+            cmd.Parameters.Clear() : AddSqlParam(Val(TxtMenuQty.Text)) : AddSqlParam(Val(TxtMenuQty.Text)) : AddSqlParam(GetItemData(ChkMenu, i))
+            cmd.CommandText = "Update Temp_Menu set Temp_qty=Temp_qty+?,Temp_Amount=(Temp_qty+?)*Temp_price where Temp_MenuID=?"
+            cmd.ExecuteNonQuery()
+            ChkMenu.SetItemChecked(i, False) : ChkCode.SetItemChecked(i, False)
+        Next
+        LoadOrder()
+    End Sub
+
+    ' The items checked in the order list leave the order.
+    Private Sub CmdRemoveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdRemoveItem.Click
+        State()
+        For Each i As Integer In ChkMenuCustomer.CheckedIndices
+            cmd.Parameters.Clear() : AddSqlParam(GetItemData(ChkMenuCustomer, i))
+            cmd.CommandText = "delete from Temp_Menu where Temp_MenuID=?"
+            cmd.ExecuteNonQuery()
+        Next
+        LoadOrder()
+    End Sub
+
+    ' The order's lists and its menu total, from Temp_Menu.
+    Private Sub LoadOrder()
+        cmd.Parameters.Clear()
+        LoadGredT()
+        cmd.CommandText = "Select Sum(Temp_Amount) from Temp_Menu"
+        TxtTotal_Menu.Text = Val(cmd.ExecuteScalar & "")
+    End Sub
+
+    ' The totals, worked out again when the items, discount, payment, taxes, delivery or service
+    ' change. The taxes on the menu total make Total (Setup's tax type 0 puts both on the menu
+    ' total, any other the second on the first's result); the discount, then the service, then the
+    ' delivery percentage make Net Total; what is paid leaves the Balance and the Status.
+    Private Sub TxtTotal_Menu_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTotal_Menu.TextChanged, ChkDelivery.CheckedChanged, ChkService.CheckedChanged, txtDiscount.TextChanged, txtPaid.TextChanged, TxtDelivery.TextChanged, TxtService.TextChanged, TXtTax1.TextChanged, TxtTax2.TextChanged
+        TxtDelivery.Enabled = ChkDelivery.Checked : TxtService.Enabled = ChkService.Checked
+        InvoiceBeforeAll = Val(TxtTotal_Menu.Text)
+        InvoiceTax1 = InvoiceBeforeAll * Val(TXtTax1.Text) / 100
+        InvoiceTax2 = (InvoiceBeforeAll + IIf(TaxType = 0, 0, InvoiceTax1)) * Val(TxtTax2.Text) / 100
+        InvoiceAfterCharge = InvoiceBeforeAll + InvoiceTax1 + InvoiceTax2
+        InvoiceDiscount = InvoiceAfterCharge * Val(txtDiscount.Text) / 100
+        InvoiceAfterDiscount = InvoiceAfterCharge - InvoiceDiscount
+        InviceService = IIf(ChkService.Checked, InvoiceAfterDiscount * Val(TxtService.Text) / 100, 0)
+        InvoiceAfterService = InvoiceAfterDiscount + InviceService
+        InvoiceDelivery = IIf(ChkDelivery.Checked, InvoiceAfterService * Val(TxtDelivery.Text) / 100, 0)
+        InvoiceAfterDelivery = InvoiceAfterService + InvoiceDelivery
+        InvoiceAfterAll = Math.Round(InvoiceAfterDelivery, 2)
+        InvoicePaid = Val(txtPaid.Text)
+        InvoiceBalance = Math.Round(InvoiceAfterAll - InvoicePaid, 2)
+        txtFees.Text = Math.Round(InvoiceAfterCharge, 2)
+        txtNetFees.Text = InvoiceAfterAll
+        txtBalance.Text = InvoiceBalance
+        txtStatus.Text = IIf(InvoicePaid = 0, "Unpaid", IIf(InvoiceBalance = 0, "paid", IIf(InvoiceBalance > 0, "Partially Paid", "Advance Paid")))
+    End Sub
+
+    ' A click in the name list leads as one in the code list does: the same item chosen, the same
+    ' items checked.
+    Private Sub ChkMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkMenu.SelectedIndexChanged
+        If Not ChkMenu.Focused Then Exit Sub
+        For I As Integer = 0 To ChkMenu.Items.Count - 1
+            ChkCode.SetItemChecked(I, ChkMenu.GetItemChecked(I))
+        Next
+        ChkCode.SelectedIndex = ChkMenu.SelectedIndex
+    End Sub
+
     Private Sub CmbTreat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbMenu.SelectedIndexChanged
 
     End Sub

@@ -279,6 +279,7 @@ Partial Public Class frmInvoice
                     Grand = Grand & " and {invoices.inv_inv}=2"
             End Select
         End If
+        If Grand <> "" Then Gs_SelectionFormula = Grand.Substring(5)
         Gd_Report = ReportsType.PBalance
         frmReport.Show()
 

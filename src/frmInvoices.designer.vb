@@ -403,6 +403,7 @@ Partial Class frmInvoice
         '
         'gridViewInv
         '
+        Me.gridViewInv.AllowUserToAddRows = False
         Me.gridViewInv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridViewInv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridViewInv.Location = New System.Drawing.Point(2, 525)
@@ -1171,6 +1172,7 @@ Partial Class frmInvoice
         '
         'GrdCustomer
         '
+        Me.GrdCustomer.AllowUserToAddRows = False
         Me.GrdCustomer.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.GrdCustomer.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.GrdCustomer.Location = New System.Drawing.Point(3, 3)
@@ -2688,6 +2690,7 @@ Partial Class frmInvoice
         '
         'DataGridView1
         '
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Location = New System.Drawing.Point(3, 3)
