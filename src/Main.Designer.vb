@@ -25,13 +25,15 @@ Partial Class Main
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuInvoices = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuInvoices, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUpdate, Me.mnuSetup, Me.mnuMenu, Me.mnuInvoices, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -48,12 +50,23 @@ Partial Class Main
         Me.mnuUpdate.Name = "mnuUpdate"
         Me.mnuUpdate.Size = New System.Drawing.Size(57, 20)
         Me.mnuUpdate.Text = "Update"
+        'mnuSetup
+        '
+        Me.mnuSetup.Name = "mnuSetup"
+        Me.mnuSetup.Size = New System.Drawing.Size(104, 20)
+        Me.mnuSetup.Text = "Company Setup"
         '
         'mnuExit
         '
         Me.mnuExit.Name = "mnuExit"
         Me.mnuExit.Size = New System.Drawing.Size(37, 20)
         Me.mnuExit.Text = "Exit"
+        '
+        'mnuMenu
+        '
+        Me.mnuMenu.Name = "mnuMenu"
+        Me.mnuMenu.Size = New System.Drawing.Size(50, 20)
+        Me.mnuMenu.Text = "Menu"
         '
         'Main
         '
@@ -75,5 +88,7 @@ Partial Class Main
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuInvoices As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
 End Class

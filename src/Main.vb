@@ -1,7 +1,12 @@
 Public Class Main
 
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = ClinicTitelAD & Employee
+        frmClinicData.ReLoadData()
+    End Sub
+
+    Private Sub mnuSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetup.Click
+        frmClinicData.MdiParent = Me
+        frmClinicData.Show()
     End Sub
 
     Private Sub mnuInvoices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvoices.Click
@@ -12,6 +17,11 @@ Public Class Main
     Private Sub mnuUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
         UpdateReady.MdiParent = Me
         UpdateReady.Show()
+    End Sub
+
+    Private Sub mnuMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMenu.Click
+        frmTreatment.MdiParent = Me
+        frmTreatment.Show()
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
