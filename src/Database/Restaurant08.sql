@@ -31,3 +31,4 @@ CREATE TABLE DESIGNATIONS (desigId INTEGER PRIMARY KEY AUTOINCREMENT, desig_name
 CREATE TABLE PATIENT_NATIONALITY (locationId INTEGER PRIMARY KEY AUTOINCREMENT, location TEXT);
 CREATE TABLE Rights (rightsId INTEGER PRIMARY KEY AUTOINCREMENT, empId INTEGER, emp_discount DOUBLE, All_Doctors TEXT);
 INSERT INTO Rights (rightsId, empId, emp_discount, All_Doctors) VALUES (1, 1, 0, '');
+CREATE TABLE followup_call (follow_id INTEGER PRIMARY KEY AUTOINCREMENT, follow_patientid INTEGER, follow_doctorid INTEGER, follow_date DATETIME, follow_time DATETIME, follow_notes TEXT);
