@@ -373,9 +373,9 @@ p1:
             End If
             If Dr.IsClosed = False Then Dr.Close()
             ' Positional parameters run number, discount, paid, notes, balance, net total,
-            ' matching the six "?" in this order. Status comes from Val of txtStatus.Tag, so a
-            ' non-numeric tag gives 0.
-            cmd.CommandText = "insert into invoices(inv_number,inv_patientid,inv_doctorid,inv_date,inv_modeid,inv_madeby,inv_discount,inv_paid,inv_notes,inv_status,inv_datecreated,inv_datemodified,inv_inv,Inv_Paid_App,Inv_Order_Type,Inv_TablId,Inv_Balance,Inv_Delivery,Inv_Service,Inv_NetTotal,Inv_Tax1Val,Inv_Tax2Val,Inv_DeliveryVal,Inv_ServiceVal) values(?," & CustomerID & "," & GetItemData(Me.cmbEmployee) & ",'" & Format(dtpDate.Value, LocalFormat) & "'," & GetItemData(Me.cmbPayMode) & "," & EmpId & ",?,?,?,'" & Val(Me.txtStatus.Tag) & "','" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & "," & GetItemData(cmbOrder) & "," & GetItemData(CmbTable) & ",?," & deliv & "," & serv & ",?," & InvoiceTax1 & "," & InvoiceTax2 & "," & InvoiceDelivery & "," & InviceService & ")"
+            ' matching the six "?" in this order. Status is the status text's number, as in
+            ' the update above.
+            cmd.CommandText = "insert into invoices(inv_number,inv_patientid,inv_doctorid,inv_date,inv_modeid,inv_madeby,inv_discount,inv_paid,inv_notes,inv_status,inv_datecreated,inv_datemodified,inv_inv,Inv_Paid_App,Inv_Order_Type,Inv_TablId,Inv_Balance,Inv_Delivery,Inv_Service,Inv_NetTotal,Inv_Tax1Val,Inv_Tax2Val,Inv_DeliveryVal,Inv_ServiceVal) values(?," & CustomerID & "," & GetItemData(Me.cmbEmployee) & ",'" & Format(dtpDate.Value, LocalFormat) & "'," & GetItemData(Me.cmbPayMode) & "," & EmpId & ",?,?,?,'" & Array.IndexOf({"paid", "Partially Paid", "Unpaid", "Advance Paid"}, txtStatus.Text) + 1 & "','" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & "," & GetItemData(cmbOrder) & "," & GetItemData(CmbTable) & ",?," & deliv & "," & serv & ",?," & InvoiceTax1 & "," & InvoiceTax2 & "," & InvoiceDelivery & "," & InviceService & ")"
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("?", Me.txtinvoice.Text)
             cmd.Parameters.AddWithValue("?", Me.txtDiscount.Text)

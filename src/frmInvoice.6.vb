@@ -151,19 +151,19 @@ Partial Public Class frmInvoice
 
     End Sub
 
-    Private Sub txtFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFees.TextChanged
+    Private Sub txtFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IsNumber(txtFees)
     End Sub
-    Private Sub txtDiscount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDiscount.TextChanged
+    Private Sub txtDiscount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IsNumber(txtDiscount)
     End Sub
-    Private Sub txtNetFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNetFees.TextChanged
+    Private Sub txtNetFees_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IsNumber(txtNetFees)
     End Sub
-    Private Sub txtPaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPaid.TextChanged
+    Private Sub txtPaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IsNumber(txtPaid)
     End Sub
-    Private Sub txtBalance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBalance.TextChanged
+    Private Sub txtBalance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IsNumber(txtBalance)
     End Sub
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
@@ -319,7 +319,7 @@ Partial Public Class frmInvoice
                 cmbScrType.Items.Add("Quotation")
                 cmbScrType.Items.Add("Receipt")
                 '30-01-2013
-                If Val(txtBalance.Text) > 0 Then
+                If Val(.Rows(RowIndex).Cells(9).Value) > 0 Then
                     cmbScrType.Items.Add("Balance Payment")
                     cmdEdit.Enabled = True
                 End If
