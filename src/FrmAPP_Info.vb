@@ -144,6 +144,23 @@ Public Class FrmAPP_Info
         frmfollowupcall.ptid = CustomerID
     End Sub
 
+    ' Opens a new invoice for this booking's customer and table, paying for the booking
+    ' (PaidApp), which the board shows Khaki once it is saved.
+    Private Sub CmdInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdInvoice.Click
+        frmInvoice.MdiParent = Main
+        frmInvoice.Show()
+        frmInvoice.cmdClear.PerformClick()
+        frmInvoice.CustomerID = CustomerID
+        frmInvoice.TxtCustomer.Text = TxtCustomer.Text
+        frmInvoice.PnlCustomer.Visible = False
+        frmInvoice.ChkPerson.Checked = ChkPerson.Checked
+        SelectCombo(frmInvoice.cmbOrder, 0, "Table")
+        frmInvoice.CmbType.SelectedIndex = CmbType.SelectedIndex
+        SelectCombo(frmInvoice.CmbZone, GetItemData(CmbZone), "")
+        SelectCombo(frmInvoice.CmbTable, GetItemData(CmbTable), "")
+        frmInvoice.PaidApp = AppID
+    End Sub
+
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Close()
     End Sub

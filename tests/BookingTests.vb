@@ -168,6 +168,32 @@ Public Class BookingTests
                         New Date(2026, 5, 31).ToShortDateString & " 23:59:59 #  and {appointments.app_CustomerID}=1 and {appointments.App_Table_Id}=2", Forms.frmReport.rptViewer.Text)
     End Sub
 
+    ' Invoice opens the invoice screen for the booking; saved (in the invoice edition, open here
+    ' for the test), the invoice pays for it and the board shows it Khaki.
+    <Fact>
+    Public Sub AnInvoiceSavedForABookingTurnsItKhaki()
+        BookAnn(Date.Today)
+        Run("insert into Treatments(treat_name,treat_price,Code) values('SOUP',5,'S1')")
+        Dim grid = OpenBoard(Date.Today)
+        ClickCell(grid, 1, 2)
+        Forms.FrmAPP_Info.CmdInvoice.PerformClick()
+        MoSch.Access_Invoices = True
+        With Forms.frmInvoice
+            Assert.Equal({"Ann Lee", "Table", "Table 2", "4"}, {.TxtCustomer.Text, .cmbOrder.Text, .CmbTable.Text, .TxtSeates.Text})
+            .ChkMenu.SetItemChecked(0, True)
+            .CmdAddItem.PerformClick()
+            .cmbEmployee.SelectedIndex = 1
+            .cmbPayMode.SelectedIndex = 1
+            .cmdSave.PerformClick()
+        End With
+        MoSch.Access_Invoices = False
+        Assert.Equal(msgSuccess, LastMessage())
+        Assert.Equal("1|1|2", Run("select inv_patientid||'|'||Inv_Paid_App||'|'||Inv_TablId from Invoices"))
+        grid.Row = 1 : grid.Col = 2
+        Assert.Equal(Color.Khaki.ToArgb, grid.CellBackColor.ToArgb)
+        Assert.Equal(1L, Run("select count(*) from CustomerFile"))
+    End Sub
+
     ' With no zone the combo holds only its "--Select-" entry: the board opens blank.
     <Fact>
     Public Sub WithNoZoneTheBoardOpensBlank()
