@@ -455,7 +455,7 @@ y:
         cmd.CommandText = Sql
         ad.SelectCommand = cmd
         ad.Fill(ds, "Paid")
-        GrdPay.DataSource = ""
+        GrdPay.DataSource = Nothing
         GrdPay.DataSource = ds.Tables("Paid")
         GrdPay.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         ' Columns are addressed by position, so this depends on the column order of inv_payments.

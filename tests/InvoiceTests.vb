@@ -105,6 +105,18 @@ Public Class InvoiceTests
         Assert.Equal("40.99|0|1|2", Db("select inv_paid,Inv_Balance,inv_status,(select count(*) from inv_payments) from Invoices"))
     End Sub
 
+    ' The "..." by Paid shows the loaded customer's payments and what is left to pay.
+    <Fact>
+    Public Sub TheCustomersPaymentsShowWhatIsLeftToPay()
+        Open()
+        NewOrder()
+        ClickRow(Form.gridViewInv, 0)
+        Click(Form.Label5)
+        Assert.True(Form.PnlPay.Visible)
+        Assert.Equal(1, Form.GrdPay.Rows.Count)
+        Assert.Equal({"40.99", "20", "20.99"}, {Form.lblPamount.Text, Form.lblppaid.Text, Form.lblpBalance.Text})
+    End Sub
+
     ' Each conversion saves a new document under the same number; an unpaid invoice is no receipt.
     <Fact>
     Public Sub AQuotationBecomesAnInvoiceAndAPaidInvoiceAReceipt()
