@@ -17,10 +17,20 @@ INSERT INTO menu_category (CatId, Exp_Name, Exp_Code, Exp_Parent) VALUES (1, 'St
 CREATE TABLE Treate_Spec (Treate_Id INTEGER, Spec_Id INTEGER);
 CREATE TABLE items_menu (iditems INTEGER PRIMARY KEY AUTOINCREMENT, items TEXT);
 INSERT INTO items_menu (iditems, items) VALUES (1, 'Table'), (2, 'Take Away'), (3, 'Delivery');
-CREATE TABLE Invoices (inv_id INTEGER PRIMARY KEY AUTOINCREMENT, Inv_Paid_App INTEGER);
-CREATE TABLE inv_treatments (inv_id INTEGER, inv_treatid INTEGER);
-CREATE TABLE inv_payments (inv_id INTEGER);
-CREATE TABLE inv_amounts (inv_id INTEGER);
+CREATE TABLE Invoices (inv_id INTEGER PRIMARY KEY AUTOINCREMENT, inv_number TEXT, inv_patientid INTEGER, inv_doctorid INTEGER, inv_gropid INTEGER, inv_insid INTEGER, inv_date DATETIME, inv_modeid INTEGER, inv_madeby INTEGER, inv_discount DOUBLE, inv_paid DOUBLE, inv_ins_paid DOUBLE, inv_notes TEXT, inv_status INTEGER, inv_datecreated DATETIME, inv_datemodified DATETIME, Inv_Inv INTEGER, Inv_Paid_App INTEGER, Inv_Order_Type INTEGER, Inv_TablId INTEGER, Inv_Balance DOUBLE, Inv_Delivery INTEGER, Inv_Service INTEGER, Inv_NetTotal DOUBLE, Inv_Tax1Val DOUBLE, Inv_Tax2Val DOUBLE, Inv_DeliveryVal DOUBLE, Inv_ServiceVal DOUBLE);
+CREATE TABLE inv_treatments (inv_id INTEGER, inv_treatid INTEGER, inv_qty INTEGER, inv_price DOUBLE);
+CREATE TABLE inv_payments (inv_pay_id INTEGER PRIMARY KEY AUTOINCREMENT, inv_id INTEGER, inv_pay_date DATETIME, inv_pay_notes TEXT, inv_pay_pat DOUBLE, inv_pay_ins DOUBLE, inv_pay_modeid INTEGER, inv_pay_madebyid INTEGER, inv_pay_date_created DATETIME, inv_pay_date_modified DATETIME);
+CREATE TABLE inv_amounts (inv_id INTEGER, inv_amount DOUBLE);
+CREATE TABLE Temp_Menu (inv_id INTEGER, Temp_MenuID INTEGER, Temp_qty INTEGER, Temp_price DOUBLE, Temp_Amount DOUBLE);
+CREATE TABLE PAYMENT_MODES (modeId INTEGER PRIMARY KEY AUTOINCREMENT, mode TEXT);
+INSERT INTO PAYMENT_MODES (modeId, mode) VALUES (1, 'Cash');
+CREATE TABLE payment_status (payment_statusid INTEGER PRIMARY KEY, payment_status TEXT);
+INSERT INTO payment_status VALUES (1, 'paid'), (2, 'Partially Paid'), (3, 'Unpaid'), (4, 'Advance Paid');
+CREATE TABLE DEPARTMENTS (deptId INTEGER PRIMARY KEY AUTOINCREMENT, dept_name TEXT);
+CREATE TABLE DESIGNATIONS (desigId INTEGER PRIMARY KEY AUTOINCREMENT, desig_name TEXT, desig_status INTEGER, desig_date_created DATETIME, desig_date_modified DATETIME);
+CREATE TABLE PATIENT_NATIONALITY (locationId INTEGER PRIMARY KEY AUTOINCREMENT, location TEXT);
+CREATE TABLE Rights (rightsId INTEGER PRIMARY KEY AUTOINCREMENT, empId INTEGER, emp_discount DOUBLE, All_Doctors TEXT);
+INSERT INTO Rights (rightsId, empId, emp_discount, All_Doctors) VALUES (1, 1, 0, '');
 CREATE TABLE followup_call (follow_id INTEGER PRIMARY KEY AUTOINCREMENT, follow_patientid INTEGER, follow_doctorid INTEGER, follow_date DATETIME, follow_time DATETIME, follow_notes TEXT);
 -- Table booking: one zone with its tables (no screen adds them); statuses with their colour as a packed ARGB,
 -- none Khaki (an invoiced booking) or LightGray (the break).
