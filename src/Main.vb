@@ -4,6 +4,11 @@ Public Class Main
         Me.Text = ClinicTitelAD & Employee
     End Sub
 
+    Private Sub mnuCustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCustomers.Click
+        frmPatFile.MdiParent = Me
+        frmPatFile.Show()
+    End Sub
+
     Private Sub mnuUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
         UpdateReady.MdiParent = Me
         UpdateReady.Show()

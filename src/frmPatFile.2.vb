@@ -245,6 +245,7 @@ Partial Public Class frmPatFile
         End Try
         ' Save stays off while a loaded record is shown. clearME turns it back on for new records.
         cmdEdit.Enabled = True
+        cmdDelete.Enabled = True
         FormValidate(Me)
         cmdSave.Enabled = False
         ApplyFormat(dtpEntry)
@@ -364,7 +365,7 @@ Partial Public Class frmPatFile
         FormValidate(Me)
         cmdDelete.Enabled = False
         cmdEdit.Enabled = False
-        patientId = 0
+        CustomerID = 0
 
         TxtComoanyPhone.Text = ""
         txtCompanyCity.Text = ""

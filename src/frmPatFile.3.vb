@@ -2,11 +2,6 @@ Imports System.Data.SqlClient
 Partial Public Class frmPatFile
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Set to 0 when the search box is empty.
-    ''' </summary>
-    Public patientId As Integer
-
     Dim ID As Integer
     Dim OwnerType As Byte
     Dim grtype1 As Integer
@@ -46,10 +41,10 @@ Partial Public Class frmPatFile
     Private Sub PASESR()
         Dim A As Boolean = False
         Try
-            ' Empty text clears patientId and returns before the grid, its panel and lbexit are
+            ' Empty text clears CustomerID and returns before the grid, its panel and lbexit are
             ' shown.
             If Trim(txtSePatient.Text) = "" Then
-                patientId = 0
+                CustomerID = 0
                 Exit Sub
             Else
                 ' A is True for any text IsNumeric accepts, such as 0501234 or 12.5.
@@ -301,9 +296,9 @@ Partial Public Class frmPatFile
         cmd.ExecuteNonQuery()
         MsgBox("Data was saved successfully")
 
-        ' Only cmbCountry is reloaded after the insert.
-        cmbCountry.Items.Clear()
-        LoadCombo(cmbCountry, "PATIENT_NATIONALITY", "select locationId as code,location as name from PATIENT_NATIONALITY order by location", "-Select-", 0)
+        ' Only CmbCoCountry is reloaded after the insert.
+        CmbCoCountry.Items.Clear()
+        LoadCombo(CmbCoCountry, "PATIENT_NATIONALITY", "select locationId as code,location as name from PATIENT_NATIONALITY order by location", "-Select-", 0)
 
         TextBox2.Text = ""
         Panel1.Visible = False

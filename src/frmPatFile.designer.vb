@@ -1363,6 +1363,7 @@ Partial Class frmPatFile
         '
         'gridPatient
         '
+        Me.gridPatient.AllowUserToAddRows = False
         Me.gridPatient.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridPatient.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridPatient.Location = New System.Drawing.Point(4, 474)
@@ -1718,6 +1719,7 @@ Partial Class frmPatFile
         '
         'GrdCustomer
         '
+        Me.GrdCustomer.AllowUserToAddRows = False
         Me.GrdCustomer.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.GrdCustomer.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.GrdCustomer.Location = New System.Drawing.Point(4, 3)
@@ -1895,4 +1897,9 @@ Partial Class frmPatFile
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label
     Friend WithEvents Button2 As System.Windows.Forms.Button
+    ' Flags and filters kept from the larger program's screen (only firstLoad6 is read here).
+    Private firstLoad2, firstLoad3, firstLoad4, firstLoad5, firstLoad6 As Integer
+    Private SCond, SelectQ As String
+    Private NameS, groupType, NoName As Integer
+    Private clickS As Boolean
 End Class

@@ -97,7 +97,7 @@ Partial Public Class frmPatFile
             'Check Trial Version
             If ISTrial = True Then
                 Call State()
-                Me.cmd.CommandText = "Select Count(ID) from CustomerFile"
+                cmd.CommandText = "Select Count(ID) from CustomerFile"
                 Dim pRecords As Integer = cmd.ExecuteScalar
                 ' Once CustomerFile holds 10 or more rows, a trial copy never saves. Both answers
                 ' to the prompt exit. Yes only tries to open the registration page first. The
@@ -274,7 +274,7 @@ Partial Public Class frmPatFile
                 ' numbering mode.
                 If txtFile.Text = "" Then
                     txtFile.Enabled = (Gd_Patient_File_No = FileNoType.FileNoManual)
-                    txtFile.Text = Gfn_GenerateFileNo("pet_details", "Pet_File", Gd_Patient_File_No, Gs_Patient_File_Prefix)
+                    txtFile.Text = Gfn_GenerateFileNo("CustomerFile", "File", Gd_Patient_File_No, Gs_Patient_File_Prefix)
                 End If
             Catch ex As Exception
             End Try

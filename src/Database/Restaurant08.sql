@@ -4,3 +4,10 @@ INSERT INTO EMPLOYEES (empId, emp_title, emp_firstname, emp_lastname, emp_design
 CREATE TABLE Setup (setupId INTEGER PRIMARY KEY AUTOINCREMENT, setup_clinic TEXT);
 INSERT INTO Setup (setupId, setup_clinic) VALUES (1, 'RestaurantGate');
 CREATE TABLE CustomerFile (ID INTEGER PRIMARY KEY AUTOINCREMENT, File TEXT, PersonCompany INTEGER, Customer_Name TEXT, Customer_Title INTEGER, Email TEXT, Customer_Sex INTEGER, Address TEXT, Mobile TEXT, Phone TEXT, Fax TEXT, Zip TEXT, State TEXT, City TEXT, Country INTEGER, Company_Name TEXT, Company_NameContact TEXT, Company_EmailContact TEXT, Area TEXT, Sec TEXT, House TEXT, Floor TEXT, Apt TEXT, Date_Created DATETIME, Notes TEXT);
+CREATE TABLE TITLES (TitleId INTEGER PRIMARY KEY AUTOINCREMENT, Title TEXT);
+INSERT INTO TITLES (Title) VALUES ('Mr'), ('Mrs'), ('Ms');
+CREATE TABLE SEX (SexId INTEGER PRIMARY KEY AUTOINCREMENT, Sex TEXT);
+INSERT INTO SEX (Sex) VALUES ('Male'), ('Female');
+CREATE TABLE PATIENT_NATIONALITY (locationId INTEGER PRIMARY KEY, location TEXT);
+INSERT INTO PATIENT_NATIONALITY (locationId, location) VALUES (1, 'United States');
+CREATE TABLE Country (locationId INTEGER PRIMARY KEY);
