@@ -23,21 +23,27 @@ Partial Class Main
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
-        Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
-        Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuCustomers, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUpdate, Me.mnuSetup, Me.mnuMenu, Me.mnuCustomers, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
         Me.MenuStrip1.TabIndex = 0
         '
+        'mnuUpdate
+        '
+        Me.mnuUpdate.Name = "mnuUpdate"
+        Me.mnuUpdate.Size = New System.Drawing.Size(57, 20)
+        Me.mnuUpdate.Text = "Update"
         'mnuSetup
         '
         Me.mnuSetup.Name = "mnuSetup"
@@ -50,17 +56,17 @@ Partial Class Main
         Me.mnuCustomers.Size = New System.Drawing.Size(76, 20)
         Me.mnuCustomers.Text = "Customers"
         '
-        'mnuUpdate
-        '
-        Me.mnuUpdate.Name = "mnuUpdate"
-        Me.mnuUpdate.Size = New System.Drawing.Size(57, 20)
-        Me.mnuUpdate.Text = "Update"
-        '
         'mnuExit
         '
         Me.mnuExit.Name = "mnuExit"
         Me.mnuExit.Size = New System.Drawing.Size(37, 20)
         Me.mnuExit.Text = "Exit"
+        '
+        'mnuMenu
+        '
+        Me.mnuMenu.Name = "mnuMenu"
+        Me.mnuMenu.Size = New System.Drawing.Size(50, 20)
+        Me.mnuMenu.Text = "Menu"
         '
         'Main
         '
@@ -80,8 +86,9 @@ Partial Class Main
 
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
 End Class
