@@ -6,7 +6,8 @@ Partial Public Class frmPatFile
     Dim OwnerType As Byte
     Dim grtype1 As Integer
     ''' <summary>
-    ''' Holds the Id of the grid row last clicked, or 0 when that row could not be read.
+    ''' Holds the Id of the search row last clicked, or 0 when that row could not be read or the search
+    ''' box was emptied.
     ''' </summary>
     Public CustomerID As Integer
 
