@@ -26,6 +26,7 @@ Partial Class Main
         Me.mnuInvoices = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuBooking = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
@@ -35,7 +36,7 @@ Partial Class Main
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUpdate, Me.mnuSetup, Me.mnuMenu, Me.mnuFollowUp, Me.mnuInvoices, Me.mnuCustomers, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuMenu, Me.mnuFollowUp, Me.mnuBooking, Me.mnuInvoices, Me.mnuCustomers, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -64,6 +65,12 @@ Partial Class Main
         Me.mnuCustomers.Name = "mnuCustomers"
         Me.mnuCustomers.Size = New System.Drawing.Size(76, 20)
         Me.mnuCustomers.Text = "Customers"
+        '
+        'mnuBooking
+        '
+        Me.mnuBooking.Name = "mnuBooking"
+        Me.mnuBooking.Size = New System.Drawing.Size(92, 20)
+        Me.mnuBooking.Text = "Table Booking"
         '
         'mnuExit
         '
@@ -108,4 +115,5 @@ Partial Class Main
     Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBooking As System.Windows.Forms.ToolStripMenuItem
 End Class
