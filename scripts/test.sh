@@ -7,6 +7,6 @@ export LANG=en_US.UTF-8 MONO_IOMAP=all
 runner="$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -name xunit.console.exe)"
 cd tests/bin/Debug/net48
 if [ -z "${DISPLAY:-}" ]; then
-  exec xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" RestaurantGate.Tests.dll -parallel none -noshadow
+  exec timeout 1800 xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" RestaurantGate.Tests.dll -parallel none -noshadow
 fi
-exec mono "$runner" RestaurantGate.Tests.dll -parallel none -noshadow
+exec timeout 1800 mono "$runner" RestaurantGate.Tests.dll -parallel none -noshadow

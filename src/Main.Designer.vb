@@ -29,13 +29,14 @@ Partial Class Main
         Me.mnuBooking = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuBooking, Me.mnuInvoices, Me.mnuMenu, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuBooking, Me.mnuInvoices, Me.mnuCustomers, Me.mnuMenu, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -58,6 +59,12 @@ Partial Class Main
         Me.mnuSetup.Name = "mnuSetup"
         Me.mnuSetup.Size = New System.Drawing.Size(104, 20)
         Me.mnuSetup.Text = "Company Setup"
+        '
+        'mnuCustomers
+        '
+        Me.mnuCustomers.Name = "mnuCustomers"
+        Me.mnuCustomers.Size = New System.Drawing.Size(76, 20)
+        Me.mnuCustomers.Text = "Customers"
         '
         'mnuBooking
         '
@@ -106,6 +113,7 @@ Partial Class Main
     Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuBooking As System.Windows.Forms.ToolStripMenuItem
 End Class

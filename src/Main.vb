@@ -9,6 +9,11 @@ Public Class Main
         frmClinicData.Show()
     End Sub
 
+    Private Sub mnuCustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCustomers.Click
+        frmPatFile.MdiParent = Me
+        frmPatFile.Show()
+    End Sub
+
     Private Sub mnuInvoices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvoices.Click
         frmInvoice.MdiParent = Me
         frmInvoice.Show()

@@ -1,13 +1,14 @@
 Imports System.Reflection
 
 ' Test helper: a fresh database per test class, and the answer to the program's message boxes.
-' Under Mono a MsgBox is a modal MessageBox+MessageBoxForm in Application.OpenForms; a WinForms
-' Timer on the test's thread runs inside its modal loop, records its text and closes it.
+' Under Mono a MsgBox is a modal MessageBox+MessageBoxForm in Application.OpenForms; a timer
+' hands each open form to the thread that shows it (BeginInvoke), whose modal loop then records
+' the box's text and closes it, whichever thread the test runs on.
 Public Module Ui
     Public Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
     Public Handlers As New List(Of Func(Of Form, Boolean))
-    Private WithEvents Tick As Timer
+    Private Tick As New Threading.Timer(AddressOf Poll, Nothing, 40, 40)
 
     ' Points the program at a new database file of its own, created on the first connection.
     Public Sub FreshDatabase(ByVal name As String)
@@ -16,9 +17,6 @@ Public Module Ui
         Messages.Clear()
         Handlers.Clear()
         Answer = DialogResult.OK
-        If Tick IsNot Nothing Then Tick.Dispose()
-        Tick = New Timer With {.Interval = 40}
-        Tick.Start()
     End Sub
 
     ' The last message shown, or "" when none was.
@@ -26,17 +24,27 @@ Public Module Ui
         Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
     End Function
 
-    Private Sub Tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Tick.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" Then
+    Private Sub Poll(ByVal state As Object)
+        Try
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If f.IsHandleCreated AndAlso Not f.IsDisposed Then f.BeginInvoke(New Action(Of Form)(AddressOf Handle), f)
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub Handle(ByVal f As Form)
+        If f.IsDisposed OrElse Not f.Visible Then Exit Sub
+        If f.GetType().Name = "MessageBoxForm" Then
+            If f.DialogResult = DialogResult.None Then
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Messages.Add(CStr(text.GetValue(f)))
                 f.DialogResult = Answer
-            Else
-                For Each h As Func(Of Form, Boolean) In Handlers.ToList()
-                    If h(f) Then Handlers.Remove(h)
-                Next
             End If
-        Next
+        Else
+            For Each h As Func(Of Form, Boolean) In Handlers.ToList()
+                If h(f) Then Handlers.Remove(h)
+            Next
+        End If
     End Sub
 End Module
