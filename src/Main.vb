@@ -9,6 +9,11 @@ Public Class Main
         frmClinicData.Show()
     End Sub
 
+    Private Sub mnuCustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCustomers.Click
+        frmPatFile.MdiParent = Me
+        frmPatFile.Show()
+    End Sub
+
     Private Sub mnuUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
         UpdateReady.MdiParent = Me
         UpdateReady.Show()
