@@ -24,6 +24,7 @@ Partial Class Main
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuEmployees = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
@@ -33,7 +34,7 @@ Partial Class Main
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuCustomers, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuCustomers, Me.mnuFollowUp, Me.mnuEmployees, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -44,6 +45,12 @@ Partial Class Main
         Me.mnuCustomers.Name = "mnuCustomers"
         Me.mnuCustomers.Size = New System.Drawing.Size(76, 20)
         Me.mnuCustomers.Text = "Customers"
+        '
+        'mnuEmployees
+        '
+        Me.mnuEmployees.Name = "mnuEmployees"
+        Me.mnuEmployees.Size = New System.Drawing.Size(76, 20)
+        Me.mnuEmployees.Text = "Employees"
         '
         'mnuUpdate
         '
@@ -88,6 +95,7 @@ Partial Class Main
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmployees As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem

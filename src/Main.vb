@@ -14,6 +14,11 @@ Public Class Main
         frmPatFile.Show()
     End Sub
 
+    Private Sub mnuEmployees_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmployees.Click
+        frmDoctorStuff.MdiParent = Me
+        frmDoctorStuff.Show()
+    End Sub
+
     Private Sub mnuUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
         UpdateReady.MdiParent = Me
         UpdateReady.Show()

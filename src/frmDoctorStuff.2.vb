@@ -18,7 +18,7 @@ Partial Public Class frmDoctorStuff
 
     Dim HolidayId, Options As Integer
 
-    Private Sub frmDoctorStuff_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmDoctorStuff_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' On close, the screen named by Frm_Enum gets its window restored and its doctor combos
         ' reloaded from EMPLOYEES.
@@ -100,7 +100,7 @@ Partial Public Class frmDoctorStuff
     ''' use as the target row. Any exception is swallowed, so a failed load can leave the fields
     ''' partly filled.
     ''' </summary>
-    Private Sub GrdHolidays_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub GrdHolidays_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdHolidays.CellClick
         Try
             With GrdHolidays
                 Dim I As Short = .CurrentCell.RowIndex
@@ -112,6 +112,7 @@ Partial Public Class frmDoctorStuff
 
                 Dim List As Object
                 Dim J As Object
+                For J = 0 To clbDoctors.Items.Count - 1 : clbDoctors.SetItemChecked(J, False) : Next
                 ' ApplyTo is stored as ids each followed by a comma, e.g. "3,7,12,", so Split
                 ' returns a trailing empty element. The empty check below skips it.
                 List = Split(.Rows(I).Cells(4).Value, ",")
@@ -139,11 +140,11 @@ Partial Public Class frmDoctorStuff
     End Sub
 
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         ClearHoliday()
     End Sub
 
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         If Trim(txtname.Text) = "" Then
             Err.SetError(txtname, "Cannot leave this Field blank")
             Exit Sub
@@ -190,7 +191,7 @@ Partial Public Class frmDoctorStuff
         ClearHoliday()
     End Sub
 
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
 
         If Trim(txtname.Text) = "" Then
             Err.SetError(txtname, "Cannot leave this Field blank")
@@ -236,7 +237,7 @@ Partial Public Class frmDoctorStuff
 
     End Sub
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         ' HolidayId 0 means no holiday has been picked from the grid. It is reset after the
         ' delete, so a second click does nothing.
         If HolidayId = 0 Then Exit Sub
@@ -247,7 +248,7 @@ Partial Public Class frmDoctorStuff
         ClearHoliday()
     End Sub
 
-    Private Sub clbDoctors_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub clbDoctors_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clbDoctors.SelectedIndexChanged
         Try
             Dim total, I
             ' Item 0 works as a select-all entry. Checking or unchecking it copies that state to
@@ -295,41 +296,41 @@ Partial Public Class frmDoctorStuff
         HolidaysGrid()
     End Sub
 
-    Private Sub cmdClear_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClear_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
         clearMe()
     End Sub
 
-    Private Sub cmdClose_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub CmbFrom_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbFrom_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbFrom.SelectedIndexChanged
         Err.Clear()
     End Sub
 
-    Private Sub dtpStartTime_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpStartTime_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpStartTime.ValueChanged
         LoadTime()
     End Sub
-    Private Sub dtpClosingTime_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpClosingTime_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpClosingTime.ValueChanged
         LoadTime()
     End Sub
 
 
-    Private Sub txtFirstname_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFirstname_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFirstname.Leave
         ' Names are passed through upper when the field loses focus.
         txtFirstname.Text = upper(txtFirstname.Text)
     End Sub
 
-    Private Sub txtLastName_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtLastName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLastName.Leave
         txtLastName.Text = upper(txtLastName.Text)
     End Sub
 
 
-    Private Sub txtname_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtname_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtname.Leave
         txtname.Text = upper(txtname.Text)
     End Sub
 
-    Private Sub txtNameSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNameSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNameSearch.TextChanged
         Dim N As Boolean = False
         ' Digits-only text searches mobile numbers by prefix, e.g. "0551" matches emp_mobileno
         ' like '0551%'. Any other text matches first or last name by prefix.
@@ -391,13 +392,13 @@ Partial Public Class frmDoctorStuff
         End With
     End Sub
 
-    Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picExit.Click
         panse_Doc.Visible = False
         gridse_Doc.Visible = False
         picExit.Visible = False
     End Sub
 
-    Private Sub gridse_Doc_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub gridse_Doc_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridse_Doc.CellClick
         Try
             Dim Row As Integer
             With gridse_Doc
@@ -418,16 +419,16 @@ Partial Public Class frmDoctorStuff
     End Sub
 
 
-    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicAddNew.Click
         nCurr.Text = ""
         pAdd.Visible = True
     End Sub
 
-    Private Sub Label28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label28.Click
         pAdd.Visible = False
     End Sub
 
-    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Dim result As Boolean = True
         ' Form-wide validation runs first. The designation name is checked separately below.
         result = TextValidation(Me)
@@ -456,7 +457,7 @@ Partial Public Class frmDoctorStuff
         MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
     End Sub
 
-    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicDelete.Click
         nCurr.Text = ""
         pAdd.Visible = False
         ' Ids 1, 2 and 3 are the built-in designations named in the message below and are never
@@ -482,11 +483,11 @@ Partial Public Class frmDoctorStuff
         End Select
     End Sub
 
-    Private Sub gridDoctorStuff_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub gridDoctorStuff_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridDoctorStuff.CellContentClick
 
     End Sub
 
-    Private Sub clbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub clbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clbZone.SelectedIndexChanged
         Try
             Dim total, I
 

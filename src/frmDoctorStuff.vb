@@ -27,7 +27,7 @@ Partial Public Class frmDoctorStuff
     Private empID As Integer
 
 
-    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim EmpIDid As Integer
 
         Dim i As Object
@@ -90,7 +90,7 @@ Partial Public Class frmDoctorStuff
             Exit Sub
         Else
             For i = 0 To clbZone.CheckedItems.Count - 1
-                strZone = strZone + GetItemData(clbZone, clbZone.Items.IndexOf(clbZone.CheckedItems.Item(i))) & ","
+                strZone = strZone & GetItemData(clbZone, clbZone.Items.IndexOf(clbZone.CheckedItems.Item(i))) & ","
             Next
             strZone = strZone.Substring(0, (strZone.Length - 1))
 
@@ -104,7 +104,7 @@ Partial Public Class frmDoctorStuff
         Else
 
             For i = 0 To clbZone.CheckedItems.Count - 1
-                StrZones = StrZones + GetItemData(clbZone, clbZone.Items.IndexOf(clbZone.CheckedItems.Item(i))) & ","
+                StrZones = StrZones & GetItemData(clbZone, clbZone.Items.IndexOf(clbZone.CheckedItems.Item(i))) & ","
             Next
         End If
 
@@ -185,7 +185,7 @@ Partial Public Class frmDoctorStuff
 
     End Sub
 
-    Private Sub gridDoctorStuff_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub gridDoctorStuff_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridDoctorStuff.CellClick
 
         Dim V As Boolean = True
 
@@ -264,7 +264,7 @@ Partial Public Class frmDoctorStuff
         Call ApplyFormat(DateTimePicker1)
     End Sub
 
-    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
 
         Dim i As Object
         Dim StrZones As String
@@ -319,7 +319,7 @@ Partial Public Class frmDoctorStuff
         Else
 
             For i = 0 To clbZone.CheckedItems.Count - 1
-                StrZones = StrZones + GetItemData(clbZone, clbZone.Items.IndexOf(clbZone.CheckedItems.Item(i))) & ","
+                StrZones = StrZones & GetItemData(clbZone, clbZone.Items.IndexOf(clbZone.CheckedItems.Item(i))) & ","
             Next
         End If
 
@@ -350,7 +350,7 @@ Partial Public Class frmDoctorStuff
 
     End Sub
 
-    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim a As Object
 
         ' Without a selected row there is nothing to delete.
@@ -404,10 +404,10 @@ Partial Public Class frmDoctorStuff
         Call clearMe()
     End Sub
 
-    Private Sub cmbDesignation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDesignation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDesignation.SelectedIndexChanged
     End Sub
 
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
 
         '*** Set Report State
         ReportState()
@@ -424,13 +424,13 @@ Partial Public Class frmDoctorStuff
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
         subGridView()
     End Sub
 
 #End Region
    
-    Private Sub cmbAppontment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbAppontment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAppontment.SelectedIndexChanged
         LoadTime()
     End Sub
     Private Sub LoadTime()
@@ -480,5 +480,58 @@ Partial Public Class frmDoctorStuff
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub frmDoctorStuff_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frmLoad(Me)
+        LoadCombo(cmbTitle, "TITLES", "select TitleId as code,Title as name from TITLES order by Title", "-- Select --", 0)
+        LoadCombo(cmbDesignation, "DESIGNATIONS", "select desigId as code,desig_name as name from DESIGNATIONS order by desig_name", "-- Select --", 0)
+        LoadCombo(clbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones")
+        ' The holidays apply to zones, as the booking board reads them; item 0 selects them all.
+        LoadCombo(clbDoctors, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones", "All")
+        clearMe()
+        subGridView()
+        ClearHoliday()
+    End Sub
+
+    ' Returns the editor to a new employee.
+    Private Sub clearMe()
+        txtFirstname.Text = "" : txtLastName.Text = "" : txtDegree.Text = "" : TextBox1.Text = "" : TXTEmail.Text = ""
+        For Each c As ComboBox In {cmbTitle, cmbDesignation, cmbAppontment, CmbWSDay, CmbFrom, CmbTo}
+            If c.Items.Count > 0 Then c.SelectedIndex = 0
+        Next
+        DateTimePicker1.Value = Date.Today
+        ApplyFormat(DateTimePicker1)
+        For i As Integer = 0 To clbWeekdayOff.Items.Count - 1 : clbWeekdayOff.SetItemChecked(i, False) : Next
+        For i As Integer = 0 To clbZone.Items.Count - 1 : clbZone.SetItemChecked(i, False) : Next
+        empID = 0
+        txtNameSearch.Text = ""
+        panse_Doc.Visible = False
+        Err.Clear()
+        cmdSave.Enabled = True
+        cmdEdit.Enabled = False
+        cmdDelete.Enabled = False
+    End Sub
+
+    ' Fills the employees' grid, each column where gridDoctorStuff_CellClick reads it (14 to 17 are
+    ' free); only the employee picked in the search panel while its box is not blank.
+    Private Sub subGridView()
+        State()
+        cmd.CommandText = "select empId, emp_firstname & ' ' & emp_lastname as Name, TITLES.Title, desig_name as Designation, emp_degree as Degree, emp_mobileno as Mobile, emp_firstname, emp_lastname, emp_dept, Emp_StartDay, emp_appointment, emp_dayoff, emp_title, emp_designation, Null as c14, Null as c15, Null as c16, Null as c17, SSN, Joining_Date as [Joining Date], strspecialitys, emp_email as Email" & _
+            " from (EMPLOYEES left join TITLES on EMPLOYEES.emp_title = TITLES.TitleId) left join DESIGNATIONS on EMPLOYEES.emp_designation = DESIGNATIONS.desigId"
+        cmd.Parameters.Clear()
+        If Trim(txtNameSearch.Text) <> "" Then
+            cmd.CommandText &= " where empId = ?"
+            cmd.Parameters.AddWithValue("@empId", empID)
+        End If
+        cmd.CommandText &= " order by emp_firstname"
+        Dim dt As New DataTable
+        ad.Fill(dt)
+        cmd.Parameters.Clear()
+        gridDoctorStuff.DataSource = dt
+        For Each i As Integer In {0, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 20}
+            gridDoctorStuff.Columns(i).Visible = False
+        Next
+        gridDoctorStuff.Columns(19).DefaultCellStyle.Format = DateFormate
     End Sub
 End Class
