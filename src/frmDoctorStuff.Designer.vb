@@ -2,6 +2,11 @@
 Partial Class frmDoctorStuff
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+    End Sub
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
