@@ -25,16 +25,18 @@ Partial Class Main
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEmployees = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuInvoices = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuCustomers, Me.mnuFollowUp, Me.mnuEmployees, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuMenu, Me.mnuCustomers, Me.mnuFollowUp, Me.mnuInvoices, Me.mnuEmployees, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -51,6 +53,12 @@ Partial Class Main
         Me.mnuEmployees.Name = "mnuEmployees"
         Me.mnuEmployees.Size = New System.Drawing.Size(76, 20)
         Me.mnuEmployees.Text = "Employees"
+        '
+        'mnuInvoices
+        '
+        Me.mnuInvoices.Name = "mnuInvoices"
+        Me.mnuInvoices.Size = New System.Drawing.Size(62, 20)
+        Me.mnuInvoices.Text = "Invoices"
         '
         'mnuUpdate
         '
@@ -69,6 +77,12 @@ Partial Class Main
         Me.mnuExit.Name = "mnuExit"
         Me.mnuExit.Size = New System.Drawing.Size(37, 20)
         Me.mnuExit.Text = "Exit"
+        '
+        'mnuMenu
+        '
+        Me.mnuMenu.Name = "mnuMenu"
+        Me.mnuMenu.Size = New System.Drawing.Size(50, 20)
+        Me.mnuMenu.Text = "Menu"
         '
         'mnuFollowUp
         '
@@ -96,8 +110,10 @@ Partial Class Main
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEmployees As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvoices As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
 End Class

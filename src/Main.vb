@@ -19,9 +19,19 @@ Public Class Main
         frmDoctorStuff.Show()
     End Sub
 
+    Private Sub mnuInvoices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvoices.Click
+        frmInvoice.MdiParent = Me
+        frmInvoice.Show()
+    End Sub
+
     Private Sub mnuUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
         UpdateReady.MdiParent = Me
         UpdateReady.Show()
+    End Sub
+
+    Private Sub mnuMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMenu.Click
+        frmTreatment.MdiParent = Me
+        frmTreatment.Show()
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
