@@ -28,6 +28,7 @@ Partial Class Main
         Me.mnuInvoices = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuBooking = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
@@ -36,7 +37,7 @@ Partial Class Main
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuMenu, Me.mnuCustomers, Me.mnuFollowUp, Me.mnuInvoices, Me.mnuEmployees, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuMenu, Me.mnuCustomers, Me.mnuFollowUp, Me.mnuBooking, Me.mnuInvoices, Me.mnuEmployees, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
@@ -71,6 +72,12 @@ Partial Class Main
         Me.mnuSetup.Name = "mnuSetup"
         Me.mnuSetup.Size = New System.Drawing.Size(104, 20)
         Me.mnuSetup.Text = "Company Setup"
+        '
+        'mnuBooking
+        '
+        Me.mnuBooking.Name = "mnuBooking"
+        Me.mnuBooking.Size = New System.Drawing.Size(92, 20)
+        Me.mnuBooking.Text = "Table Booking"
         '
         'mnuExit
         '
@@ -116,4 +123,5 @@ Partial Class Main
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBooking As System.Windows.Forms.ToolStripMenuItem
 End Class
