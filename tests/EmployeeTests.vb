@@ -4,8 +4,10 @@ Public Class EmployeeTests
     Implements IDisposable
     Private ReadOnly Form As frmDoctorStuff
 
+    ' The database ships one zone: a second one, for an employee in two zones.
     Public Sub New()
         FreshDatabase("employees")
+        Scalar("insert into Zones(Zone_Name,Zone_Type) values('Terrace',0)")
         Global.RestaurantGate.My.MyProject.Forms.Main.Show()
         Global.RestaurantGate.My.MyProject.Forms.Main.mnuEmployees.PerformClick()
         Form = Global.RestaurantGate.My.MyProject.Forms.frmDoctorStuff
