@@ -23,24 +23,37 @@ Partial Class Main
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuEmployees = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuInvoices = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuBooking = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.mnuCustomers = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFollowUp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuBooking, Me.mnuInvoices, Me.mnuCustomers, Me.mnuMenu, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSetup, Me.mnuBooking, Me.mnuInvoices, Me.mnuCustomers, Me.mnuEmployees, Me.mnuMenu, Me.mnuFollowUp, Me.mnuUpdate, Me.mnuExit})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
         Me.MenuStrip1.TabIndex = 0
+        '
+        'mnuCustomers
+        '
+        Me.mnuCustomers.Name = "mnuCustomers"
+        Me.mnuCustomers.Size = New System.Drawing.Size(76, 20)
+        Me.mnuCustomers.Text = "Customers"
+        '
+        'mnuEmployees
+        '
+        Me.mnuEmployees.Name = "mnuEmployees"
+        Me.mnuEmployees.Size = New System.Drawing.Size(76, 20)
+        Me.mnuEmployees.Text = "Employees"
         '
         'mnuInvoices
         '
@@ -59,12 +72,6 @@ Partial Class Main
         Me.mnuSetup.Name = "mnuSetup"
         Me.mnuSetup.Size = New System.Drawing.Size(104, 20)
         Me.mnuSetup.Text = "Company Setup"
-        '
-        'mnuCustomers
-        '
-        Me.mnuCustomers.Name = "mnuCustomers"
-        Me.mnuCustomers.Size = New System.Drawing.Size(76, 20)
-        Me.mnuCustomers.Text = "Customers"
         '
         'mnuBooking
         '
@@ -108,12 +115,13 @@ Partial Class Main
 
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmployees As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuInvoices As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSetup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuCustomers As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFollowUp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuBooking As System.Windows.Forms.ToolStripMenuItem
 End Class

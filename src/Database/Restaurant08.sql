@@ -11,13 +11,6 @@ INSERT INTO Setup VALUES (1, 'RestaurantGate', '', '', '', '', '', '', '', '', '
 CREATE TABLE currencies (currency_id INTEGER PRIMARY KEY AUTOINCREMENT, currency_name TEXT, currency_symbol TEXT);
 INSERT INTO currencies VALUES (1, 'US Dollar', '$');
 CREATE TABLE CustomerFile (ID INTEGER PRIMARY KEY AUTOINCREMENT, File TEXT, PersonCompany INTEGER, Customer_Name TEXT, Customer_Title INTEGER, Email TEXT, Customer_Sex INTEGER, Address TEXT, Mobile TEXT, Phone TEXT, Fax TEXT, Zip TEXT, State TEXT, City TEXT, Country INTEGER, Company_Name TEXT, Company_NameContact TEXT, Company_EmailContact TEXT, Area TEXT, Sec TEXT, House TEXT, Floor TEXT, Apt TEXT, Date_Created DATETIME, Notes TEXT);
-CREATE TABLE TITLES (TitleId INTEGER PRIMARY KEY AUTOINCREMENT, Title TEXT);
-INSERT INTO TITLES (Title) VALUES ('Mr'), ('Mrs'), ('Ms');
-CREATE TABLE SEX (SexId INTEGER PRIMARY KEY AUTOINCREMENT, Sex TEXT);
-INSERT INTO SEX (Sex) VALUES ('Male'), ('Female');
-CREATE TABLE PATIENT_NATIONALITY (locationId INTEGER PRIMARY KEY, location TEXT);
-INSERT INTO PATIENT_NATIONALITY (locationId, location) VALUES (1, 'United States');
-CREATE TABLE Country (locationId INTEGER PRIMARY KEY);
 CREATE TABLE Treatments (treatId INTEGER PRIMARY KEY AUTOINCREMENT, treat_name TEXT, treat_price DOUBLE, Category INTEGER, T_S_Id TEXT, Code TEXT);
 CREATE TABLE menu_category (CatId INTEGER PRIMARY KEY AUTOINCREMENT, Exp_Name TEXT, Exp_Code TEXT, Exp_Parent INTEGER DEFAULT 0);
 INSERT INTO menu_category (CatId, Exp_Name, Exp_Code, Exp_Parent) VALUES (1, 'Starters', '1', 0), (2, 'Main Dishes', '2', 0), (3, 'Grills', '2.3', 2), (4, 'Pasta', '2.4', 2), (5, 'Desserts', '5', 0), (6, 'Drinks', '6', 0);
@@ -35,20 +28,28 @@ CREATE TABLE payment_status (payment_statusid INTEGER PRIMARY KEY, payment_statu
 INSERT INTO payment_status VALUES (1, 'paid'), (2, 'Partially Paid'), (3, 'Unpaid'), (4, 'Advance Paid');
 CREATE TABLE DEPARTMENTS (deptId INTEGER PRIMARY KEY AUTOINCREMENT, dept_name TEXT);
 CREATE TABLE DESIGNATIONS (desigId INTEGER PRIMARY KEY AUTOINCREMENT, desig_name TEXT, desig_status INTEGER, desig_date_created DATETIME, desig_date_modified DATETIME);
+CREATE TABLE PATIENT_NATIONALITY (locationId INTEGER PRIMARY KEY AUTOINCREMENT, location TEXT);
 CREATE TABLE Rights (rightsId INTEGER PRIMARY KEY AUTOINCREMENT, empId INTEGER, emp_discount DOUBLE, All_Doctors TEXT);
-INSERT INTO Rights (rightsId, empId, emp_discount, All_Doctors) VALUES (1, 1, 0, '');
+INSERT INTO Rights (rightsId, empId, emp_discount, All_Doctors) VALUES (1, 1, 0, '1');
 CREATE TABLE followup_call (follow_id INTEGER PRIMARY KEY AUTOINCREMENT, follow_patientid INTEGER, follow_doctorid INTEGER, follow_date DATETIME, follow_time DATETIME, follow_notes TEXT);
+CREATE TABLE TITLES (TitleId INTEGER PRIMARY KEY AUTOINCREMENT, Title TEXT);
+INSERT INTO TITLES (Title) VALUES ('Mr'), ('Mrs'), ('Ms');
+CREATE TABLE SEX (SexId INTEGER PRIMARY KEY AUTOINCREMENT, Sex TEXT);
+INSERT INTO SEX (Sex) VALUES ('Male'), ('Female');
+INSERT INTO PATIENT_NATIONALITY (locationId, location) VALUES (1, 'United States');
+CREATE TABLE Country (locationId INTEGER PRIMARY KEY);
+CREATE TABLE Employee_Zone (Emp_ID INTEGER, Zone_ID INTEGER);
+INSERT INTO DESIGNATIONS (desigId, desig_name, desig_status) VALUES (1, 'Employee', 1), (2, 'Nurse', 1), (3, 'Admin', 1);
+CREATE TABLE Holidays (ID INTEGER PRIMARY KEY AUTOINCREMENT, Holidays TEXT, DateFrom DATETIME, DateTo DATETIME, ApplyTo TEXT, Options INTEGER);
 -- Table booking: one zone with its tables (no screen adds them); statuses with their colour as a packed ARGB,
 -- none Khaki (an invoiced booking) or LightGray (the break).
 CREATE TABLE Zones (Zone_Id INTEGER PRIMARY KEY AUTOINCREMENT, Zone_Name TEXT, Zone_Type INTEGER);
 INSERT INTO Zones VALUES (1, 'Main Hall', 1);
 CREATE TABLE Tables (Table_Id INTEGER PRIMARY KEY AUTOINCREMENT, Table_Name TEXT UNIQUE, Zone_Id INTEGER, Table_Seates INTEGER);
 INSERT INTO Tables VALUES (1, 'Table 1', 1, 2), (2, 'Table 2', 1, 4), (3, 'Table 3', 1, 4), (4, 'Table 4', 1, 6);
-CREATE TABLE Employee_Zone (Emp_ID INTEGER, Zone_ID INTEGER);
 INSERT INTO Employee_Zone VALUES (1, 1);
 CREATE TABLE App_Status (StatusId INTEGER PRIMARY KEY AUTOINCREMENT, Status TEXT, Color INTEGER);
 INSERT INTO App_Status VALUES (1, 'Booked', -7278960), (2, 'Waiting', -5247250), (3, 'Canceled', -18751);
 CREATE TABLE appointments (appId INTEGER PRIMARY KEY AUTOINCREMENT, app_made_by INTEGER, app_status INTEGER, App_Zone_Id INTEGER, App_Table_Id INTEGER, app_CustomerID INTEGER, app_date_created DATETIME, app_date_modified DATETIME, app_time_from DATETIME, app_time_to DATETIME, Notes TEXT);
-CREATE TABLE Holidays (ID INTEGER PRIMARY KEY AUTOINCREMENT, Holidays TEXT, DateFrom DATETIME, DateTo DATETIME, ApplyTo TEXT, Options INTEGER);
 CREATE TABLE TIMINGS (Id INTEGER PRIMARY KEY AUTOINCREMENT, Time_From DATETIME, Time_To DATETIME);
 ALTER TABLE Setup ADD COLUMN Setup_StartUp_Doc_App INTEGER;
