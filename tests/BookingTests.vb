@@ -10,7 +10,7 @@ Public Class BookingTests
     Public Sub New()
         FreshDatabase("booking")
         EmpId = 1
-        Run("update Setup set setup_clinic_start='12:00', setup_clinic_end='15:00', Setup_Interval=3, setup_Break_from='13:00', setup_Break_to='13:30'")
+        Scalar("update Setup set setup_clinic_start='12:00', setup_clinic_end='15:00', Setup_Interval=3, setup_Break_from='13:00', setup_Break_to='13:30'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -19,16 +19,11 @@ Public Class BookingTests
         Forms.Main.Close()
     End Sub
 
-    Private Function Run(ByVal sql As String) As Object
-        State()
-        cmd.CommandText = sql
-        Return cmd.ExecuteScalar()
-    End Function
 
     ' Ann Lee's booking of Table 2, 12:00 to 13:00 on the day, status Booked.
     Private Sub BookAnn(ByVal day As Date)
-        Run("insert into CustomerFile(File,Customer_Name,Mobile,PersonCompany) values('1','Ann Lee','0501',0)")
-        Run("insert into appointments(app_made_by,app_status,App_Zone_Id,App_Table_Id,app_CustomerID,app_date_created,app_date_modified,app_time_from,app_time_to) values(1,1,1,2,1,#" & Date.Today.ToShortDateString & "#,#" & day.ToShortDateString & "#,#12:00#,#13:00#)")
+        Scalar("insert into CustomerFile(File,Customer_Name,Mobile,PersonCompany) values('1','Ann Lee','0501',0)")
+        Scalar("insert into appointments(app_made_by,app_status,App_Zone_Id,App_Table_Id,app_CustomerID,app_date_created,app_date_modified,app_time_from,app_time_to) values(1,1,1,2,1,#" & Date.Today.ToShortDateString & "#,#" & day.ToShortDateString & "#,#12:00#,#13:00#)")
     End Sub
 
     Private Function OpenBoard(ByVal day As Date) As AxMSFlexGridLib.AxMSFlexGrid
@@ -86,9 +81,9 @@ Public Class BookingTests
         info.TxtMobile.Text = "0502"
         info.cmdSave.PerformClick()
         Assert.Equal(msgSuccess, LastMessage())
-        Assert.Equal("1|Bob Stone|0502|0", Run("select File||'|'||Customer_Name||'|'||Mobile||'|'||PersonCompany from CustomerFile"))
+        Assert.Equal("1|Bob Stone|0502|0", Scalar("select File||'|'||Customer_Name||'|'||Mobile||'|'||PersonCompany from CustomerFile"))
         Assert.Equal("1|1|3|1|" & Tomorrow.ToString("yyyy-MM-dd") & " 00:00:00|1899-12-30 14:00:00|1899-12-30 14:30:00",
-                     Run("select app_made_by||'|'||App_Zone_Id||'|'||App_Table_Id||'|'||app_CustomerID||'|'||app_date_modified||'|'||app_time_from||'|'||app_time_to from appointments"))
+                     Scalar("select app_made_by||'|'||App_Zone_Id||'|'||App_Table_Id||'|'||app_CustomerID||'|'||app_date_modified||'|'||app_time_from||'|'||app_time_to from appointments"))
         Assert.StartsWith("Bob Stone" & Chr(13) & "Mobile:0502", grid.TextMatrix(5, 3))
     End Sub
 
@@ -104,7 +99,7 @@ Public Class BookingTests
         SelectCombo(info.CmbStatus, 2, "")
         info.cmdEdit.PerformClick()
         Assert.Equal(msgEdited, LastMessage())
-        Assert.Equal(2L, Run("select app_status from appointments where appId=1"))
+        Assert.Equal(2L, Scalar("select app_status from appointments where appId=1"))
         grid.Row = 1 : grid.Col = 2
         Assert.Equal(Color.PaleTurquoise.ToArgb, grid.CellBackColor.ToArgb)
     End Sub
@@ -124,7 +119,7 @@ Public Class BookingTests
             .cmdsave.PerformClick()
         End With
         Assert.Equal(msgSuccess, LastMessage())
-        Assert.Equal(1L, Run("select follow_patientid from followup_call"))
+        Assert.Equal(1L, Scalar("select follow_patientid from followup_call"))
     End Sub
 
     <Fact>
@@ -137,7 +132,7 @@ Public Class BookingTests
         Assert.Equal({"Ann Lee", "0501"}, {info.TxtCustomer.Text, info.TxtMobile.Text})
         Assert.False(info.PnlCustomer.Visible)
         info.cmdSave.PerformClick()
-        Assert.Equal({1L, 1L}, {Run("select count(*) from CustomerFile"), Run("select app_CustomerID from appointments where appId=2")})
+        Assert.Equal({1L, 1L}, {Scalar("select count(*) from CustomerFile"), Scalar("select app_CustomerID from appointments where appId=2")})
     End Sub
 
     <Fact>
@@ -146,7 +141,7 @@ Public Class BookingTests
         ClickCell(grid, 1, 1)
         Forms.FrmAPP_Info.cmdSave.PerformClick()
         Assert.Equal("Cannot leave this Field blank", Forms.FrmAPP_Info.ErrProvider.GetError(Forms.FrmAPP_Info.TxtCustomer))
-        Assert.Equal(0L, Run("select count(*) from appointments"))
+        Assert.Equal(0L, Scalar("select count(*) from appointments"))
     End Sub
 
     ' The customer is picked from the pop-up search, as on the booking form.
@@ -173,7 +168,7 @@ Public Class BookingTests
     <Fact>
     Public Sub AnInvoiceSavedForABookingTurnsItKhaki()
         BookAnn(Date.Today)
-        Run("insert into Treatments(treat_name,treat_price,Code) values('SOUP',5,'S1')")
+        Scalar("insert into Treatments(treat_name,treat_price,Code) values('SOUP',5,'S1')")
         Dim grid = OpenBoard(Date.Today)
         ClickCell(grid, 1, 2)
         Forms.FrmAPP_Info.CmdInvoice.PerformClick()
@@ -188,16 +183,16 @@ Public Class BookingTests
         End With
         MoSch.Access_Invoices = False
         Assert.Equal(msgSuccess, LastMessage())
-        Assert.Equal("1|1|2", Run("select inv_patientid||'|'||Inv_Paid_App||'|'||Inv_TablId from Invoices"))
+        Assert.Equal("1|1|2", Scalar("select inv_patientid||'|'||Inv_Paid_App||'|'||Inv_TablId from Invoices"))
         grid.Row = 1 : grid.Col = 2
         Assert.Equal(Color.Khaki.ToArgb, grid.CellBackColor.ToArgb)
-        Assert.Equal(1L, Run("select count(*) from CustomerFile"))
+        Assert.Equal(1L, Scalar("select count(*) from CustomerFile"))
     End Sub
 
     ' With no zone the combo holds only its "--Select-" entry: the board opens blank.
     <Fact>
     Public Sub WithNoZoneTheBoardOpensBlank()
-        Run("delete from Zones")
+        Scalar("delete from Zones")
         Dim grid = OpenBoard(Date.Today)
         Assert.Equal("Table Booking", Forms.frmApp.GRbApp.Text)
         Assert.Equal(1, Forms.frmApp.cmbZone.Items.Count)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The customer file (frmPatFile) as Main's menu opens it.
 Public Class CustomerTests
     Implements IDisposable
@@ -17,23 +15,8 @@ Public Class CustomerTests
         Forms.Main.Close()
     End Sub
 
-    Private Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    Private Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(1)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
-    End Sub
-
     Private Function Rows(ByVal grid As DataGridView) As Integer
         Return CType(grid.DataSource, DataTable).Rows.Count
-    End Function
-
-    Private Function Query(ByVal sql As String) As Object
-        State()
-        cmd.CommandText = sql
-        Return cmd.ExecuteScalar()
     End Function
 
     Private Sub SavePerson(ByVal name As String, ByVal city As String, Optional ByVal email As String = "")
@@ -58,8 +41,8 @@ Public Class CustomerTests
         F.txtCompanyName.Text = "ACME"
         F.TxtContactMob.Text = "0502222"
         F.cmdSave.PerformClick()
-        Assert.Equal(first, Query("Select File From CustomerFile Where Customer_Name='ANNA' And PersonCompany=0"))
-        Assert.Equal(second, Query("Select File From CustomerFile Where Company_Name='ACME' And PersonCompany=1"))
+        Assert.Equal(first, Scalar("Select File From CustomerFile Where Customer_Name='ANNA' And PersonCompany=0"))
+        Assert.Equal(second, Scalar("Select File From CustomerFile Where Company_Name='ACME' And PersonCompany=1"))
         Assert.Equal(2, Rows(F.gridPatient))
     End Sub
 
@@ -90,12 +73,12 @@ Public Class CustomerTests
         F.txtCity.Text = "LYON"
         F.cmdEdit.PerformClick()
         Assert.Equal(msgEdited, LastMessage())
-        Assert.Equal("LYON", Query("Select City From CustomerFile"))
+        Assert.Equal("LYON", Scalar("Select City From CustomerFile"))
         ClickRow(F.gridPatient, 0)
         Assert.True(F.cmdDelete.Enabled)
         F.cmdDelete.PerformClick()
         Assert.Equal("Data Was Deleted Successfuly", LastMessage())
-        Assert.Equal(0L, Query("Select Count(*) From CustomerFile"))
+        Assert.Equal(0L, Scalar("Select Count(*) From CustomerFile"))
     End Sub
 
     <Fact>
@@ -134,18 +117,18 @@ Public Class CustomerTests
         Answer = DialogResult.Yes
         Click(F.PictureBox1)
         Assert.Equal("Data Was Deleted Successfuly", LastMessage())
-        Assert.Equal(0L, Query("Select Count(*) From PATIENT_NATIONALITY Where location='France'"))
-        Assert.Equal(0L, Query("Select Country From CustomerFile"))
+        Assert.Equal(0L, Scalar("Select Count(*) From PATIENT_NATIONALITY Where location='France'"))
+        Assert.Equal(0L, Scalar("Select Country From CustomerFile"))
     End Sub
 
     <Fact>
     Public Sub TheTrialRefusesTheEleventhCustomer()
         For i As Integer = 1 To 10
-            Query("Insert Into CustomerFile (File, PersonCompany, Customer_Name) Values ('" & i & "', 0, 'C" & i & "')")
+            Scalar("Insert Into CustomerFile (File, PersonCompany, Customer_Name) Values ('" & i & "', 0, 'C" & i & "')")
         Next
         SavePerson("ANNA", "PARIS")
         Assert.StartsWith("Only 10 Records  allowed in the trial version!", LastMessage())
-        Assert.Equal(10L, Query("Select Count(*) From CustomerFile"))
+        Assert.Equal(10L, Scalar("Select Count(*) From CustomerFile"))
     End Sub
 
     <Theory>
@@ -154,6 +137,6 @@ Public Class CustomerTests
     Public Sub SaveRefusesAPersonWithoutFirstNameOrWithABadEmail(ByVal name As String, ByVal email As String, ByVal box As String, ByVal errorText As String)
         SavePerson(name, "PARIS", email)
         Assert.Equal(errorText, F.Err.GetError(F.Controls.Find(box, True)(0)))
-        Assert.Equal(0L, Query("Select Count(*) From CustomerFile"))
+        Assert.Equal(0L, Scalar("Select Count(*) From CustomerFile"))
     End Sub
 End Class

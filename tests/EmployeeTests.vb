@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class EmployeeTests
     Implements IDisposable
     Private ReadOnly Form As frmDoctorStuff
@@ -15,22 +13,6 @@ Public Class EmployeeTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Global.RestaurantGate.My.MyProject.Forms.Main.Close()
-    End Sub
-
-    Private Function Scalar(ByVal sql As String) As Object
-        State()
-        cmd.CommandText = sql
-        Return cmd.ExecuteScalar()
-    End Function
-
-    ' A mouse click on a control that has no PerformClick, or on a grid row.
-    Private Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    Private Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(1)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
     End Sub
 
     ' John Smith, an employee in the first two zones, saved; returns his id.

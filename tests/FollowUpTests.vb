@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class FollowUpTests
     Implements IDisposable
     Private ReadOnly Form As frmfollowupcall
@@ -23,10 +21,6 @@ Public Class FollowUpTests
     End Sub
 
     ' A click on a grid row, as the mouse raises it.
-    Private Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(1)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
-    End Sub
 
     ' Picks the customer through the pop-up search, then the employee, tomorrow at 10:00, and saves.
     Private Sub Schedule()

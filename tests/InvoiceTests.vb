@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class InvoiceTests
     Implements IDisposable
     Private Form As frmInvoice
@@ -8,20 +6,14 @@ Public Class InvoiceTests
     ' invoices is open only in a higher edition: the tests open it for themselves.
     Public Sub New()
         FreshDatabase("invoice")
-        Run("insert into Treatments(treat_name,treat_price,Category,Code) values('SOUP',5,1,'S1'),('STEAK',20,2,'M1')")
-        Run("update Setup set Setup_Tax1=10,Setup_Tax2=5,Setup_Delivery=10,Setup_Service=20")
+        Scalar("insert into Treatments(treat_name,treat_price,Category,Code) values('SOUP',5,1,'S1'),('STEAK',20,2,'M1')")
+        Scalar("update Setup set Setup_Tax1=10,Setup_Tax2=5,Setup_Delivery=10,Setup_Service=20")
         MoSch.Access_Invoices = True
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         MoSch.Access_Invoices = False
         Global.RestaurantGate.My.MyProject.Forms.Main.Close()
-    End Sub
-
-    Private Sub Run(ByVal sql As String)
-        State()
-        cmd.CommandText = sql
-        cmd.ExecuteNonQuery()
     End Sub
 
     ' The first row the query gives, its values joined by "|".
@@ -40,14 +32,6 @@ Public Class InvoiceTests
     End Sub
 
     ' A click on a row of a grid, or on a picture, as the mouse raises it.
-    Private Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(1)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
-    End Sub
-
-    Private Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     ' A take-away for the new customer Ann: two soups and a steak, delivery and service, 10%
     ' discount, 20 paid, as the given type; then Save.
@@ -74,7 +58,7 @@ Public Class InvoiceTests
     <InlineData(0, "34.5|40.99|20|20.99|2|3|1.5|3.726|6.21")>
     <InlineData(1, "34.65|41.16|20|21.16|2|3|1.65|3.7422|6.237")>
     Public Sub ANewInvoiceSavesItsTotalsPaymentAndLinesAndLoadsBack(ByVal taxType As Integer, ByVal saved As String)
-        Run("update Setup set Setup_Tax_Type=" & taxType)
+        Scalar("update Setup set Setup_Tax_Type=" & taxType)
         Open()
         NewOrder()
         Assert.Equal(msgSuccess, LastMessage())
@@ -190,7 +174,7 @@ Public Class InvoiceTests
         Open()
         NewOrder()
         For i As Integer = 2 To 10
-            Run("insert into Invoices(inv_number,inv_date) values('" & i & "','" & Format(Date.Today, "yyyy-MM-dd") & "')")
+            Scalar("insert into Invoices(inv_number,inv_date) values('" & i & "','" & Format(Date.Today, "yyyy-MM-dd") & "')")
         Next
         Form.cmdClear.PerformClick()
         NewOrder()

@@ -16,11 +16,6 @@ Public Class MenuTests
         Forms.Main.Close()
     End Sub
 
-    Private Function Scalar(ByVal sql As String) As Object
-        State()
-        cmd.CommandText = sql
-        Return cmd.ExecuteScalar()
-    End Function
 
     Private Function Open(Optional ByVal mode As Integer = 1, Optional ByVal prefix As String = "") As frmTreatment
         Scalar("update Setup set setup_menu_file_no=" & mode & ", setup_menu_file_prefix='" & prefix & "'")

@@ -24,6 +24,24 @@ Public Module Ui
         Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
     End Function
 
+    ' A statement on the program's own connection; the first value it returns.
+    Public Function Scalar(ByVal sql As String) As Object
+        State()
+        cmd.CommandText = sql
+        Return cmd.ExecuteScalar()
+    End Function
+
+    ' A mouse click on a control that has no PerformClick.
+    Public Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' A mouse click on a grid row.
+    Public Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(1)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
+    End Sub
+
     Private Sub Poll(ByVal state As Object)
         Try
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
