@@ -33,7 +33,6 @@ Namespace Global.System.Data.OleDb
         Public Sub Open()
             Dim path As String = Regex.Match(ConnectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase).Groups(1).Value.Replace("\", "/")
             Dim isNew As Boolean = Not File.Exists(path)
-            Jet.RegisterFunctions()
             Inner = New SqliteConnection("Data Source=" & path & ";Version=3")
             Inner.Open()
             If isNew Then
@@ -184,10 +183,9 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
-    ' What the Jet engine does that SQLite does not: its SQL dialect, its date forms and functions.
+    ' What the Jet engine does that SQLite does not: its SQL dialect and its date forms.
     Friend Module Jet
         Private Const IsoFormat As String = "yyyy-MM-dd HH:mm:ss"
-        Private registered As Boolean
 
         ' A date or time written in the current culture's short or general form, or Nothing.
         Private Function ParseLocal(ByVal text As String) As String
@@ -234,10 +232,5 @@ Namespace Global.System.Data.OleDb
             If top.Success Then s = s.Remove(top.Groups(2).Index - 4, top.Groups(2).Length + 5).TrimEnd().TrimEnd(";"c) & " LIMIT " & top.Groups(2).Value
             Return s
         End Function
-
-        Public Sub RegisterFunctions()
-            If registered Then Return
-            registered = True
-        End Sub
     End Module
 End Namespace
