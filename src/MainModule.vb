@@ -43,7 +43,7 @@ Module MainModule
         ClearReport()
     End Sub
 
-    ' The screens' shared set-up: the message-box titles, the button colours, a screen opening
+    ' The screens' shared set-up: the message-box titles, a screen opening
     ' inside Main, the date format chosen in setup, and the combo helpers.
     Public Company As String = "RestaurantGate"
     Public Employer As String
