@@ -75,10 +75,9 @@ Partial Public Class frmClinicData
 
     Private Sub txtPostal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPostal.TextChanged
         txtPostal.Text = UCase(txtPostal.Text)
-        ' Assigning Text inside TextChanged moves the caret to the start, and sending End puts it
-        ' back so typing continues at the end. Reassigning the same text raises no further
-        ' TextChanged.
-        SendKeys.Send("{End}")
+        ' Assigning Text inside TextChanged moves the caret to the start; putting it back at the
+        ' end lets typing continue there. Reassigning the same text raises no further TextChanged.
+        txtPostal.SelectionStart = txtPostal.Text.Length
     End Sub
 
     Private Sub cmdAddCurr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -264,10 +264,10 @@ Partial Public Class frmPatFile
     End Sub
 
     Private Sub txtZip_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZip.TextChanged
-        ' Replacing Text moves the caret to the start. Sending End puts it back so typing
-        ' continues at the end.
+        ' Replacing Text moves the caret to the start. Putting it back at the end lets typing
+        ' continue there.
         txtZip.Text = UCase(txtZip.Text)
-        SendKeys.Send("{End}")
+        txtZip.SelectionStart = txtZip.Text.Length
     End Sub
 
     ''' <summary>

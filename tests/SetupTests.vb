@@ -74,6 +74,16 @@ Public Class SetupTests
         Assert.Equal({"US Dollar($)"}, f.cmbCurrency.Items.Cast(Of Object).Select(Function(i) i.ToString()))
     End Sub
 
+    ' Typed a key at a time at the caret, the postal code comes out upper-cased in the order typed.
+    <Fact>
+    Public Sub ThePostalCodeIsUpperCasedAsItIsTyped()
+        Dim f As frmClinicData = OpenSetup()
+        For Each c As Char In "po1 2ab"
+            f.txtPostal.SelectedText = c
+        Next
+        Assert.Equal("PO1 2AB", f.txtPostal.Text)
+    End Sub
+
     <Fact>
     Public Sub SaveRefusesABlankCompanyNameAndAPrefixModeWithoutPrefix()
         Dim f As frmClinicData = OpenSetup()
