@@ -19,7 +19,7 @@ Partial Public Class frmClinicData
             Cursor = Cursors.Default
             Exit Sub
         End If
-        pbLogo.ImageLocation = FilePath
+        pbLogo.Load(FilePath)
         ' The logo is copied only when the database is not the default CompanyGate08.mdb in the
         ' application folder. The copy goes beside that database, replaces any file with the same
         ' name, and FilePath then points at the copy.
