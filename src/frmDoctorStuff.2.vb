@@ -293,6 +293,7 @@ Partial Public Class frmDoctorStuff
         ApplyFormat(Dtpickerfrom)
         ApplyFormat(Dtpickerto)
         Err.Clear()
+        HolidayId = 0
         HolidaysGrid()
     End Sub
 

@@ -129,6 +129,18 @@ Public Class EmployeeTests
         Assert.Equal(1, Form.GrdHolidays.Rows.Count)
     End Sub
 
+    ' Clear leaves no holiday picked, so a Delete after it deletes none.
+    <Fact>
+    Public Sub DeleteAfterClearDeletesNoHoliday()
+        Form.txtname.Text = "New Year"
+        Form.clbDoctors.SetItemChecked(1, True)
+        Form.Button23.PerformClick()
+        ClickRow(Form.GrdHolidays, 0)
+        Form.Button25.PerformClick()
+        Form.Button22.PerformClick()
+        Assert.Equal(1L, Scalar("select count(*) from Holidays"))
+    End Sub
+
     <Fact>
     Public Sub SaveRefusesNoTitleAndNoZoneChecked()
         Form.cmdSave.PerformClick()
