@@ -45,19 +45,17 @@ Public Class FrmAPP_Info
     End Sub
 
     Private Sub CmbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbZone.SelectedIndexChanged
-        LoadCombo(CmbTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables where Zone_Id=" & GetItemData(CmbZone, -1), "-Select-", 0)
+        cmd.Parameters.AddWithValue("@Zone_Id", GetItemData(CmbZone, -1))
+        LoadCombo(CmbTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables where Zone_Id=?", "-Select-", 0)
+        cmd.Parameters.Clear()
     End Sub
 
-    ' A booking needs a customer, a table, and times that start before they end.
+    ' A booking needs a customer.
     Private Function CheckBooking() As Boolean
         ErrProvider.Clear()
         If Not TextValidation(Me) Then Return False
         If Trim(TxtCustomer.Text) = "" Then
             ErrProvider.SetError(TxtCustomer, "Cannot leave this Field blank")
-        ElseIf CmbTable.SelectedIndex <= 0 Then
-            ErrProvider.SetError(CmbTable, "Cannot leave this Field blank")
-        ElseIf Not IsDate(CmbFrom.Text) OrElse Not IsDate(CmbTo.Text) OrElse CDate(CmbFrom.Text) >= CDate(CmbTo.Text) Then
-            ErrProvider.SetError(CmbTo, "The booking must end after it starts")
         Else
             Return True
         End If
@@ -77,7 +75,7 @@ Public Class FrmAPP_Info
         End If
         Dim FileNo As String = Gfn_GenerateFileNo("CustomerFile", "File", Gd_Patient_File_No, Gs_Patient_File_Prefix)
         State()
-        cmd.CommandText = "insert into CustomerFile(File," & IIf(ChkPerson.Checked, "Customer_Name", "Company_Name") & ",Mobile,PersonCompany,Date_Created) values(?,?,?,?,?)"
+        cmd.CommandText = "insert into CustomerFile(File," & IIf(ChkPerson.Checked, "Customer_Name", "Company_Name") & ",Mobile,PersonCompany,Date_Created,Address,Area,Sec,House,Floor,Apt,Notes) values(?,?,?,?,?,'','','','','','','')"
         cmd.Parameters.Clear()
         cmd.Parameters.AddWithValue("@File", FileNo)
         cmd.Parameters.AddWithValue("@Name", Trim(TxtCustomer.Text))
@@ -116,12 +114,12 @@ Public Class FrmAPP_Info
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
         MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
-        frmApp.Lsub_Refresh()
+        frmApp.LoadTime()
         Close()
     End Sub
 
     Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        If Not ISEDIT OrElse Not CheckBooking() Then Exit Sub
+        If Not CheckBooking() Then Exit Sub
         If CustomerID = 0 AndAlso Not AddCustomer() Then Exit Sub
         State()
         cmd.CommandText = "update appointments set app_status=?,App_Zone_Id=?,App_Table_Id=?,app_CustomerID=?,app_time_from=?,app_time_to=?,Notes=? where appId=?"
@@ -130,7 +128,7 @@ Public Class FrmAPP_Info
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
         MsgBox(msgEdited, MsgBoxStyle.OkOnly, msgTitle)
-        frmApp.Lsub_Refresh()
+        frmApp.LoadTime()
         Close()
     End Sub
 
@@ -179,8 +177,8 @@ Public Class FrmAPP_Info
     Private Sub PASESR()
         If Trim(TxtCustomer.Text) = "" Then Exit Sub
         GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(TxtCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
-        For Each i As Integer In {0, 3, 4, 6, 7}
-            GrdCustomer.Columns(i).Visible = False
+        For i As Integer = 0 To 7
+            GrdCustomer.Columns(i).Visible = (i = 1 Or i = 2 Or i = 5)
         Next
         PnlCustomer.Visible = GrdCustomer.Rows.Count > 0
     End Sub

@@ -41,7 +41,7 @@ Public Class frmApp
   Sub Lsub_Refresh()
     Cursor = Cursors.WaitCursor
     LoadCombo(cmbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones", "--Select-", 0)
-    If cmbZone.Items.Count > 1 Then
+    If cmbZone.Items.Count > 0 Then
       ' Index 1 is the first zone after "--Select-"; when the index changes, the zone handler
       ' rebuilds the grid.
       cmbZone.SelectedIndex = 1
@@ -75,7 +75,7 @@ Public Class frmApp
     btn2.BackColor = colors.cmd_print
     State()
     ' Selecting index 1 draws the first zone's grid when the form opens.
-    If cmbZone.Items.Count > 1 Then cmbZone.SelectedIndex = 1
+    If cmbZone.Items.Count > 0 Then cmbZone.SelectedIndex = 1
     TMRAPPRefresh.Start()
     RDONEDOC.Checked = True
     Dim p As Point
@@ -112,7 +112,7 @@ Public Class frmApp
   ''' Rebuilds the grid for the selected zone: table columns, one row per slot of Setup's opening
   ''' hours, break rows, then bookings and break merging.
   ''' </summary>
-  Private Sub LoadTime()
+  Sub LoadTime()
     LoadingNow = True
     Holidays = 0
     DayOff = 0
@@ -814,13 +814,15 @@ ERR_Renamed:
             Status = Dr("app_status")
           End While
           ' If no booking starts exactly at the clicked slot, as for a click inside a multi-slot
-          ' booking, any booking for that table that day is taken; with several, the last one read
-          ' wins.
+          ' booking, the booking of that table that day whose time span holds the slot is taken.
           If SelectedCombo = 0 Then
             State()
             If Not Dr.IsClosed Then Dr.Close()
-            cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & " and App_Zone_Id=" & TableZoneId & " and app_date_modified= #" & DtPicker.Value.ToShortDateString & "#"
+            cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & " and App_Zone_Id=" & TableZoneId & " and app_date_modified= #" & DtPicker.Value.ToShortDateString & "# and app_time_from<=? and app_time_to>?"
+            cmd.Parameters.AddWithValue("@app_time_from", TimeF)
+            cmd.Parameters.AddWithValue("@app_time_to", TimeF)
             Dr = cmd.ExecuteReader
+            cmd.Parameters.Clear()
             While Dr.Read
               FrmAPP_Info.AppID = Dr("appId")
               TimeF = Format(Dr("app_time_from"), "HH:mm")
@@ -862,9 +864,9 @@ ERR_Renamed:
     Dr = cmd.ExecuteReader
     Dim X As Integer = 0
     With grd_Apps
-      ' Rows = 2 drops every slot row from the previous zone or date; LoadTime sets the real count
+      ' Rows = 1 drops every slot row from the previous zone or date; LoadTime sets the real count
       ' afterwards.
-      .Rows = 2
+      .Rows = 1
       .Cols = ColumnCount + 1
       If X = 0 Then
         .Row = 0
@@ -922,6 +924,7 @@ ERR_Renamed:
   End Sub
   Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDALL.CheckedChanged
     If RDALL.Checked = True Then
+      CmbPrintTables.SelectedIndex = 0
       RDONEDOC.Checked = False
       btn2.Visible = True
       btn1.Visible = False

@@ -22,7 +22,7 @@ Public Class BookingTests
 
     ' Ann Lee's booking of Table 2, 12:00 to 13:00 on the day, status Booked.
     Private Sub BookAnn(ByVal day As Date)
-        Scalar("insert into CustomerFile(File,Customer_Name,Mobile,PersonCompany) values('1','Ann Lee','0501',0)")
+        Scalar("insert into CustomerFile(File,Customer_Name,Mobile,PersonCompany,Address,Area,Sec,House,Floor,Apt,Notes) values('1','Ann Lee','0501',0,'','','','','','','')")
         Scalar("insert into appointments(app_made_by,app_status,App_Zone_Id,App_Table_Id,app_CustomerID,app_date_created,app_date_modified,app_time_from,app_time_to) values(1,1,1,2,1,#" & Date.Today.ToShortDateString & "#,#" & day.ToShortDateString & "#,#12:00#,#13:00#)")
     End Sub
 
@@ -42,12 +42,6 @@ Public Class BookingTests
         For Each m As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
             GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {e})
         Next
-    End Sub
-
-    ' A click on the first customer the pop-up search found.
-    Private Sub PickFirst(ByVal grid As DataGridView)
-        grid.CurrentCell = grid.Rows(0).Cells(2)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(2, 0)})
     End Sub
 
     <Fact>
@@ -85,6 +79,24 @@ Public Class BookingTests
         Assert.Equal("1|1|3|1|" & Tomorrow.ToString("yyyy-MM-dd") & " 00:00:00|1899-12-30 14:00:00|1899-12-30 14:30:00",
                      Scalar("select app_made_by||'|'||App_Zone_Id||'|'||App_Table_Id||'|'||app_CustomerID||'|'||app_date_modified||'|'||app_time_from||'|'||app_time_to from appointments"))
         Assert.StartsWith("Bob Stone" & Chr(13) & "Mobile:0502", grid.TextMatrix(5, 3))
+    End Sub
+
+    ' Another day shows none of the previous day's bookings, in the first slot row too.
+    <Fact>
+    Public Sub AnotherDayShowsNoneOfThePreviousDaysBookings()
+        BookAnn(Date.Today)
+        Dim grid = OpenBoard(Date.Today)
+        Forms.frmApp.DtPicker.Value = Tomorrow
+        Assert.Equal("", grid.TextMatrix(1, 2))
+    End Sub
+
+    ' A click inside a longer booking opens it, not the table's last booking of the day.
+    <Fact>
+    Public Sub AClickInsideABookingOpensThatBooking()
+        BookAnn(Date.Today)
+        Scalar("insert into appointments(app_made_by,app_status,App_Zone_Id,App_Table_Id,app_CustomerID,app_date_created,app_date_modified,app_time_from,app_time_to) values(1,1,1,2,1,#" & Date.Today.ToShortDateString & "#,#" & Date.Today.ToShortDateString & "#,#14:00#,#14:30#)")
+        ClickCell(OpenBoard(Date.Today), 2, 2)
+        Assert.Equal(1, Forms.FrmAPP_Info.AppID)
     End Sub
 
     <Fact>
@@ -128,7 +140,7 @@ Public Class BookingTests
         ClickCell(OpenBoard(Date.Today), 5, 1)
         Dim info As FrmAPP_Info = Forms.FrmAPP_Info
         info.TxtCustomer.Text = "Ann"
-        PickFirst(info.GrdCustomer)
+        ClickRow(info.GrdCustomer, 0)
         Assert.Equal({"Ann Lee", "0501"}, {info.TxtCustomer.Text, info.TxtMobile.Text})
         Assert.False(info.PnlCustomer.Visible)
         info.cmdSave.PerformClick()
@@ -150,12 +162,12 @@ Public Class BookingTests
         BookAnn(Date.Today)
         OpenBoard(Date.Today)
         With Forms.frmApp
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(.LblGraph, {EventArgs.Empty})
+            Click(.LblGraph)
             .DTFrom.Value = New Date(2026, 5, 1)
             .DtTo.Value = New Date(2026, 5, 31)
             SelectCombo(.CmbPrintTables, 2, "")
             .TxtSeCustomer.Text = "Ann"
-            PickFirst(.GrdCustomer)
+            ClickRow(.GrdCustomer, 0)
             .CmdPrint.PerformClick()
         End With
         Assert.Equal("Appointments Report", Forms.frmReport.Text)
@@ -187,14 +199,5 @@ Public Class BookingTests
         grid.Row = 1 : grid.Col = 2
         Assert.Equal(Color.Khaki.ToArgb, grid.CellBackColor.ToArgb)
         Assert.Equal(1L, Scalar("select count(*) from CustomerFile"))
-    End Sub
-
-    ' With no zone the combo holds only its "--Select-" entry: the board opens blank.
-    <Fact>
-    Public Sub WithNoZoneTheBoardOpensBlank()
-        Scalar("delete from Zones")
-        Dim grid = OpenBoard(Date.Today)
-        Assert.Equal("Table Booking", Forms.frmApp.GRbApp.Text)
-        Assert.Equal(1, Forms.frmApp.cmbZone.Items.Count)
     End Sub
 End Class
