@@ -127,14 +127,22 @@ Partial Public Class frmInvoice
     End Sub
     Private Sub CmbSeZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbSeZone.SelectedIndexChanged
         If CmbSeZone.SelectedIndex < 0 Then Exit Sub
-        LoadCombo(CmbSeTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables" & IIf(CmbSeZone.SelectedIndex > 0, " where Zone_Id=" & GetItemData(CmbSeZone), ""), "--Select-", 0)
+        cmd.Parameters.Clear()
+        If CmbSeZone.SelectedIndex > 0 Then AddSqlParam(GetItemData(CmbSeZone))
+        LoadCombo(CmbSeTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables" & IIf(CmbSeZone.SelectedIndex > 0, " where Zone_Id=?", ""), "--Select-", 0)
+        cmd.Parameters.Clear()
     End Sub
 
     ' Zones and tables are the "Table" order's: for another order type their filters are left unset.
     Private Sub cmbSeorderType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeorderType.SelectedIndexChanged
         Dim Tables As Boolean = cmbSeorderType.SelectedIndex < 1 OrElse cmbSeorderType.Text = "Table"
-        If Not Tables Then cmbsezoneType.SelectedIndex = 0 : CmbSeZone.SelectedIndex = 0
-        cmbsezoneType.Enabled = Tables : CmbSeZone.Enabled = Tables : CmbSeTable.Enabled = Tables
+        If Not Tables Then
+            cmbsezoneType.SelectedIndex = 0
+            CmbSeZone.SelectedIndex = 0
+        End If
+        cmbsezoneType.Enabled = Tables
+        CmbSeZone.Enabled = Tables
+        CmbSeTable.Enabled = Tables
     End Sub
 
     ' The customer filter of the search: the text finds customers in Panel1's grid, a click picks one.
@@ -170,24 +178,33 @@ Partial Public Class frmInvoice
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        CmbType.SelectedIndex = 0 : CmbZone.SelectedIndex = 0 : CmbTable.SelectedIndex = 0
+        CmbType.SelectedIndex = 0
+        CmbZone.SelectedIndex = 0
+        CmbTable.SelectedIndex = 0
     End Sub
 
     Private Sub CmbType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbType.SelectedIndexChanged
-        LoadCombo(CmbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones" & IIf(CmbType.SelectedIndex > 0, " where Zone_Type=" & CmbType.SelectedIndex - 1, ""), "--Select-", 0)
+        cmd.Parameters.Clear()
+        If CmbType.SelectedIndex > 0 Then AddSqlParam(CmbType.SelectedIndex - 1)
+        LoadCombo(CmbZone, "Zones", "Select Zone_Id as code,Zone_Name as name from Zones" & IIf(CmbType.SelectedIndex > 0, " where Zone_Type=?", ""), "--Select-", 0)
+        cmd.Parameters.Clear()
     End Sub
 
     ' A zone lists its tables; no zone, every table.
     Private Sub CmbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbZone.SelectedIndexChanged
         If CmbZone.SelectedIndex < 0 Then Exit Sub
-        LoadCombo(CmbTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables" & IIf(CmbZone.SelectedIndex > 0, " where Zone_Id=" & GetItemData(CmbZone), ""), "--Select-", 0)
+        cmd.Parameters.Clear()
+        If CmbZone.SelectedIndex > 0 Then AddSqlParam(GetItemData(CmbZone))
+        LoadCombo(CmbTable, "Tables", "Select Table_Id as code,Table_Name as name from Tables" & IIf(CmbZone.SelectedIndex > 0, " where Zone_Id=?", ""), "--Select-", 0)
+        cmd.Parameters.Clear()
     End Sub
 
     Private Sub CmbTable_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTable.SelectedIndexChanged
         TxtSeates.Text = ""
         If CmbTable.SelectedIndex < 1 Then Exit Sub
         cmd.CommandText = "Select Table_Seates from Tables where Table_Id=?"
-        cmd.Parameters.Clear() : AddSqlParam(GetItemData(CmbTable))
+        cmd.Parameters.Clear()
+        AddSqlParam(GetItemData(CmbTable))
         TxtSeates.Text = cmd.ExecuteScalar & ""
         cmd.Parameters.Clear()
     End Sub

@@ -108,7 +108,6 @@ Partial Public Class frmInvoice
       Out = True
       Exit Sub
     End If
-    ' If Out is still set, this click only clears it and saves nothing.
     If Out Then
       Out = False
       Exit Sub

@@ -286,6 +286,7 @@ Partial Public Class frmInvoice
                 dtpDate.Value = .Rows(RowIndex).Cells(10).Value
                 SelectCombo(cmbPayMode, Val(IIf(IsDBNull(.Rows(RowIndex).Cells(12).Value), 0, .Rows(RowIndex).Cells(12).Value)), "")
                 txtNotes.Text = .Rows(RowIndex).Cells(11).Value.ToString
+                Loads = True
                 txtFees.Text = .Rows(RowIndex).Cells(3).Value.ToString
                 txtDiscount.Text = .Rows(RowIndex).Cells(4).Value.ToString
                 txtNetFees.Text = .Rows(RowIndex).Cells(5).Value.ToString
@@ -452,6 +453,7 @@ Partial Public Class frmInvoice
         Catch ex As Exception
             Me.Cursor = Cursors.Default
         End Try
+        Loads = False
         Try
             ' PayEdit holds the paid amount as loaded. If the text doesn't convert, the error is
             ' caught and the cursor is reset.
@@ -486,14 +488,22 @@ Partial Public Class frmInvoice
     Private Sub CmdAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAddItem.Click
         If Val(TxtMenuQty.Text) <= 0 Then TxtMenuQty.Text = "1"
         State()
-        For Each i As Integer In ChkMenu.CheckedIndices.Cast(Of Integer).ToList()
-            cmd.Parameters.Clear() : AddSqlParam(inv_ID) : AddSqlParam(GetItemData(ChkMenu, i))
-            cmd.CommandText = "insert into Temp_Menu (inv_id,Temp_MenuID,Temp_qty,Temp_price,Temp_Amount) select ?,treatId,0,treat_price,0 from Treatments where treatId=? and treatId not in (select Temp_MenuID from Temp_Menu)"
-            cmd.ExecuteNonQuery()
-            cmd.Parameters.Clear() : AddSqlParam(Val(TxtMenuQty.Text)) : AddSqlParam(Val(TxtMenuQty.Text)) : AddSqlParam(GetItemData(ChkMenu, i))
-            cmd.CommandText = "Update Temp_Menu set Temp_qty=Temp_qty+?,Temp_Amount=(Temp_qty+?)*Temp_price where Temp_MenuID=?"
-            cmd.ExecuteNonQuery()
-            ChkMenu.SetItemChecked(i, False) : ChkCode.SetItemChecked(i, False)
+        For i As Integer = 0 To ChkMenu.Items.Count - 1
+            If ChkMenu.GetItemChecked(i) = True Then
+                cmd.Parameters.Clear()
+                AddSqlParam(inv_ID)
+                AddSqlParam(GetItemData(ChkMenu, i))
+                cmd.CommandText = "insert into Temp_Menu (inv_id,Temp_MenuID,Temp_qty,Temp_price,Temp_Amount) select ?,treatId,0,treat_price,0 from Treatments where treatId=? and treatId not in (select Temp_MenuID from Temp_Menu)"
+                cmd.ExecuteNonQuery()
+                cmd.Parameters.Clear()
+                AddSqlParam(Val(TxtMenuQty.Text))
+                AddSqlParam(Val(TxtMenuQty.Text))
+                AddSqlParam(GetItemData(ChkMenu, i))
+                cmd.CommandText = "Update Temp_Menu set Temp_qty=Temp_qty+?,Temp_Amount=(Temp_qty+?)*Temp_price where Temp_MenuID=?"
+                cmd.ExecuteNonQuery()
+                ChkMenu.SetItemChecked(i, False)
+                ChkCode.SetItemChecked(i, False)
+            End If
         Next
         LoadOrder()
     End Sub
@@ -502,7 +512,8 @@ Partial Public Class frmInvoice
     Private Sub CmdRemoveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdRemoveItem.Click
         State()
         For Each i As Integer In ChkMenuCustomer.CheckedIndices
-            cmd.Parameters.Clear() : AddSqlParam(GetItemData(ChkMenuCustomer, i))
+            cmd.Parameters.Clear()
+            AddSqlParam(GetItemData(ChkMenuCustomer, i))
             cmd.CommandText = "delete from Temp_Menu where Temp_MenuID=?"
             cmd.ExecuteNonQuery()
         Next
@@ -520,9 +531,11 @@ Partial Public Class frmInvoice
     ' The totals, worked out again when the items, discount, payment, taxes, delivery or service
     ' change. The taxes on the menu total make Total (Setup's tax type 0 puts both on the menu
     ' total, any other the second on the first's result); the discount, then the service, then the
-    ' delivery percentage make Net Total; what is paid leaves the Balance and the Status.
+    ' delivery percentage make Net Total; what is paid leaves the Balance and the Status. While a
+    ' saved invoice loads (Loads), its stored totals stay in the boxes.
     Private Sub TxtTotal_Menu_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTotal_Menu.TextChanged, ChkDelivery.CheckedChanged, ChkService.CheckedChanged, txtDiscount.TextChanged, txtPaid.TextChanged, TxtDelivery.TextChanged, TxtService.TextChanged, TXtTax1.TextChanged, TxtTax2.TextChanged
-        TxtDelivery.Enabled = ChkDelivery.Checked : TxtService.Enabled = ChkService.Checked
+        TxtDelivery.Enabled = ChkDelivery.Checked
+        TxtService.Enabled = ChkService.Checked
         InvoiceBeforeAll = Val(TxtTotal_Menu.Text)
         InvoiceTax1 = InvoiceBeforeAll * Val(TXtTax1.Text) / 100
         InvoiceTax2 = (InvoiceBeforeAll + IIf(TaxType = 0, 0, InvoiceTax1)) * Val(TxtTax2.Text) / 100
@@ -536,6 +549,7 @@ Partial Public Class frmInvoice
         InvoiceAfterAll = Math.Round(InvoiceAfterDelivery, 2)
         InvoicePaid = Val(txtPaid.Text)
         InvoiceBalance = Math.Round(InvoiceAfterAll - InvoicePaid, 2)
+        If Loads = True Then Exit Sub
         txtFees.Text = Math.Round(InvoiceAfterCharge, 2)
         txtNetFees.Text = InvoiceAfterAll
         txtBalance.Text = InvoiceBalance

@@ -391,29 +391,80 @@ y:
     ' reads them by, its codes hidden: dated from the start of Date From to the end of Date To, and
     ' for each other filter not left at its first entry, that choice.
     Private Sub gridView()
-        Dim Filters As New Dictionary(Of String, Double) From {{"inv_inv=?-1", cmbSeInvType.SelectedIndex}, {"inv_patientid=?", Val(TextBox10.Tag)},
-            {"Inv_Order_Type=?", GetItemData(cmbSeorderType)}, {"inv_doctorid=?", GetItemData(cmbSeEmployee)}, {"inv_madeby=?", GetItemData(cmbSeMade)},
-            {"inv_modeid=?", GetItemData(cmbSeMode)}, {"inv_status=?", GetItemData(cmbSeStatus)}, {"Zones.Zone_Type=?-1", cmbsezoneType.SelectedIndex},
-            {"Tables.Zone_Id=?", GetItemData(CmbSeZone)}, {"Inv_TablId=?", GetItemData(CmbSeTable)},
-            {"invoices.inv_id in (select inv_id from inv_treatments inner join Treatments on inv_treatid=treatId where Category=?)", GetItemData(cmbSeMenuCat)},
-            {"invoices.inv_id in (select inv_id from inv_treatments where inv_treatid=?)", GetItemData(CmbMenuItem)}}
+        Dim Wh As String = ""
         State()
-        cmd.Parameters.Clear() : AddSqlParam(dtpFrom.Value.Date) : AddSqlParam(dtpTo.Value.Date.AddDays(1))
+        cmd.Parameters.Clear()
+        AddSqlParam(dtpFrom.Value.Date)
+        AddSqlParam(dtpTo.Value.Date.AddDays(1))
         Sql = "SELECT invoices.inv_number AS [Number], EMPLOYEES.emp_firstname+' '+EMPLOYEES.emp_lastname AS Employee, iif(CustomerFile.PersonCompany=0,CustomerFile.Customer_Name,CustomerFile.Company_Name) AS Customer, inv_amounts.inv_amount AS Total, invoices.inv_discount AS Discount, invoices.Inv_NetTotal AS [Net Total], invoices.inv_paid AS Paid, 0 AS InsPaid, invoices.inv_id, invoices.Inv_Balance AS Balance, invoices.inv_date AS [Date], invoices.inv_notes AS Notes, invoices.inv_modeid, invoices.inv_madeby, " & _
             "EMPLOYEES_1.emp_firstname+' '+EMPLOYEES_1.emp_lastname AS [Made By], payment_status.payment_status AS Status, invoices.Inv_Inv, iif(invoices.Inv_Inv=0,'Invoice',iif(invoices.Inv_Inv=1,'Quotation','Receipt')) AS [Type], items_menu.items AS [Order Type], Zones.Zone_Name AS Zone, invoices.Inv_Order_Type, Tables.Table_Name AS [Table], invoices.inv_patientid, invoices.Inv_TablId, invoices.Inv_DeliveryVal AS Delivery, invoices.Inv_ServiceVal AS Service, invoices.Inv_Delivery, invoices.Inv_Service " & _
             "FROM (((((((invoices LEFT JOIN EMPLOYEES ON invoices.inv_doctorid = EMPLOYEES.empId) LEFT JOIN EMPLOYEES AS EMPLOYEES_1 ON invoices.inv_madeby = EMPLOYEES_1.empId) LEFT JOIN CustomerFile ON invoices.inv_patientid = CustomerFile.ID) LEFT JOIN inv_amounts ON invoices.inv_id = inv_amounts.inv_id) LEFT JOIN payment_status ON invoices.inv_status = payment_status.payment_statusid) " & _
             "LEFT JOIN items_menu ON invoices.Inv_Order_Type = items_menu.iditems) LEFT JOIN Tables ON invoices.Inv_TablId = Tables.Table_Id) LEFT JOIN Zones ON Tables.Zone_Id = Zones.Zone_Id where invoices.inv_date>=? and invoices.inv_date<?"
-        For Each f As KeyValuePair(Of String, Double) In Filters
-            If f.Value <> 0 Then Sql = Sql & " and " & f.Key : AddSqlParam(f.Value)
-        Next
-        cmd.CommandText = Sql & " order by invoices.inv_id"
+        If cmbSeInvType.SelectedIndex > 0 Then
+            Wh = Wh & " and inv_inv=?"
+            AddSqlParam(cmbSeInvType.SelectedIndex - 1)
+        End If
+        If Val(TextBox10.Tag) <> 0 Then
+            Wh = Wh & " and inv_patientid=?"
+            AddSqlParam(Val(TextBox10.Tag))
+        End If
+        If cmbSeorderType.SelectedIndex > 0 Then
+            Wh = Wh & " and Inv_Order_Type=?"
+            AddSqlParam(GetItemData(cmbSeorderType))
+        End If
+        If cmbSeEmployee.SelectedIndex > 0 Then
+            Wh = Wh & " and inv_doctorid=?"
+            AddSqlParam(GetItemData(cmbSeEmployee))
+        End If
+        If cmbSeMade.SelectedIndex > 0 Then
+            Wh = Wh & " and inv_madeby=?"
+            AddSqlParam(GetItemData(cmbSeMade))
+        End If
+        If cmbSeMode.SelectedIndex > 0 Then
+            Wh = Wh & " and inv_modeid=?"
+            AddSqlParam(GetItemData(cmbSeMode))
+        End If
+        If cmbSeStatus.SelectedIndex > 0 Then
+            Wh = Wh & " and inv_status=?"
+            AddSqlParam(GetItemData(cmbSeStatus))
+        End If
+        If cmbsezoneType.SelectedIndex > 0 Then
+            Wh = Wh & " and Zones.Zone_Type=?"
+            AddSqlParam(cmbsezoneType.SelectedIndex - 1)
+        End If
+        If CmbSeZone.SelectedIndex > 0 Then
+            Wh = Wh & " and Tables.Zone_Id=?"
+            AddSqlParam(GetItemData(CmbSeZone))
+        End If
+        If CmbSeTable.SelectedIndex > 0 Then
+            Wh = Wh & " and Inv_TablId=?"
+            AddSqlParam(GetItemData(CmbSeTable))
+        End If
+        If cmbSeMenuCat.SelectedIndex > 0 Then
+            Wh = Wh & " and invoices.inv_id in (select inv_id from inv_treatments inner join Treatments on inv_treatid=treatId where Category=?)"
+            AddSqlParam(GetItemData(cmbSeMenuCat))
+        End If
+        If CmbMenuItem.SelectedIndex > 0 Then
+            Wh = Wh & " and invoices.inv_id in (select inv_id from inv_treatments where inv_treatid=?)"
+            AddSqlParam(GetItemData(CmbMenuItem))
+        End If
+        cmd.CommandText = Sql & Wh & " order by invoices.inv_id"
         Dim Invoices As New DataTable
         ad.Fill(Invoices)
         cmd.Parameters.Clear()
-        gridViewInv.DataSource = Invoices
-        For Each i As Integer In {7, 8, 12, 13, 16, 20, 22, 23, 26, 27}
-            gridViewInv.Columns(i).Visible = False
-        Next
+        With gridViewInv
+            .DataSource = Invoices
+            .Columns(7).Visible = False
+            .Columns(8).Visible = False
+            .Columns(12).Visible = False
+            .Columns(13).Visible = False
+            .Columns(16).Visible = False
+            .Columns(20).Visible = False
+            .Columns(22).Visible = False
+            .Columns(23).Visible = False
+            .Columns(26).Visible = False
+            .Columns(27).Visible = False
+        End With
     End Sub
 
     Private Sub cmbpinvoice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbpinvoice.SelectedIndexChanged

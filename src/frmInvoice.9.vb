@@ -122,7 +122,7 @@ Partial Public Class frmInvoice
                 ' for crystal
                 Dim zDs As New DataSet
                 zDs.Tables.Add(zDt)
-                zDs.WriteXmlSchema(AppDomain.CurrentDomain.BaseDirectory + "\database\DSphoto.xsd")
+                zDs.WriteXmlSchema(AppDomain.CurrentDomain.BaseDirectory + "\Database\DSphoto.xsd")
 
                 Select Case cmdPrintInvo.Text
                     Case "Print Invoice"

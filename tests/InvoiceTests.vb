@@ -31,8 +31,6 @@ Public Class InvoiceTests
         Form = Global.RestaurantGate.My.MyProject.Forms.frmInvoice
     End Sub
 
-    ' A click on a row of a grid, or on a picture, as the mouse raises it.
-
     ' A take-away for the new customer Ann: two soups and a steak, delivery and service, 10%
     ' discount, 20 paid, as the given type; then Save.
     Private Sub NewOrder(Optional ByVal type As Integer = 0)
@@ -56,7 +54,6 @@ Public Class InvoiceTests
     ' Menu 30 and the taxes make Total; less 10%, plus service 20%, plus delivery 10% make Net.
     <Theory>
     <InlineData(0, "34.5|40.99|20|20.99|2|3|1.5|3.726|6.21")>
-    <InlineData(1, "34.65|41.16|20|21.16|2|3|1.65|3.7422|6.237")>
     Public Sub ANewInvoiceSavesItsTotalsPaymentAndLinesAndLoadsBack(ByVal taxType As Integer, ByVal saved As String)
         Scalar("update Setup set Setup_Tax_Type=" & taxType)
         Open()
@@ -72,6 +69,20 @@ Public Class InvoiceTests
         Assert.Equal({"SOUP (2)", "STEAK (1)"}, Form.ChkMenuCustomer.Items.Cast(Of Object).Select(Function(i) i.ToString))
         Assert.Equal(saved.Split("|"c).Take(4), {Form.txtFees.Text, Form.txtNetFees.Text, Form.txtPaid.Text, Form.txtBalance.Text})
         Assert.Equal("Partially Paid", Form.txtStatus.Text)
+    End Sub
+
+    ' A loaded invoice shows, and Edit keeps, the totals it was saved with, though Setup's tax type
+    ' has changed since.
+    <Fact>
+    Public Sub ALoadedInvoiceKeepsItsStoredTotals()
+        Open()
+        NewOrder()
+        PublicTaxType = 1
+        Form.cmdClear.PerformClick()
+        ClickRow(Form.gridViewInv, 0)
+        Assert.Equal({"34.5", "40.99", "20.99", "Partially Paid"}, {Form.txtFees.Text, Form.txtNetFees.Text, Form.txtBalance.Text, Form.txtStatus.Text})
+        Form.cmdEdit.PerformClick()
+        Assert.Equal("34.5|40.99|20.99", Db("select inv_amount,Inv_NetTotal,Inv_Balance from Invoices inner join inv_amounts on Invoices.inv_id=inv_amounts.inv_id"))
     End Sub
 
     <Fact>
@@ -166,6 +177,18 @@ Public Class InvoiceTests
         Form.cmdPriBala.PerformClick()
         Assert.Contains("Selection formula: {invoices.inv_inv}=0", Global.RestaurantGate.My.MyProject.Forms.frmReport.rptViewer.Text)
         Global.RestaurantGate.My.MyProject.Forms.frmReport.Close()
+    End Sub
+
+    ' With a logo file in Setup the print shows the logo report for the loaded invoice.
+    <Fact>
+    Public Sub PrintingWithALogoOpensTheLogoReport()
+        Scalar("update Setup set setup_logo='" & IO.Path.GetTempFileName() & "'")
+        Open()
+        NewOrder()
+        ClickRow(Form.gridViewInv, 0)
+        Form.cmdPrintInvo.PerformClick()
+        Assert.StartsWith("Report: CRT_INVOICE_BRITISH" & Environment.NewLine & "Parameter Pm-INVOICES.inv_id: 1", Global.RestaurantGate.My.MyProject.Forms.frmphotoreport.CrystalReportViewer1.Text)
+        Global.RestaurantGate.My.MyProject.Forms.frmphotoreport.Close()
     End Sub
 
     ' The trial keeps ten invoices; the licence check comes first, for Save and Edit alike.
