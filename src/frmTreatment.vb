@@ -101,9 +101,10 @@ Partial Public Class frmTreatment
         LoadCombo(CbSeService, "Treatments", "select treatid as code,treat_name as name from Treatments order by treat_name", "-Select-", 0)
         LoadCombo(cmbSeSpeciality, "menu_category", "select CatId as code,Exp_Name as name from menu_category order by Exp_Name", "-Select-", 0)
         LoadCombo(cmorder, "items_menu", "select iditems as code,items as name from items_menu order by items", "-Select-", 0)
-        For Each c As ComboBox In New ComboBox() {cmbIns, cmbSeIns, cmbGroups, cmbSeGroups}
-            c.Items.Add(New MyList("-Select-", 0))
-        Next
+        cmbIns.Items.Add(New MyList("-Select-", 0))
+        cmbSeIns.Items.Add(New MyList("-Select-", 0))
+        cmbGroups.Items.Add(New MyList("-Select-", 0))
+        cmbSeGroups.Items.Add(New MyList("-Select-", 0))
         cmdClear_Click(sender, e)
     End Sub
 
@@ -116,16 +117,20 @@ Partial Public Class frmTreatment
     Private Sub subGridView()
         Dim Wh As String = ""
         Gs_SelectionFormula = ""
+        cmd.Parameters.Clear()
         If CbSeService.SelectedIndex > 0 Then
-            Wh = " and Treatments.treatId=" & GetItemData(CbSeService)
+            Wh = " and Treatments.treatId=?"
+            cmd.Parameters.AddWithValue("?", GetItemData(CbSeService))
             Gs_SelectionFormula = " and {Treatments.treatId}=" & GetItemData(CbSeService)
         End If
         If cmbSeSpeciality.SelectedIndex > 0 Then
-            Wh = Wh & " and Treatments.Category=" & GetItemData(cmbSeSpeciality)
+            Wh = Wh & " and Treatments.Category=?"
+            cmd.Parameters.AddWithValue("?", GetItemData(cmbSeSpeciality))
             Gs_SelectionFormula = Gs_SelectionFormula & " and {Treatments.Category}=" & GetItemData(cmbSeSpeciality)
         End If
         If cmorder.SelectedIndex > 0 Then
-            Wh = Wh & " and Treatments.treatId in (select Treate_Id from Treate_Spec where Spec_Id=" & GetItemData(cmorder) & ")"
+            Wh = Wh & " and Treatments.treatId in (select Treate_Id from Treate_Spec where Spec_Id=?)"
+            cmd.Parameters.AddWithValue("?", GetItemData(cmorder))
             Gs_SelectionFormula = Gs_SelectionFormula & " and {Treate_Spec.Spec_Id}=" & GetItemData(cmorder)
         End If
         If Gs_SelectionFormula <> "" Then Gs_SelectionFormula = Mid(Gs_SelectionFormula, 6)
@@ -135,6 +140,7 @@ Partial Public Class frmTreatment
             "Treatments.treat_name as Menu, Treatments.treat_price as Price, Treatments.T_S_Id as [Order Types] " & _
             "from Treatments left join menu_category on Treatments.Category = menu_category.CatId where 1=1" & Wh & " order by Treatments.treat_name"
         ad.Fill(dt)
+        cmd.Parameters.Clear()
         gridTreatment.DataSource = dt
     End Sub
 
@@ -152,7 +158,10 @@ Partial Public Class frmTreatment
             nodesParentID(nodesCount) = Dr("Exp_Parent")
             nodesText(nodesCount) = Dr("Exp_Name")
             nodesCode(nodesCount) = Dr("Exp_Code")
-            Dim node As New TreeNode(nodesText(nodesCount)) With {.Name = nodesID(nodesCount), .Tag = nodesCode(nodesCount).Split("."c).Last}
+            Dim node As New TreeNode(nodesText(nodesCount))
+            node.Name = nodesID(nodesCount)
+            Dim parts() As String = Split(nodesCode(nodesCount), ".")
+            node.Tag = parts(UBound(parts))
             Dim parents() As TreeNode = tv.Nodes.Find(nodesParentID(nodesCount), True)
             If parents.Length > 0 Then parents(0).Nodes.Add(node) Else tv.Nodes.Add(node)
         End While

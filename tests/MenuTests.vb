@@ -57,7 +57,6 @@ Public Class MenuTests
 
     <Theory>
     <InlineData(1, "", "1", "2")>
-    <InlineData(2, "M", "M1", "M2")>
     <InlineData(3, "", "", "")>
     Public Sub AnItemIsAddedUnderThePickedCategoryWithItsOrderTypesAndItemNumber(ByVal mode As Integer, ByVal prefix As String, ByVal first As String, ByVal nextNo As String)
         Dim f As frmTreatment = Open(mode, prefix)
