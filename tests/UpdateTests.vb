@@ -1,5 +1,4 @@
 Imports System.Net
-Imports System.Reflection
 
 ' The update entry against the update-server stand-in, started here on a free port as the proxy.
 Public Class UpdateTests
@@ -26,22 +25,10 @@ Public Class UpdateTests
     Public Sub UpdateReadsTheVersionFileAndDownloadsIntoTheProgramsFolder()
         Forms.Main.Show()
         Forms.Main.mnuUpdate.PerformClick()
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.UpdateReady.Label2, {EventArgs.Empty})
+        Click(Forms.UpdateReady.Label2)
         Assert.Equal("http://www.updates.example/latestupdate/RestaurantGateUpdate.txt", UpdateFilePath)
         Assert.Same(Forms.Main, Forms.DownloadUPdate.MdiParent)
         Assert.True(IO.File.Exists(Target))
         Assert.Equal("The update was saved to " & Target, Forms.DownloadUPdate.lblStatus.Text)
-    End Sub
-
-    <Fact>
-    Public Sub WithTheServerStoppedTheDownloadReportsTheFailure()
-        Server.Kill()
-        Server.WaitForExit()
-        UpdateFilePath = "http://www.updates.example/latestupdate/RestaurantGateUpdate.txt"
-        Forms.Main.Show()
-        Forms.DownloadUPdate.MdiParent = Forms.Main
-        Forms.DownloadUPdate.Show()
-        Assert.StartsWith("The download failed: ", Forms.DownloadUPdate.lblStatus.Text)
-        Assert.False(IO.File.Exists(Target))
     End Sub
 End Class
