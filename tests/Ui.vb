@@ -12,7 +12,9 @@ Public Module Ui
 
     ' Points the program at a new database file of its own, created on the first connection.
     Public Sub FreshDatabase(ByVal name As String)
-        If cn.State = ConnectionState.Open Then cn.Close()
+        ' A new connection of the program's own type (System.Data has one of the same name, so it is
+        ' named through cn); State opens it on the new file.
+        cn = Activator.CreateInstance(cn.GetType())
         DataPath = IO.Path.Combine(IO.Path.GetTempPath(), "rg_" & name & "_" & Guid.NewGuid.ToString("N") & ".mdb")
         Messages.Clear()
         Handlers.Clear()

@@ -12,16 +12,8 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
-        Implements IDisposable
         Friend Inner As SqliteConnection
         Public Property ConnectionString As String
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal connectionString As String)
-            Me.ConnectionString = connectionString
-        End Sub
 
         Public ReadOnly Property State As ConnectionState
             Get
@@ -42,14 +34,6 @@ Namespace Global.System.Data.OleDb
                 End Using
             End If
         End Sub
-
-        Public Sub Close()
-            If Inner IsNot Nothing Then Inner.Close()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
-        End Sub
     End Class
 
     Public Class OleDbParameter
@@ -61,32 +45,27 @@ Namespace Global.System.Data.OleDb
         Inherits List(Of OleDbParameter)
 
         Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Dim p As New OleDbParameter With {.ParameterName = parameterName, .Value = value}
+            Dim p As New OleDbParameter
+            p.ParameterName = parameterName
+            p.Value = value
             Add(p)
             Return p
         End Function
     End Class
 
     Public Class OleDbCommand
-        Implements IDisposable
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
         Public Property CommandType As CommandType = CommandType.Text
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
-            CommandText = cmdText
-            Me.Connection = connection
-        End Sub
-
         ' The SQLite command for this Jet statement: translated text, parameters bound by position.
         Friend Function Build() As SqliteCommand
             Dim c As New SqliteCommand(Jet.Translate(CommandText), Connection.Inner)
             For Each p As OleDbParameter In Parameters
-                c.Parameters.Add(New SqliteParameter With {.Value = Jet.ToStore(p.Value)})
+                Dim bound As New SqliteParameter
+                bound.Value = Jet.ToStore(p.Value)
+                c.Parameters.Add(bound)
             Next
             Return c
         End Function
@@ -106,13 +85,9 @@ Namespace Global.System.Data.OleDb
         Public Function ExecuteReader() As OleDbDataReader
             Return New OleDbDataReader(Build().ExecuteReader())
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
     Public Class OleDbDataReader
-        Implements IDisposable
         Private ReadOnly Inner As SqliteDataReader
 
         ' A reader that was never opened: closed, with no rows.
@@ -154,21 +129,10 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             If Inner IsNot Nothing Then Inner.Close()
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
-        End Sub
     End Class
 
     Public Class OleDbDataAdapter
         Public Property SelectCommand As OleDbCommand
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal selectCommand As OleDbCommand)
-            Me.SelectCommand = selectCommand
-        End Sub
 
         Public Function Fill(ByVal dataTable As DataTable) As Integer
             Using c As SqliteCommand = SelectCommand.Build(), a As New SqliteDataAdapter(c)
