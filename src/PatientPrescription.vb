@@ -1,6 +1,5 @@
-' A screen of the larger program that frmPatFile's and frmDoctorStuff's closing handlers refresh when
-' Frm_Enum names it.
-' Nothing in this program opens it, so it holds only the members those handlers reach.
+' The customer and employee combos and the two grid refreshes that frmPatFile's and frmDoctorStuff's
+' closing handlers reach when Frm_Enum is Prescription. No screen opens this form.
 Public Class PatientPrescription
     Inherits System.Windows.Forms.Form
 

@@ -2,6 +2,11 @@ Imports System.Data.SqlClient
 Partial Public Class frmPatFile
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Set to 0 when the search box is empty.
+    ''' </summary>
+    Public patientId As Integer
+
     Dim ID As Integer
     Dim OwnerType As Byte
     Dim grtype1 As Integer
@@ -10,6 +15,12 @@ Partial Public Class frmPatFile
     ''' box was emptied.
     ''' </summary>
     Public CustomerID As Integer
+    ' firstLoad2-6 let each search combo's handler skip the first change, which comes from loading;
+    ' clearME resets the search's filters and cmdSearch_Click clickS.
+    Private firstLoad2, firstLoad3, firstLoad4, firstLoad5, firstLoad6 As Integer
+    Private SCond, SelectQ As String
+    Private NameS, groupType, NoName As Integer
+    Private clickS As Boolean
 
     Friend WithEvents txtFirstname As System.Windows.Forms.TextBox
     Friend WithEvents txtSePatient As System.Windows.Forms.TextBox

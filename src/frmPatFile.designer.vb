@@ -1897,9 +1897,4 @@ Partial Class frmPatFile
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    ' Flags and filters kept from the larger program's screen (only firstLoad6 is read here).
-    Private firstLoad2, firstLoad3, firstLoad4, firstLoad5, firstLoad6 As Integer
-    Private SCond, SelectQ As String
-    Private NameS, groupType, NoName As Integer
-    Private clickS As Boolean
 End Class

@@ -1,4 +1,4 @@
-' The purchases screen of the larger program: frmDoctorStuff's closing refreshes its employee combos
-' when Frm_Enum names it. It is never opened in this program, and holds only those combos.
+' The two employee combos (cmbDoctor, cmbseDoctor) that frmDoctorStuff's closing handler refills when
+' Frm_Enum is Purchase. No screen opens this form.
 Public Class frmPurchases
 End Class

@@ -1,5 +1,5 @@
-' A screen of the larger program that frmPatFile's closing handler refreshes when Frm_Enum names it.
-' Nothing in this program opens it, so it holds only the member that handler reaches.
+' The customer combo that frmPatFile's closing handler refills when Frm_Enum is newpatphoto. No screen
+' opens this form.
 Public Class frmnewPatPhoto
     Inherits System.Windows.Forms.Form
 
