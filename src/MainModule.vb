@@ -91,9 +91,15 @@ Module MainModule
 
     ' Keeps the letters of the box, at most b of them (a: the first one kept).
     Public Sub checkChars(ByVal box As TextBox, ByVal a As Integer, ByVal b As Integer)
-        Dim letters As String = New String(box.Text.Where(Function(c) Char.IsLetter(c)).ToArray())
+        Dim letters As String = ""
+        For Each c As Char In box.Text
+            If Char.IsLetter(c) Then letters &= c
+        Next
         If letters.Length > b Then letters = letters.Substring(a, b)
-        If letters <> box.Text Then box.Text = letters : box.SelectionStart = letters.Length
+        If letters <> box.Text Then
+            box.Text = letters
+            box.SelectionStart = letters.Length
+        End If
     End Sub
 
     ' The customers for the pop-up search: digits find the mobile, other text the person, company
@@ -155,8 +161,14 @@ Module MainModule
 
     ' Keeps only the digits typed into the box.
     Public Sub IsNumber(ByVal box As TextBox)
-        Dim digits As New String(box.Text.Where(Function(c) Char.IsDigit(c)).ToArray())
-        If digits <> box.Text Then box.Text = digits : box.SelectionStart = digits.Length
+        Dim digits As String = ""
+        For Each c As Char In box.Text
+            If Char.IsDigit(c) Then digits &= c
+        Next
+        If digits <> box.Text Then
+            box.Text = digits
+            box.SelectionStart = digits.Length
+        End If
     End Sub
 
     Public Function upper(ByVal text As String) As String

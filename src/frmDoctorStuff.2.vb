@@ -112,7 +112,9 @@ Partial Public Class frmDoctorStuff
 
                 Dim List As Object
                 Dim J As Object
-                For J = 0 To clbDoctors.Items.Count - 1 : clbDoctors.SetItemChecked(J, False) : Next
+                For J = 0 To clbDoctors.Items.Count - 1
+                    clbDoctors.SetItemChecked(J, False)
+                Next
                 ' ApplyTo is stored as ids each followed by a comma, e.g. "3,7,12,", so Split
                 ' returns a trailing empty element. The empty check below skips it.
                 List = Split(.Rows(I).Cells(4).Value, ",")

@@ -496,14 +496,25 @@ Partial Public Class frmDoctorStuff
 
     ' Returns the editor to a new employee.
     Private Sub clearMe()
-        txtFirstname.Text = "" : txtLastName.Text = "" : txtDegree.Text = "" : TextBox1.Text = "" : TXTEmail.Text = ""
-        For Each c As ComboBox In {cmbTitle, cmbDesignation, cmbAppontment, CmbWSDay, CmbFrom, CmbTo}
-            If c.Items.Count > 0 Then c.SelectedIndex = 0
-        Next
+        txtFirstname.Text = ""
+        txtLastName.Text = ""
+        txtDegree.Text = ""
+        TextBox1.Text = ""
+        TXTEmail.Text = ""
+        If cmbTitle.Items.Count > 0 Then cmbTitle.SelectedIndex = 0
+        If cmbDesignation.Items.Count > 0 Then cmbDesignation.SelectedIndex = 0
+        If cmbAppontment.Items.Count > 0 Then cmbAppontment.SelectedIndex = 0
+        If CmbWSDay.Items.Count > 0 Then CmbWSDay.SelectedIndex = 0
+        If CmbFrom.Items.Count > 0 Then CmbFrom.SelectedIndex = 0
+        If CmbTo.Items.Count > 0 Then CmbTo.SelectedIndex = 0
         DateTimePicker1.Value = Date.Today
         ApplyFormat(DateTimePicker1)
-        For i As Integer = 0 To clbWeekdayOff.Items.Count - 1 : clbWeekdayOff.SetItemChecked(i, False) : Next
-        For i As Integer = 0 To clbZone.Items.Count - 1 : clbZone.SetItemChecked(i, False) : Next
+        For i As Integer = 0 To clbWeekdayOff.Items.Count - 1
+            clbWeekdayOff.SetItemChecked(i, False)
+        Next
+        For i As Integer = 0 To clbZone.Items.Count - 1
+            clbZone.SetItemChecked(i, False)
+        Next
         empID = 0
         txtNameSearch.Text = ""
         panse_Doc.Visible = False
@@ -529,9 +540,11 @@ Partial Public Class frmDoctorStuff
         ad.Fill(dt)
         cmd.Parameters.Clear()
         gridDoctorStuff.DataSource = dt
-        For Each i As Integer In {0, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 20}
+        gridDoctorStuff.Columns(0).Visible = False
+        For i As Integer = 6 To 17
             gridDoctorStuff.Columns(i).Visible = False
         Next
+        gridDoctorStuff.Columns(20).Visible = False
         gridDoctorStuff.Columns(19).DefaultCellStyle.Format = DateFormate
     End Sub
 End Class

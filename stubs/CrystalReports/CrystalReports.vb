@@ -102,7 +102,8 @@ Namespace Global.CrystalDecisions.Windows.Forms
                 Text = ""
                 Return
             End If
-            Dim lines As New List(Of String) From {"Report: " & rpt.GetType().Name}
+            Dim lines As New List(Of String)
+            lines.Add("Report: " & rpt.GetType().Name)
             For Each p As KeyValuePair(Of String, Object) In rpt.Parameters
                 lines.Add("Parameter " & p.Key & ": " & CStr(p.Value))
             Next

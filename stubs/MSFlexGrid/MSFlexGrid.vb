@@ -35,7 +35,10 @@ Namespace Global.AxMSFlexGridLib
         Public button, shift As Short
         Public x, y As Single
         Public Sub New(ByVal button As Short, ByVal shift As Short, ByVal x As Single, ByVal y As Single)
-            Me.button = button : Me.shift = shift : Me.x = x : Me.y = y
+            Me.button = button
+            Me.shift = shift
+            Me.x = x
+            Me.y = y
         End Sub
     End Class
 
@@ -43,7 +46,10 @@ Namespace Global.AxMSFlexGridLib
         Public button, shift As Short
         Public x, y As Single
         Public Sub New(ByVal button As Short, ByVal shift As Short, ByVal x As Single, ByVal y As Single)
-            Me.button = button : Me.shift = shift : Me.x = x : Me.y = y
+            Me.button = button
+            Me.shift = shift
+            Me.x = x
+            Me.y = y
         End Sub
     End Class
 
@@ -51,7 +57,10 @@ Namespace Global.AxMSFlexGridLib
         Public button, shift As Short
         Public x, y As Single
         Public Sub New(ByVal button As Short, ByVal shift As Short, ByVal x As Single, ByVal y As Single)
-            Me.button = button : Me.shift = shift : Me.x = x : Me.y = y
+            Me.button = button
+            Me.shift = shift
+            Me.x = x
+            Me.y = y
         End Sub
     End Class
 
@@ -299,8 +308,12 @@ Namespace Global.AxMSFlexGridLib
         ' Sizes changed: the scroll range follows the cells.
         Private Sub Changed()
             Dim w, h As Integer
-            For Each t As Integer In widths : w += Px(t) : Next
-            For Each t As Integer In heights : h += Px(t) : Next
+            For Each t As Integer In widths
+                w += Px(t)
+            Next
+            For Each t As Integer In heights
+                h += Px(t)
+            Next
             AutoScrollMinSize = New Size(w, h)
             Invalidate()
         End Sub
