@@ -5,9 +5,9 @@ CREATE TABLE Setup (setupId INTEGER PRIMARY KEY AUTOINCREMENT, setup_clinic TEXT
   setup_patient_file_no INTEGER NOT NULL, setup_patient_file_prefix TEXT NOT NULL, setup_invoice_file_no INTEGER NOT NULL, setup_invoice_file_prefix TEXT NOT NULL, setup_Dispense_file_no INTEGER NOT NULL, setup_Dispense_file_prefix TEXT NOT NULL,
   setup_Purchase_file_no INTEGER NOT NULL, setup_Purchase_file_prefix TEXT NOT NULL, setup_menu_file_no INTEGER NOT NULL, setup_menu_file_prefix TEXT NOT NULL, setup_Dateformat INTEGER NOT NULL, setup_currency INTEGER, setup_financial INTEGER,
   setup_clinic_start DATETIME NOT NULL, setup_clinic_end DATETIME NOT NULL, setup_Break_from TEXT, setup_Break_to TEXT, Setup_Interval INTEGER NOT NULL, Setup_Tax1 DOUBLE, Setup_Tax2 DOUBLE, Setup_Alias1 TEXT, Setup_Alias2 TEXT,
-  Setup_Tax_Type INTEGER, Setup_Delivery DOUBLE, Setup_Service DOUBLE, Setup_PublicNotes TEXT, setup_show_reminder INTEGER NOT NULL);
+  Setup_Tax_Type INTEGER, Setup_Delivery DOUBLE, Setup_Service DOUBLE, Setup_PublicNotes TEXT, setup_show_reminder INTEGER NOT NULL, Setup_StartUp_Doc_App INTEGER);
 INSERT INTO Setup VALUES (1, 'RestaurantGate', '', '', '', '', '', '', '', '', '', 1, '', 1, '', 1, '', 1, '', 1, '', 2, 0, 0,
-  '1899-12-30 09:00:00', '1899-12-30 23:00:00', '', '', 3, 0, 0, '', '', 0, 0, 0, '', 0);
+  '1899-12-30 09:00:00', '1899-12-30 23:00:00', '', '', 3, 0, 0, '', '', 0, 0, 0, '', 0, NULL);
 CREATE TABLE currencies (currency_id INTEGER PRIMARY KEY AUTOINCREMENT, currency_name TEXT, currency_symbol TEXT);
 INSERT INTO currencies VALUES (1, 'US Dollar', '$');
 CREATE TABLE CustomerFile (ID INTEGER PRIMARY KEY AUTOINCREMENT, File TEXT, PersonCompany INTEGER, Customer_Name TEXT, Customer_Title INTEGER, Email TEXT, Customer_Sex INTEGER, Address TEXT, Mobile TEXT, Phone TEXT, Fax TEXT, Zip TEXT, State TEXT, City TEXT, Country INTEGER, Company_Name TEXT, Company_NameContact TEXT, Company_EmailContact TEXT, Area TEXT, Sec TEXT, House TEXT, Floor TEXT, Apt TEXT, Date_Created DATETIME, Notes TEXT);
@@ -52,4 +52,3 @@ CREATE TABLE App_Status (StatusId INTEGER PRIMARY KEY AUTOINCREMENT, Status TEXT
 INSERT INTO App_Status VALUES (1, 'Booked', -7278960), (2, 'Waiting', -5247250), (3, 'Canceled', -18751);
 CREATE TABLE appointments (appId INTEGER PRIMARY KEY AUTOINCREMENT, app_made_by INTEGER, app_status INTEGER, App_Zone_Id INTEGER, App_Table_Id INTEGER, app_CustomerID INTEGER, app_date_created DATETIME, app_date_modified DATETIME, app_time_from DATETIME, app_time_to DATETIME, Notes TEXT);
 CREATE TABLE TIMINGS (Id INTEGER PRIMARY KEY AUTOINCREMENT, Time_From DATETIME, Time_To DATETIME);
-ALTER TABLE Setup ADD COLUMN Setup_StartUp_Doc_App INTEGER;
