@@ -20,8 +20,6 @@ Public Class FollowUpTests
         Global.RestaurantGate.My.MyProject.Forms.Main.Close()
     End Sub
 
-    ' A click on a grid row, as the mouse raises it.
-
     ' Picks the customer through the pop-up search, then the employee, tomorrow at 10:00, and saves.
     Private Sub Schedule()
         Form.TxtCustomer.Text = "Jo"

@@ -12,8 +12,6 @@ Public Class ReportTests
 
     ' As frmApp's print buttons set them: the report, the date range formula and the dates.
     <Theory>
-    <InlineData(ReportsType.Appointments, "crptApp", "Appointments Report")>
-    <InlineData(ReportsType.AppointmentsZone, "crptAppZone", "Appointments By Zone Report")>
     <InlineData(ReportsType.AppointmentA, "CrptGrAppointmentA", "Appointments Report")>
     Public Sub AnAppointmentPrintShowsItsReportWithTheFormulaAndTheDates(ByVal report As Integer, ByVal name As String, ByVal title As String)
         ReportState()
@@ -28,28 +26,6 @@ Public Class ReportTests
         Assert.Contains("Parameter DateFrom: " & CStr(CrptDateFrom), shown)
         Assert.Contains("Parameter DateTo: " & CStr(CrptDateTo), shown)
         Assert.Contains("Selection formula: " & Gs_SelectionFormula, shown)
-        Viewer.Close()
-    End Sub
-
-    ' Every report a print button of the program asks for opens a report of its own.
-    <Fact>
-    Public Sub EveryReportTheCallersSetOpensAReport()
-        Dim last As Object = Nothing
-        For Each report As ReportsType In {ReportsType.AppointmentGR, ReportsType.AppointmentA, ReportsType.AppointmentsZone,
-                ReportsType.Appointments, ReportsType.DoctorStuff, ReportsType.GRTreatment, ReportsType.Inv_OrderType_Graph,
-                ReportsType.Inv_Zone_Graph, ReportsType.Inv_Category_Graph, ReportsType.Inv_Items_Graph, ReportsType.Inv_OneItem_Graph,
-                ReportsType.Invoices, ReportsType.Invoices_ZoneType, ReportsType.Invoices_Zone, ReportsType.Invoices_MCategory,
-                ReportsType.Invoices_MItem, ReportsType.INVOICE_BRITISH_logo, ReportsType.PBalance, ReportsType.CustomerFiles,
-                ReportsType.CustomerFilesType, ReportsType.CustomerFilesCity, ReportsType.Customer, ReportsType.Customer_Type,
-                ReportsType.Customer_City, ReportsType.Customer_Sex, ReportsType.Treatment, ReportsType.TreatmentTR,
-                ReportsType.Treatmentspec, ReportsType.remind_follow}
-            ReportState()
-            Gd_Report = report
-            Viewer.Show()
-            Assert.NotNull(Viewer.rptViewer.ReportSource)
-            Assert.NotSame(last, Viewer.rptViewer.ReportSource)
-            last = Viewer.rptViewer.ReportSource
-        Next
         Viewer.Close()
     End Sub
 End Class

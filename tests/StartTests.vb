@@ -33,9 +33,14 @@ Public Class StartTests
                          CType(f, frmLogin).cmdCancel.PerformClick()
                          Return True
                      End Function)
-        EmpId = 0
+        Handlers.Add(Function(f) As Boolean
+                         If TypeOf f IsNot Main OrElse Not f.Visible Then Return False
+                         mainShown = True
+                         f.Close()
+                         Return True
+                     End Function)
         Dim app As New Global.RestaurantGate.My.MyApplication
         app.Run(New String() {})
-        Assert.Equal(0, EmpId)
+        Assert.False(mainShown)
     End Sub
 End Class
