@@ -138,8 +138,7 @@ Public Class FrmAPP_Info
         frmfollowupcall.Show()
         frmfollowupcall.TxtCustomer.Text = TxtCustomer.Text
         frmfollowupcall.PnlCustomer.Visible = False
-        frmfollowupcall.CustomerID = CustomerID
-        frmfollowupcall.ptid = CustomerID
+        frmfollowupcall.SetCustomer(CustomerID)
     End Sub
 
     ' Opens a new invoice for this booking's customer and table, paying for the booking
@@ -178,7 +177,7 @@ Public Class FrmAPP_Info
         If Trim(TxtCustomer.Text) = "" Then Exit Sub
         GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(TxtCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
         For i As Integer = 0 To 7
-            GrdCustomer.Columns(i).Visible = (i = 1 Or i = 2 Or i = 5)
+            If i <> 1 And i <> 2 And i <> 5 Then GrdCustomer.Columns(i).Visible = False
         Next
         PnlCustomer.Visible = GrdCustomer.Rows.Count > 0
     End Sub

@@ -1,9 +1,9 @@
 Public Class frmfollowupcall
-    Friend ptid, docid As Integer
+    Private ptid, docid As Integer
     Private selstr As String
     Private folloid As Integer
     Private [Type] As Byte
-    Friend CustomerID As Integer
+    Private CustomerID As Integer
     Private Sub frmfollowupcall_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call frmLoad(Me)
 
@@ -452,6 +452,12 @@ Public Class frmfollowupcall
             ' A failed pick clears the id so save and edit refuse the record.
             CustomerID = 0
         End Try
+    End Sub
+
+    ' The customer a booking's Follow Up (FrmAPP_Info) hands on, as a pick in GrdCustomer sets it.
+    Public Sub SetCustomer(ByVal ID As Integer)
+        CustomerID = ID
+        ptid = ID
     End Sub
 
     Private Sub cmbrec_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbrec.SelectedIndexChanged
