@@ -1,5 +1,3 @@
-Imports RestaurantGate.BO
-Imports RestaurantGate.DAO
 Imports CrystalDecisions.CrystalReports.Engine
 Imports RestaurantGate.MainModule
 

@@ -1,5 +1,4 @@
 Imports CrystalDecisions.CrystalReports.Engine
-Imports MySql.Data.MySqlClient
 Imports System.Management 'Add Reference --> .Net --> System.Management
 Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,3 @@
-Imports MySql.Data.MySqlClient
 Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form

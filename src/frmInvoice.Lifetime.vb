@@ -1,6 +1,5 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Data.OleDb
-Imports MySql.Data.MySqlClient
 Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports Microsoft.VisualBasic
 Imports System
-Imports Crystaldecisions.CrystalReports.Engine
+Imports CrystalDecisions.CrystalReports.Engine
 
 Imports System.Math
 Imports System.Management

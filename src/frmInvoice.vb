@@ -1,5 +1,3 @@
-Imports MySql.Data
-Imports MySql.Data.MySqlClient
 Imports CrystalDecisions.CrystalReports
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared

@@ -1,4 +1,3 @@
-Imports MySql.Data.MySqlClient
 Imports System.Management
 
 Partial Public Class frmPatFile

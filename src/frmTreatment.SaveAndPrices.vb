@@ -1,4 +1,3 @@
-Imports MySql.Data.MySqlClient
 Partial Public Class frmTreatment
     Inherits System.Windows.Forms.Form
 
