@@ -150,7 +150,6 @@ Partial Public Class frmDoctorStuff
         If Trim(txtname.Text) = "" Then
             Err.SetError(txtname, "Cannot leave this Field blank")
             Exit Sub
-        Else
         End If
         Dim Item As String
         Dim I As Object
@@ -200,7 +199,6 @@ Partial Public Class frmDoctorStuff
         If Trim(txtname.Text) = "" Then
             Err.SetError(txtname, "Cannot leave this Field blank")
             Exit Sub
-        Else
         End If
         Dim Item As String
         Dim I As Object
@@ -336,15 +334,13 @@ Partial Public Class frmDoctorStuff
     End Sub
 
     Private Sub txtNameSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNameSearch.TextChanged
-        Dim N As Boolean = False
-        ' Digits-only text searches mobile numbers by prefix, e.g. "0551" matches emp_mobileno
-        ' like '0551%'. Any other text matches first or last name by prefix.
-        N = IsNumeric(Trim(txtNameSearch.Text))
         ' Each keystroke shows the results panel and reruns the search.
         panse_Doc.Visible = True
         gridse_Doc.Visible = True
         picExit.Visible = True
-        subGridResult(N)
+        ' Digits-only text searches mobile numbers by prefix, e.g. "0551" matches emp_mobileno
+        ' like '0551%'. Any other text matches first or last name by prefix.
+        subGridResult(IsNumeric(Trim(txtNameSearch.Text)))
     End Sub
 
 
@@ -434,12 +430,9 @@ Partial Public Class frmDoctorStuff
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        Dim result As Boolean = True
         ' Form-wide validation runs first. The designation name is checked separately below.
-        result = TextValidation(Me)
-        If result = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
-        Else
         End If
         If Trim(nCurr.Text).Equals("") Then
             Err.SetError(nCurr, "Cannot leave Currancy Blank !")

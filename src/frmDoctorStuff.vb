@@ -32,10 +32,7 @@ Partial Public Class frmDoctorStuff
 
         Dim i As Object
         Dim strZone As String
-        Dim V As Boolean = True
-        V = TextValidation(Me)
-
-        If V = False Then Exit Sub
+        If TextValidation(Me) = False Then Exit Sub
 
 
         ' Index 0 is the placeholder entry and counts as blank.
@@ -187,8 +184,6 @@ Partial Public Class frmDoctorStuff
 
     Private Sub gridDoctorStuff_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridDoctorStuff.CellClick
 
-        Dim V As Boolean = True
-
         Try
             With gridDoctorStuff
                 Dim z As Short
@@ -222,11 +217,8 @@ Partial Public Class frmDoctorStuff
                 mystrZ = IIf(IsDBNull(.Rows(z).Cells(11).Value), "", .Rows(z).Cells(11).Value)
                 mystrz2 = Split(mystrZ, "|")
 
-                V = False
-
-
                 For r As Integer = 0 To clbWeekdayOff.Items.Count - 1
-                    clbWeekdayOff.SetItemChecked(r, V)
+                    clbWeekdayOff.SetItemChecked(r, False)
 
                 Next
                 For r As Integer = 0 To mystrz2.Length - 1
@@ -240,9 +232,8 @@ Partial Public Class frmDoctorStuff
                 ' checked.
                 myArraySp = Split(.Rows(z).Cells(20).Value, ",")
 
-                V = False
                 For r As Integer = 0 To clbZone.Items.Count - 1
-                    clbZone.SetItemChecked(r, V)
+                    clbZone.SetItemChecked(r, False)
                 Next
                 For r As Integer = 0 To UBound(myArraySp)
                     P = myArraySp(r)
@@ -268,10 +259,7 @@ Partial Public Class frmDoctorStuff
 
         Dim i As Object
         Dim StrZones As String
-        Dim V As Boolean = True
-        V = TextValidation(Me)
-
-        If V = False Then Exit Sub
+        If TextValidation(Me) = False Then Exit Sub
 
         ' empID 0 means no grid row has been selected.
         If empID = 0 Then Exit Sub
@@ -474,12 +462,10 @@ Partial Public Class frmDoctorStuff
             ' item selected.
             If SplCtr < 0 Then Exit Sub
             D = DTTd
-            D1 = D1
 
             ' Only whole slots count. For 110 minutes at 30 each, Int(3.67) - 1 is 2, giving three
             ' slots that end at 10:30.
             For r = 0 To Int(SplCtr) - 1
-                D = D
                 ' Each slot ends where the next one begins.
                 D1 = D.AddMinutes(AppMin)
                 DTTdis = Format(D, "HH:mm")

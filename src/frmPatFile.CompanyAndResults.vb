@@ -51,7 +51,6 @@ Partial Public Class frmPatFile
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 
     Private Sub PASESR()
-        Dim A As Boolean = False
         Try
             ' Empty text clears CustomerID and returns before the grid, its panel and lbexit are
             ' shown.
@@ -59,9 +58,8 @@ Partial Public Class frmPatFile
                 CustomerID = 0
                 Exit Sub
             Else
-                ' A is True for any text IsNumeric accepts, such as 0501234 or 12.5.
-                A = IsNumeric(Trim(txtSePatient.Text))
-                GrdCustomer.DataSource = PatientSearch(A, cmbrec.SelectedIndex, Trim(txtSePatient.Text))
+                ' Any text IsNumeric accepts, such as 0501234 or 12.5, is searched as a number.
+                GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(txtSePatient.Text)), cmbrec.SelectedIndex, Trim(txtSePatient.Text))
                 With GrdCustomer
                     ' If the result has fewer than eight columns, hiding one throws. The Catch
                     ' swallows the error and the grid is still shown below, with only some columns
@@ -228,9 +226,9 @@ Partial Public Class frmPatFile
     Private Sub GrdCustomer_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdCustomer.CellClick
         ' OwnerType follows the radio buttons at click time, not the query that filled the grid.
         If RDPerson.Checked = True Then
-            OwnerType = 0
+            OwnerType = OwnerType_Enum.OwnerPerson
         Else
-            OwnerType = 1
+            OwnerType = OwnerType_Enum.OwnerCompany
         End If
         Dim x As Integer
         Try
@@ -333,8 +331,6 @@ Partial Public Class frmPatFile
         Panel1.Visible = False
         Dim CustomerID As Integer
         Dim x As ArrayList
-        Dim TempNo As Object
-        TempNo = msgDeleteCo
         If MsgBox("Are you sure you want to delete country " & vbNewLine & "and all data related with it?!", MsgBoxStyle.YesNo, msgTitle) = MsgBoxResult.Yes Then
             State()
             x = New ArrayList
@@ -419,8 +415,6 @@ Partial Public Class frmPatFile
         Panel2.Visible = False
         Dim CustomerID As Integer
         Dim x As ArrayList
-        Dim TempNo As Object
-        TempNo = msgDeleteCo
         If MsgBox("Are you sure you want to delete country " & vbNewLine & "and all data related with it?!", MsgBoxStyle.YesNo, msgTitle) = MsgBoxResult.Yes Then
             State()
             x = New ArrayList

@@ -188,7 +188,7 @@ Partial Public Class frmPatFile
                     End If
                     Dr.Close()
                     txtFile.Enabled = Gd_Patient_File_No = FileNoType.FileNoManual
-                    txtFile.Text = Gfn_GenerateFileNo("CustomerFile", "File", CType(Gd_Patient_File_No, MainModule.FileNoType), Gs_Patient_File_Prefix)
+                    txtFile.Text = Gfn_GenerateFileNo("CustomerFile", "File", Gd_Patient_File_No, Gs_Patient_File_Prefix)
                 End If
                 ' PersonCompany decides which panel receives the values. The other radio button is
                 ' disabled, so a loaded record cannot switch type.
@@ -353,7 +353,6 @@ Partial Public Class frmPatFile
         SCond = ""
         NameS = 0
         Gs_SelectionFormula = ""
-        SCond = ""
         SelectQ = "Select * from Patient_Details "
 
         txtSePatient.Text = ""
@@ -446,7 +445,6 @@ Partial Public Class frmPatFile
 
         frmReport.Show()
         Me.Cursor = Cursors.Default
-        Exit Sub
 
     End Sub
 

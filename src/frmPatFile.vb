@@ -87,11 +87,9 @@ Partial Public Class frmPatFile
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim rbmsg As Boolean = True
-        rbmsg = TextValidation(Me)
         ' If TextValidation fails, both save and edit end here, before any of the field checks
         ' below run.
-        If rbmsg = False Then
+        If TextValidation(Me) = False Then
         Else
 
             'Check Trial Version
@@ -119,14 +117,12 @@ Partial Public Class frmPatFile
                 End If
             End If
 
-            Dim pic As String
-            pic = ""
             If RDPerson.Checked = True Then
                 ' OwnerType 0 means person and 1 means company. It is stored in PersonCompany. It
                 ' also picks which fields are required and which column list the insert uses.
-                OwnerType = 0
+                OwnerType = OwnerType_Enum.OwnerPerson
             Else
-                OwnerType = 1
+                OwnerType = OwnerType_Enum.OwnerCompany
             End If
             Try
                 ' A save with no file number is refused. Normally the number is already filled in
@@ -135,7 +131,7 @@ Partial Public Class frmPatFile
             Catch ex As Exception
             End Try
 
-            If OwnerType = 0 Then
+            If OwnerType = OwnerType_Enum.OwnerPerson Then
 
                 ' Index 0 counts as no choice, that is, the "Select" entry given to LoadCombo on
                 ' load. Checks run in order and stop at the first failure, so only one field is
@@ -178,7 +174,7 @@ Partial Public Class frmPatFile
                 ' cmd is shared with other queries on the form. Clearing first keeps parameters
                 ' from an earlier command out of this insert.
                 cmd.Parameters.Clear()
-                If OwnerType = 0 Then
+                If OwnerType = OwnerType_Enum.OwnerPerson Then
                     ' A person row leaves the company columns unset. A company row leaves
                     ' Customer_Name, Customer_Title and Customer_Sex unset. Area, Sec, House,
                     ' Floor, Apt, File, Date_Created and Notes come from the same boxes for both
@@ -255,18 +251,13 @@ Partial Public Class frmPatFile
     End Sub
 
     Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        Dim rbmsg As Boolean = True
-        rbmsg = TextValidation(Me)
-
-        If rbmsg = False Then
+        If TextValidation(Me) = False Then
         Else
 
-            Dim pic As String
-            pic = ""
             If RDPerson.Checked = True Then
-                OwnerType = 0
+                OwnerType = OwnerType_Enum.OwnerPerson
             Else
-                OwnerType = 1
+                OwnerType = OwnerType_Enum.OwnerCompany
             End If
             Try
                 ' Unlike a save, an edit with a blank file number is not refused. A number is
@@ -279,7 +270,7 @@ Partial Public Class frmPatFile
             Catch ex As Exception
             End Try
 
-            If OwnerType = 0 Then
+            If OwnerType = OwnerType_Enum.OwnerPerson Then
 
                 ' The edit repeats the save checks field by field. A rule changed in one handler
                 ' has to be changed in the other as well.
@@ -315,7 +306,7 @@ Partial Public Class frmPatFile
                 ' The update rewrites every column of the chosen kind, including PersonCompany.
                 ' Switching a record between person and company therefore leaves the other kind's
                 ' old columns as they were.
-                If OwnerType = 0 Then
+                If OwnerType = OwnerType_Enum.OwnerPerson Then
                     Sql = "Update CustomerFile Set PersonCompany=@PersonCompany,Customer_Name=@Customer_Name,Customer_Title=@Customer_Title,Email=@Email,Customer_Sex=@Customer_Sex," & _
                             "Address=@Address,Mobile=@Mobile,Phone=@Phone,Fax=@Fax,Zip=@Zip,State=@State,City=@City,Country=@Country,Area=@Area,Sec=@Sec,House=@House," & _
                             "Floor=@Floor,Apt=@Apt,File=@File,Date_Created=@Date_Created,Notes=@Notes Where ID=@ID"

@@ -50,9 +50,6 @@ Public Class frmfollowupcall
             End If
         End If
 
-        Dim sqldate As String
-        sqldate = Dtdate.Value.ToShortDateString & " 00:00:00"
-
         Sql = "SELECT followup_call.follow_id, " & _
             "IIf(CustomerFile.[PersonCompany]=0,CustomerFile.Customer_Name,CustomerFile.Company_Name) AS name, " & _
             "EMPLOYEES.emp_firstname+' '+EMPLOYEES.emp_lastname AS Employee, followup_call.follow_date, " & _
@@ -138,9 +135,7 @@ Public Class frmfollowupcall
         Call gridfollowups()
     End Sub
     Private Sub cmdsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsave.Click
-        Dim Valid As Boolean = True
-        Valid = TextValidation(Me)
-        If Valid = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         If Not MoSch.Access_Follow Then
@@ -198,9 +193,7 @@ Public Class frmfollowupcall
         Call ClearFrm()
     End Sub
     Private Sub cmdedit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdedit.Click
-        Dim Valid As Boolean = True
-        Valid = TextValidation(Me)
-        If Valid = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         If Not MoSch.Access_Follow Then
@@ -300,7 +293,7 @@ Public Class frmfollowupcall
         ClearFrm()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdprint.Click
+    Private Sub cmdprint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdprint.Click
         Cursor = Cursors.WaitCursor
         ReportState()
         'prepare selection formula
@@ -347,17 +340,13 @@ Public Class frmfollowupcall
         PASESR()
     End Sub
     Private Sub PASESR()
-        Dim IsNum As Boolean = False
-        Dim SearchCust
         Try
             ' Empty text ends the search before the panel is shown, leaving the grid and panel as
             ' they were.
             If Trim(TxtCustomer.Text) = "" Then
-                SearchCust = 0
                 Exit Sub
             End If
-            IsNum = IsNumeric(Trim(TxtCustomer.Text))
-            GrdCustomer.DataSource = PatientSearch(IsNum, cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
+            GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(TxtCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
             With GrdCustomer
                 ' Columns are hidden by position, so PatientSearch must return at least eight
                 ' columns; with fewer the exception is swallowed and the panel still opens.
