@@ -98,9 +98,7 @@ Partial Public Class frmClinicData
         nCurr.Text = ""
         nSym.Text = ""
         pAdd.Visible = False
-        Dim ans As MsgBoxResult
-        ans = MsgBox("Are You Sure ! You want to delete this Currancy", MsgBoxStyle.OkCancel, Clinic)
-        If ans = vbOK Then
+        If MsgBox("Are You Sure ! You want to delete this Currancy", MsgBoxStyle.OkCancel, Clinic) = vbOK Then
             State()
             ' The id of the selected currency comes from GetItemData. The list is then rebuilt so
             ' the deleted entry no longer appears.
@@ -119,12 +117,9 @@ Partial Public Class frmClinicData
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        Dim noError As Boolean = True
-        Dim me2 As Form = Me
         ' Form-wide validation runs first. After that, the first blank field gets the error marker
         ' and the add stops, and err.Clear removes a marker left from an earlier attempt.
-        noError = TextValidation(me2)
-        If Not noError Then Exit Sub
+        If Not TextValidation(Me) Then Exit Sub
         If Trim(nCurr.Text).Equals("") Then err.SetError(nCurr, "Cannot leave Currancy Blank !") : Exit Sub
         err.Clear()
         If Trim(nSym.Text).Equals("") Then err.SetError(nSym, "Cannot leave Symbole Blank !") : Exit Sub
@@ -225,9 +220,7 @@ Partial Public Class frmClinicData
         nCurr.Text = ""
         nSym.Text = ""
         pAdd.Visible = False
-        Dim ans As MsgBoxResult
-        ans = MsgBox("Are You Sure ! You want to delete this Currancy", MsgBoxStyle.OkCancel, Clinic)
-        If ans = vbOK Then
+        If MsgBox("Are You Sure ! You want to delete this Currancy", MsgBoxStyle.OkCancel, Clinic) = vbOK Then
             State()
             ' This is the same delete flow as cmdDelete_LinkClicked, so a change to one belongs in
             ' the other.
@@ -276,7 +269,6 @@ Partial Public Class frmClinicData
             ' and 30-minute slots, number is 6 and j runs 0 to 5, giving 09:00-09:30 through
             ' 11:30-12:00.
             For j As Int16 = 0 To Int(number) - 1
-                startDate = startDate
                 nextDate = startDate.AddMinutes(Appointment)
                 tempTimeTo = Format(startDate, "HH:mm")
                 tempTimeFrom = Format(nextDate, "HH:mm")

@@ -25,11 +25,9 @@ Partial Public Class frmClinicData
 
 #Region " Save "
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim isValid As Boolean = True
         ' Generic validation runs first. The field-specific checks below stop at the first failure
         ' and flag only that field.
-        isValid = TextValidation(Me)
-        If isValid = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         Else
             If Trim(txtClinicName.Text) = "" Then
@@ -78,7 +76,7 @@ Partial Public Class frmClinicData
                 ' accepted.
                 secondtime = CDate(dtpStartTime.Text)
                 firstTime = CDate(dtpClosingTime.Text)
-                If CType(firstTime, DateTime) < CType(secondtime, DateTime) Then
+                If firstTime < secondtime Then
                     MsgBox("Select valid Closing Time!", MsgBoxStyle.Critical, Clinic)
                     dtpClosingTime.Focus()
                     Exit Sub
@@ -110,19 +108,15 @@ Partial Public Class frmClinicData
             End If
 
 
-            Try
-
-            Catch ex As Exception
-            End Try
-
-            ' Index 0 maps to 1 and index 1 maps to 2, which is the only mode that demands a
-            ' prefix. Every other index, including -1 for no selection, maps to 3. The same
-            ' mapping is repeated for invoice, dispense, purchase and menu.
+            ' Index 0 maps to FileNoAutomatic (1) and index 1 maps to FileNoPrefix (2), which is
+            ' the only mode that demands a prefix. Every other index, including -1 for no
+            ' selection, maps to FileNoManual (3). The same mapping is repeated for invoice,
+            ' dispense, purchase and menu.
             Dim patientNum As Integer = 0
             If cmbPatient.SelectedIndex = 0 Then
-                patientNum = 1
+                patientNum = FileNoType.FileNoAutomatic
             ElseIf cmbPatient.SelectedIndex = 1 Then
-                patientNum = 2
+                patientNum = FileNoType.FileNoPrefix
                 If Trim(txtNum.Text).Equals("") Then
                     err.SetError(txtNum, "You Must Enter Letter !")
                     Exit Sub
@@ -130,13 +124,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                patientNum = 3
+                patientNum = FileNoType.FileNoManual
             End If
             Dim invoiceNum As Integer = 0
             If cmbInvoice.SelectedIndex = 0 Then
-                invoiceNum = 1
+                invoiceNum = FileNoType.FileNoAutomatic
             ElseIf cmbInvoice.SelectedIndex = 1 Then
-                invoiceNum = 2
+                invoiceNum = FileNoType.FileNoPrefix
                 If Trim(txtNumInvo.Text).Equals("") Then
                     err.SetError(txtNumInvo, "You Must Enter Letter !")
                     Exit Sub
@@ -144,13 +138,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                invoiceNum = 3
+                invoiceNum = FileNoType.FileNoManual
             End If
             Dim DispenseNum As Integer = 0
             If cmbDispense.SelectedIndex = 0 Then
-                DispenseNum = 1
+                DispenseNum = FileNoType.FileNoAutomatic
             ElseIf cmbDispense.SelectedIndex = 1 Then
-                DispenseNum = 2
+                DispenseNum = FileNoType.FileNoPrefix
                 If Trim(txtNumDisp.Text).Equals("") Then
                     err.SetError(txtNumDisp, "You Must Enter Letter !")
                     Exit Sub
@@ -158,13 +152,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                DispenseNum = 3
+                DispenseNum = FileNoType.FileNoManual
             End If
             Dim PurchaseNum As Integer = 0
             If cmbPurchase.SelectedIndex = 0 Then
-                PurchaseNum = 1
+                PurchaseNum = FileNoType.FileNoAutomatic
             ElseIf cmbPurchase.SelectedIndex = 1 Then
-                PurchaseNum = 2
+                PurchaseNum = FileNoType.FileNoPrefix
                 If Trim(txtNumPurc.Text).Equals("") Then
                     err.SetError(txtNumPurc, "You Must Enter Letter !")
                     Exit Sub
@@ -172,13 +166,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                PurchaseNum = 3
+                PurchaseNum = FileNoType.FileNoManual
             End If
             Dim menunum As Integer = 0
             If cmbmenu.SelectedIndex = 0 Then
-                menunum = 1
+                menunum = FileNoType.FileNoAutomatic
             ElseIf cmbmenu.SelectedIndex = 1 Then
-                menunum = 2
+                menunum = FileNoType.FileNoPrefix
                 If Trim(txtmenu.Text).Equals("") Then
                     err.SetError(txtmenu, "You Must Enter Letter !")
                     Exit Sub
@@ -186,7 +180,7 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                menunum = 3
+                menunum = FileNoType.FileNoManual
             End If
 
             ' Drop the last two segments of appPath to get the folder the logo goes under. For
