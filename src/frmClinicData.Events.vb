@@ -11,7 +11,7 @@ Partial Public Class frmClinicData
         ofdUploadlogo.Filter = "Image Files(*.jpg;*.bmp)|*.jpg;*.bmp|All Files (*.*)|*.*"
         ofdUploadlogo.ShowDialog()
         FilePath = ofdUploadlogo.FileName
-        Dim fname
+        Dim pathParts
         Dim lastPart, name As String
         ' A cancelled dialog leaves FileName empty. FilePath has already been set to that empty
         ' value, but the picture is left unchanged.
@@ -24,20 +24,20 @@ Partial Public Class frmClinicData
         ' application folder. The copy goes beside that database, replaces any file with the same
         ' name, and FilePath then points at the copy; a file already there is not copied onto itself.
         If appPath <> System.AppDomain.CurrentDomain.BaseDirectory & "database\CompanyGate08.mdb" Then
-            fname = Split(appPath, IO.Path.DirectorySeparatorChar)
+            pathParts = Split(appPath, IO.Path.DirectorySeparatorChar)
             name = ""
             ' Rebuilds the folder of appPath by joining every segment except the last. An empty
             ' segment adds a lone "\" so a UNC prefix survives; for example, "\\srv\data\db.mdb"
             ' gives "\\srv\data\".
-            For i = 0 To fname.Length - 2
-                If fname(i) = "" Then
+            For i = 0 To pathParts.Length - 2
+                If pathParts(i) = "" Then
                     name = name & IO.Path.DirectorySeparatorChar
                 Else
-                    name = name & fname(i) & IO.Path.DirectorySeparatorChar
+                    name = name & pathParts(i) & IO.Path.DirectorySeparatorChar
                 End If
             Next
-            fname = Split(FilePath, IO.Path.DirectorySeparatorChar)
-            lastPart = fname(fname.Length - 1)
+            pathParts = Split(FilePath, IO.Path.DirectorySeparatorChar)
+            lastPart = pathParts(pathParts.Length - 1)
             name = name & lastPart
             If FilePath <> name Then System.IO.File.Copy(FilePath, name, True)
             FilePath = name
@@ -110,7 +110,7 @@ Partial Public Class frmClinicData
         End If
     End Sub
 
-    Private Sub cmdAdd_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lAdd.LinkClicked
+    Private Sub lAdd_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lAdd.LinkClicked
         nCurr.Text = ""
         nSym.Text = ""
         pAdd.Visible = True
@@ -137,7 +137,7 @@ Partial Public Class frmClinicData
         MsgBox(msgSuccess, , msgTitle)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
+    Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
         clearMe()
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class frmClinicData
             ' This runs before the lists are cleared, so a slot length that CInt cannot parse
             ' leaves both lists with their previous entries.
             Dim Appointment As Integer = CInt(cmbAppontment.Text)
-            Dim tempTimeTo, tempTimeFrom As Object
+            Dim slotStart, slotEnd As Object
             Dim tSpan As TimeSpan = closingTime.TimeOfDay - startTime.TimeOfDay
             Dim number As Double = tSpan.TotalMinutes / Appointment
             Dim startDate, nextDate As DateTime
@@ -270,13 +270,13 @@ Partial Public Class frmClinicData
             ' 11:30-12:00.
             For j As Int16 = 0 To Int(number) - 1
                 nextDate = startDate.AddMinutes(Appointment)
-                tempTimeTo = Format(startDate, "HH:mm")
-                tempTimeFrom = Format(nextDate, "HH:mm")
+                slotStart = Format(startDate, "HH:mm")
+                slotEnd = Format(nextDate, "HH:mm")
                 startDate = nextDate
                 ' CmbFrom gets each slot start and CmbTo each slot end, so one index names the
                 ' same slot in both lists. Index 0 is the placeholder in both.
-                CmbFrom.Items.Add(tempTimeTo)
-                CmbTo.Items.Add(tempTimeFrom)
+                CmbFrom.Items.Add(slotStart)
+                CmbTo.Items.Add(slotEnd)
 
             Next
             CmbFrom.SelectedIndex = 0
@@ -294,13 +294,13 @@ Partial Public Class frmClinicData
         LoadTime()
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tax10.TextChanged
+    Private Sub Tax10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tax10.TextChanged
         ' The box takes checkDouble's result on each change. When that result differs from the
         ' typed text, TextChanged fires again with the new value.
         Tax10.Text = checkDouble(Tax10.Text)
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tax20.TextChanged
+    Private Sub Tax20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tax20.TextChanged
         Tax20.Text = checkDouble(Tax20.Text)
     End Sub
 

@@ -83,11 +83,11 @@ Partial Public Class frmClinicData
                 End If
             Catch ex As Exception
             End Try
-            Dim StartDate As String = ""
-            Dim EndDate As String = ""
+            Dim breakFrom As String = ""
+            Dim breakTo As String = ""
 
             ' The break is checked and saved only when both ends are chosen. Otherwise, or when
-            ' parsing fails, StartDate and EndDate stay "" and are saved empty. Equal ends are
+            ' parsing fails, breakFrom and breakTo stay "" and are saved empty. Equal ends are
             ' accepted.
             If CmbFrom.Text <> "-Select-" And CmbTo.Text <> "-Select-" Then
                 Try
@@ -100,8 +100,8 @@ Partial Public Class frmClinicData
                         CmbFrom.Focus()
                         Exit Sub
                     Else
-                        EndDate = CmbTo.Text
-                        StartDate = CmbFrom.Text
+                        breakTo = CmbTo.Text
+                        breakFrom = CmbFrom.Text
                     End If
                 Catch ex As Exception
                 End Try
@@ -214,11 +214,11 @@ Partial Public Class frmClinicData
 
             ' Tax type 0 means RdTax1 is checked and 1 means it is not. The value is saved as
             ' Setup_Tax_Type and copied to PublicTaxType.
-            Dim Tax As Byte
+            Dim taxType As Byte
             If RdTax1.Checked = True Then
-                Tax = 0
+                taxType = 0
             Else
-                Tax = 1
+                taxType = 1
             End If
 
             Call State()
@@ -260,7 +260,7 @@ Partial Public Class frmClinicData
 
             Sql = Sql & ",setup_clinic_start='" & dtpStartTime.Value & "',setup_clinic_end='" & dtpClosingTime.Value & "'," & _
             "setup_Break_from=@breakFrom,setup_Break_to=@breakTo,Setup_Interval='" & cmbAppontment.SelectedIndex & "'" & _
-            ",Setup_Tax1=@tax1,Setup_Tax2=@tax2,Setup_Alias1=@alias1,Setup_Alias2=@alias2,Setup_Tax_Type=" & Tax & "," & _
+            ",Setup_Tax1=@tax1,Setup_Tax2=@tax2,Setup_Alias1=@alias1,Setup_Alias2=@alias2,Setup_Tax_Type=" & taxType & "," & _
             "Setup_Delivery=@delivery,Setup_Service=@service,Setup_PublicNotes=@notes" & _
             " where setupId = " & clinicID & ""
             ' cmd is shared, so parameters left by an earlier command are cleared before binding.
@@ -281,8 +281,8 @@ Partial Public Class frmClinicData
             cmd.Parameters.AddWithValue("@dispensePrefix", txtNumDisp.Text)
             cmd.Parameters.AddWithValue("@purchasePrefix", txtNumPurc.Text)
             cmd.Parameters.AddWithValue("@menuPrefix", txtmenu.Text)
-            cmd.Parameters.AddWithValue("@breakFrom", StartDate)
-            cmd.Parameters.AddWithValue("@breakTo", EndDate)
+            cmd.Parameters.AddWithValue("@breakFrom", breakFrom)
+            cmd.Parameters.AddWithValue("@breakTo", breakTo)
             cmd.Parameters.AddWithValue("@tax1", tax1)
             cmd.Parameters.AddWithValue("@tax2", tax2)
             cmd.Parameters.AddWithValue("@alias1", Alias1.Text)
@@ -303,7 +303,7 @@ Partial Public Class frmClinicData
             PublicDelivery = IIf(Trim(TxtDelivery.Text) = "", 0, TxtDelivery.Text)
             publicService = IIf(Trim(TxtService.Text) = "", 0, TxtService.Text)
             PublicNotes = IIf(Trim(TxtPublicNotes.Text) = "", "", TxtPublicNotes.Text)
-            PublicTaxType = Tax
+            PublicTaxType = taxType
             ' ReLoadData reads the setup row back, so when a row exists it overwrites the Public
             ' values set just above with what the database holds.
             ReLoadData()
