@@ -19,7 +19,7 @@ Partial Public Class frmTreatment
             f_type = Dr.Item("setup_menu_file_no")
             f_prefix = Dr.Item("setup_menu_file_prefix")
         Else
-            f_type = 0
+            f_type = FileNoType.FileNoNone
             f_prefix = ""
         End If
         ' The code box can be typed in only when the setup file-number type is manual. Otherwise
@@ -185,8 +185,6 @@ Partial Public Class frmTreatment
                 dis = Val(.Rows(vRowIdx).Cells(10).Value.ToString)
                 If dis = 1 Then
                     cbInsAll.Checked = True
-                    If Val(txtInsPercent.Text) <> 0 Then
-                    End If
                 Else
                     cbInsAll.Checked = False
                 End If
@@ -287,8 +285,8 @@ Partial Public Class frmTreatment
                     BInOinvoice.Add(Dr.Item("inv_id"))
                 End While
             End If
-            ' The reader is closed before the same command runs the deletes below. Connector/NET
-            ' allows only one open reader per connection.
+            ' The reader is closed before the same command runs the deletes below. OleDb allows
+            ' only one open reader per Jet connection.
             Dr.Close()
             If BInOinvoice.Count <> 0 Then
                 ' Nothing has been deleted yet, so answering No leaves the item and its invoices
@@ -358,7 +356,7 @@ Partial Public Class frmTreatment
             f_type = Dr.Item("setup_menu_file_no")
             f_prefix = Dr.Item("setup_menu_file_prefix")
         Else
-            f_type = 0
+            f_type = FileNoType.FileNoNone
             f_prefix = ""
         End If
         Txtcode.Enabled = f_type = FileNoType.FileNoManual
@@ -368,15 +366,11 @@ Partial Public Class frmTreatment
 
 
     Private Sub cmdEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        Dim bln As Boolean = True
-        Dim eDis As Integer
         Dim CatGRP As String
         Dim catId As Object = gat
         Dim Seq
-        bln = TextValidation(Me)
-        If bln = False Then Exit Sub
+        If TextValidation(Me) = False Then Exit Sub
         Dim ex As Exception
-        eDis = 0
         ' Without menu access the edit always stops here, whichever answer is given.
         If Access_Menu = False Then
             If MsgBox("This Module is allowed only in a higher Version!, Would you like to upgrade your version now?!", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, Clinic) = MsgBoxResult.Yes Then
@@ -475,7 +469,7 @@ Partial Public Class frmTreatment
             f_type = Dr.Item("setup_menu_file_no")
             f_prefix = Dr.Item("setup_menu_file_prefix")
         Else
-            f_type = 0
+            f_type = FileNoType.FileNoNone
             f_prefix = ""
         End If
         Txtcode.Enabled = f_type = FileNoType.FileNoManual

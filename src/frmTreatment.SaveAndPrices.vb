@@ -8,9 +8,7 @@ Partial Public Class frmTreatment
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim catid
         Dim FileNoType, prefix, i As Object
-        Dim Tvalidation As Boolean = True
-        Tvalidation = TextValidation(Me)
-        If Tvalidation = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         ' Without Access_Menu the save always stops here, whatever the user answers. Yes only
@@ -619,7 +617,6 @@ Partial Public Class frmTreatment
     End Sub
 
     Private Sub cmdCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCat.Click
-        Dim nodesType
         ' With nodesCount at -1, each ReDim gives an empty array, so the tree is rebuilt from
         ' scratch every time it opens.
         nodesCount = -1
@@ -630,7 +627,6 @@ Partial Public Class frmTreatment
             ReDim Preserve nodesParentID(nodesCount)
             ReDim Preserve nodesText(nodesCount)
             ReDim Preserve nodesCode(nodesCount)
-            ReDim Preserve nodesType(nodesCount)
             tvExpenses.Nodes.Clear()
 
             Fill_TreeView(tvExpenses)
