@@ -262,7 +262,7 @@ Partial Public Class frmTreatment
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
         subGridView()
     End Sub
-    Private Sub cmbSpeciality_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeSpeciality.SelectedIndexChanged
+    Private Sub cmbSeSpeciality_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeSpeciality.SelectedIndexChanged
 
     End Sub
     Private Sub txtSearchTret_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -274,7 +274,7 @@ Partial Public Class frmTreatment
             Exit Sub
         End If
         If MsgBox(msgDeleteCo, MsgBoxStyle.YesNo, msgTitle) = MsgBoxResult.Yes Then
-            Dim BInOinvoice As ArrayList = New ArrayList
+            Dim linkedInvoiceIds As ArrayList = New ArrayList
             State()
 
             Sql = "Select inv_id from inv_treatments where inv_treatid = " & treatmentID
@@ -282,13 +282,13 @@ Partial Public Class frmTreatment
             Dr = cmd.ExecuteReader()
             If Dr.HasRows Then
                 While Dr.Read
-                    BInOinvoice.Add(Dr.Item("inv_id"))
+                    linkedInvoiceIds.Add(Dr.Item("inv_id"))
                 End While
             End If
             ' The reader is closed before the same command runs the deletes below. OleDb allows
             ' only one open reader per Jet connection.
             Dr.Close()
-            If BInOinvoice.Count <> 0 Then
+            If linkedInvoiceIds.Count <> 0 Then
                 ' Nothing has been deleted yet, so answering No leaves the item and its invoices
                 ' untouched.
                 If MsgBox("This Service is linked whith Invoice, Do you like to continue deleting?!", MsgBoxStyle.YesNo, msgTitle) = MsgBoxResult.No Then
@@ -299,7 +299,7 @@ Partial Public Class frmTreatment
             ' Every invoice that references this item is removed whole, with all of its payments,
             ' amounts and item lines, not only this item's share. Each invoice's payment, amount and
             ' item rows go before the invoice row itself.
-            For Each o_id In BInOinvoice
+            For Each o_id In linkedInvoiceIds
                 Sql = "delete from inv_payments where inv_id=" & o_id
                 cmd.CommandText = Sql
                 cmd.ExecuteNonQuery()
@@ -366,8 +366,8 @@ Partial Public Class frmTreatment
 
 
     Private Sub cmdEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        Dim CatGRP As String
-        Dim catId As Object = gat
+        Dim orderTypeIds As String
+        Dim catId As Object = rowCatId
         Dim Seq
         If TextValidation(Me) = False Then Exit Sub
         Dim ex As Exception
@@ -381,15 +381,15 @@ Partial Public Class frmTreatment
                 End Try
             End If : Exit Sub
         End If
-        CatGRP = ""
+        orderTypeIds = ""
 
         If clbSpiciality.CheckedItems.Count = 0 Then
-            CatGRP = ""
+            orderTypeIds = ""
         Else
-            ' This builds a comma-terminated list of the checked categories' item data, e.g.
+            ' This builds a comma-terminated list of the checked order types' item data, e.g.
             ' "2,5,".
             For Seq = 0 To clbSpiciality.CheckedItems.Count - 1
-                CatGRP = CatGRP & GetItemData(clbSpiciality, clbSpiciality.Items.IndexOf(clbSpiciality.CheckedItems(Seq))) & ","
+                orderTypeIds = orderTypeIds & GetItemData(clbSpiciality, clbSpiciality.Items.IndexOf(clbSpiciality.CheckedItems(Seq))) & ","
             Next
         End If
         State()
@@ -444,8 +444,8 @@ Partial Public Class frmTreatment
         cmd.Parameters.AddWithValue("@code", Txtcode.Text)
         cmd.Parameters.AddWithValue("@treat_price", Trim(txtPrice.Text))
         ' The trailing comma is dropped and a space appended, so "2,5," is stored as "2,5 " and no
-        ' categories as " ". Math.Max keeps the length at 0 for an empty list.
-        cmd.Parameters.AddWithValue("@t_s_id", Mid(CatGRP, 1, Math.Max(CatGRP.Length - 1, 0)) & " ")
+        ' order types as " ". Math.Max keeps the length at 0 for an empty list.
+        cmd.Parameters.AddWithValue("@t_s_id", Mid(orderTypeIds, 1, Math.Max(orderTypeIds.Length - 1, 0)) & " ")
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
         ' The list was emptied before the update and is refilled here, so a renamed item shows its

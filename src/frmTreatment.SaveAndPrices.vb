@@ -7,7 +7,7 @@ Partial Public Class frmTreatment
     '*******************************************************************************
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim catid
-        Dim FileNoType, prefix, i As Object
+        Dim fileNoMode, prefix, i As Object
         If TextValidation(Me) = False Then
             Exit Sub
         End If
@@ -172,21 +172,21 @@ Partial Public Class frmTreatment
                 State()
                 cmd.CommandText = "select * from setup"
                 Dr = cmd.ExecuteReader
-                ' If there is no setup row, FileNoType is 0 and the prefix is empty when the next
-                ' code is generated.
+                ' If there is no setup row, fileNoMode is FileNoNone and the prefix is empty when the
+                ' next code is generated.
                 Dr.Read()
                 If Dr.HasRows Then
-                    FileNoType = Dr("setup_menu_file_no")
+                    fileNoMode = Dr("setup_menu_file_no")
                     prefix = Dr("setup_menu_file_prefix")
                 Else
-                    FileNoType = 0
+                    fileNoMode = FileNoType.FileNoNone
                     prefix = ""
                 End If
 
                 ' The code box can be edited only in manual numbering. In other modes the
                 ' generated code is used as is.
-                Txtcode.Enabled = (FileNoType = MainModule.FileNoType.FileNoManual)
-                Txtcode.Text = Gfn_GenerateFileNo("Treatments", "Code", FileNoType, prefix)
+                Txtcode.Enabled = (fileNoMode = FileNoType.FileNoManual)
+                Txtcode.Text = Gfn_GenerateFileNo("Treatments", "Code", fileNoMode, prefix)
 
 
                 subGridView()
@@ -525,17 +525,18 @@ Partial Public Class frmTreatment
     End Sub
 
     Private Sub gridTreatment_CellClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridTreatment.CellClick
-        Dim bool As Boolean = True
+        Dim checkAll As Boolean = True
         Try
-            ' Grid columns are read by position: 0 id, 1 gat, 2 category name, 3 code, 4 name, 5
-            ' price, 6 item id list. Reordering the grid's columns changes what is loaded.
+            ' Grid columns are read by position: 0 id, 1 category id (rowCatId), 2 category name,
+            ' 3 code, 4 name, 5 price, 6 item id list. Reordering the grid's columns changes what is
+            ' loaded.
             With gridTreatment
                 Dim i As Short
                 i = .CurrentCell.RowIndex
 
                 treatmentID = CInt(.Rows(i).Cells(0).Value.ToString)
 
-                gat = CInt(.Rows(i).Cells(1).Value.ToString)
+                rowCatId = CInt(.Rows(i).Cells(1).Value.ToString)
                 Exp_Code = ""
 
                 txtTreatment.Text = .Rows(i).Cells(4).Value.ToString
@@ -549,13 +550,13 @@ Partial Public Class frmTreatment
                 Dim TS As Object = Split(.Rows(i).Cells(6).Value, ",")
 
                 If TS(0) = 0 Then
-                    bool = True
+                    checkAll = True
                 Else
-                    bool = False
+                    checkAll = False
                 End If
                 Dim u As Object
                 For u = 0 To clbSpiciality.Items.Count - 1
-                    clbSpiciality.SetItemChecked(u, bool)
+                    clbSpiciality.SetItemChecked(u, checkAll)
                 Next
 
                 For u = 0 To UBound(TS)

@@ -62,7 +62,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' These two have no initializer, so they start at the Integer default of 0.
     ''' </summary>
-    Dim gat As Integer
+    Dim rowCatId As Integer
     Dim grtype As Integer
     Dim OnLoadMe As Boolean = True
 
@@ -84,7 +84,6 @@ Partial Public Class frmTreatment
     ''' assigns it.
     ''' </summary>
     Public Exp_Code As String
-    Private sss As Integer
 
     ''' <summary>
     ''' InitializeComponent must run first, because every WithEvents control is Nothing before it.
