@@ -25,11 +25,9 @@ Partial Public Class frmClinicData
 
 #Region " Save "
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim isValid As Boolean = True
         ' Generic validation runs first. The field-specific checks below stop at the first failure
         ' and flag only that field.
-        isValid = TextValidation(Me)
-        If isValid = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         Else
             If Trim(txtClinicName.Text) = "" Then
@@ -78,18 +76,18 @@ Partial Public Class frmClinicData
                 ' accepted.
                 secondtime = CDate(dtpStartTime.Text)
                 firstTime = CDate(dtpClosingTime.Text)
-                If CType(firstTime, DateTime) < CType(secondtime, DateTime) Then
+                If firstTime < secondtime Then
                     MsgBox("Select valid Closing Time!", MsgBoxStyle.Critical, Clinic)
                     dtpClosingTime.Focus()
                     Exit Sub
                 End If
             Catch ex As Exception
             End Try
-            Dim StartDate As String = ""
-            Dim EndDate As String = ""
+            Dim breakFrom As String = ""
+            Dim breakTo As String = ""
 
             ' The break is checked and saved only when both ends are chosen. Otherwise, or when
-            ' parsing fails, StartDate and EndDate stay "" and are saved empty. Equal ends are
+            ' parsing fails, breakFrom and breakTo stay "" and are saved empty. Equal ends are
             ' accepted.
             If CmbFrom.Text <> "-Select-" And CmbTo.Text <> "-Select-" Then
                 Try
@@ -102,27 +100,23 @@ Partial Public Class frmClinicData
                         CmbFrom.Focus()
                         Exit Sub
                     Else
-                        EndDate = CmbTo.Text
-                        StartDate = CmbFrom.Text
+                        breakTo = CmbTo.Text
+                        breakFrom = CmbFrom.Text
                     End If
                 Catch ex As Exception
                 End Try
             End If
 
 
-            Try
-
-            Catch ex As Exception
-            End Try
-
-            ' Index 0 maps to 1 and index 1 maps to 2, which is the only mode that demands a
-            ' prefix. Every other index, including -1 for no selection, maps to 3. The same
-            ' mapping is repeated for invoice, dispense, purchase and menu.
+            ' Index 0 maps to FileNoAutomatic (1) and index 1 maps to FileNoPrefix (2), which is
+            ' the only mode that demands a prefix. Every other index, including -1 for no
+            ' selection, maps to FileNoManual (3). The same mapping is repeated for invoice,
+            ' dispense, purchase and menu.
             Dim patientNum As Integer = 0
             If cmbPatient.SelectedIndex = 0 Then
-                patientNum = 1
+                patientNum = FileNoType.FileNoAutomatic
             ElseIf cmbPatient.SelectedIndex = 1 Then
-                patientNum = 2
+                patientNum = FileNoType.FileNoPrefix
                 If Trim(txtNum.Text).Equals("") Then
                     err.SetError(txtNum, "You Must Enter Letter !")
                     Exit Sub
@@ -130,13 +124,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                patientNum = 3
+                patientNum = FileNoType.FileNoManual
             End If
             Dim invoiceNum As Integer = 0
             If cmbInvoice.SelectedIndex = 0 Then
-                invoiceNum = 1
+                invoiceNum = FileNoType.FileNoAutomatic
             ElseIf cmbInvoice.SelectedIndex = 1 Then
-                invoiceNum = 2
+                invoiceNum = FileNoType.FileNoPrefix
                 If Trim(txtNumInvo.Text).Equals("") Then
                     err.SetError(txtNumInvo, "You Must Enter Letter !")
                     Exit Sub
@@ -144,13 +138,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                invoiceNum = 3
+                invoiceNum = FileNoType.FileNoManual
             End If
             Dim DispenseNum As Integer = 0
             If cmbDispense.SelectedIndex = 0 Then
-                DispenseNum = 1
+                DispenseNum = FileNoType.FileNoAutomatic
             ElseIf cmbDispense.SelectedIndex = 1 Then
-                DispenseNum = 2
+                DispenseNum = FileNoType.FileNoPrefix
                 If Trim(txtNumDisp.Text).Equals("") Then
                     err.SetError(txtNumDisp, "You Must Enter Letter !")
                     Exit Sub
@@ -158,13 +152,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                DispenseNum = 3
+                DispenseNum = FileNoType.FileNoManual
             End If
             Dim PurchaseNum As Integer = 0
             If cmbPurchase.SelectedIndex = 0 Then
-                PurchaseNum = 1
+                PurchaseNum = FileNoType.FileNoAutomatic
             ElseIf cmbPurchase.SelectedIndex = 1 Then
-                PurchaseNum = 2
+                PurchaseNum = FileNoType.FileNoPrefix
                 If Trim(txtNumPurc.Text).Equals("") Then
                     err.SetError(txtNumPurc, "You Must Enter Letter !")
                     Exit Sub
@@ -172,13 +166,13 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                PurchaseNum = 3
+                PurchaseNum = FileNoType.FileNoManual
             End If
             Dim menunum As Integer = 0
             If cmbmenu.SelectedIndex = 0 Then
-                menunum = 1
+                menunum = FileNoType.FileNoAutomatic
             ElseIf cmbmenu.SelectedIndex = 1 Then
-                menunum = 2
+                menunum = FileNoType.FileNoPrefix
                 If Trim(txtmenu.Text).Equals("") Then
                     err.SetError(txtmenu, "You Must Enter Letter !")
                     Exit Sub
@@ -186,7 +180,7 @@ Partial Public Class frmClinicData
                     err.Clear()
                 End If
             Else
-                menunum = 3
+                menunum = FileNoType.FileNoManual
             End If
 
             ' Drop the last two segments of appPath to get the folder the logo goes under. For
@@ -220,11 +214,11 @@ Partial Public Class frmClinicData
 
             ' Tax type 0 means RdTax1 is checked and 1 means it is not. The value is saved as
             ' Setup_Tax_Type and copied to PublicTaxType.
-            Dim Tax As Byte
+            Dim taxType As Byte
             If RdTax1.Checked = True Then
-                Tax = 0
+                taxType = 0
             Else
-                Tax = 1
+                taxType = 1
             End If
 
             Call State()
@@ -266,7 +260,7 @@ Partial Public Class frmClinicData
 
             Sql = Sql & ",setup_clinic_start='" & dtpStartTime.Value & "',setup_clinic_end='" & dtpClosingTime.Value & "'," & _
             "setup_Break_from=@breakFrom,setup_Break_to=@breakTo,Setup_Interval='" & cmbAppontment.SelectedIndex & "'" & _
-            ",Setup_Tax1=@tax1,Setup_Tax2=@tax2,Setup_Alias1=@alias1,Setup_Alias2=@alias2,Setup_Tax_Type=" & Tax & "," & _
+            ",Setup_Tax1=@tax1,Setup_Tax2=@tax2,Setup_Alias1=@alias1,Setup_Alias2=@alias2,Setup_Tax_Type=" & taxType & "," & _
             "Setup_Delivery=@delivery,Setup_Service=@service,Setup_PublicNotes=@notes" & _
             " where setupId = " & clinicID & ""
             ' cmd is shared, so parameters left by an earlier command are cleared before binding.
@@ -287,8 +281,8 @@ Partial Public Class frmClinicData
             cmd.Parameters.AddWithValue("@dispensePrefix", txtNumDisp.Text)
             cmd.Parameters.AddWithValue("@purchasePrefix", txtNumPurc.Text)
             cmd.Parameters.AddWithValue("@menuPrefix", txtmenu.Text)
-            cmd.Parameters.AddWithValue("@breakFrom", StartDate)
-            cmd.Parameters.AddWithValue("@breakTo", EndDate)
+            cmd.Parameters.AddWithValue("@breakFrom", breakFrom)
+            cmd.Parameters.AddWithValue("@breakTo", breakTo)
             cmd.Parameters.AddWithValue("@tax1", tax1)
             cmd.Parameters.AddWithValue("@tax2", tax2)
             cmd.Parameters.AddWithValue("@alias1", Alias1.Text)
@@ -309,7 +303,7 @@ Partial Public Class frmClinicData
             PublicDelivery = IIf(Trim(TxtDelivery.Text) = "", 0, TxtDelivery.Text)
             publicService = IIf(Trim(TxtService.Text) = "", 0, TxtService.Text)
             PublicNotes = IIf(Trim(TxtPublicNotes.Text) = "", "", TxtPublicNotes.Text)
-            PublicTaxType = Tax
+            PublicTaxType = taxType
             ' ReLoadData reads the setup row back, so when a row exists it overwrites the Public
             ' values set just above with what the database holds.
             ReLoadData()
