@@ -89,13 +89,13 @@ Module MainModule
     Public Sub FormValidate(ByVal frm As Form)
     End Sub
 
-    ' Keeps the letters of the box, at most b of them (a: the first one kept).
-    Public Sub checkChars(ByVal box As TextBox, ByVal a As Integer, ByVal b As Integer)
+    ' Keeps the letters of the box, at most maxLetters of them (start: the first one kept).
+    Public Sub checkChars(ByVal box As TextBox, ByVal start As Integer, ByVal maxLetters As Integer)
         Dim letters As String = ""
         For Each c As Char In box.Text
             If Char.IsLetter(c) Then letters &= c
         Next
-        If letters.Length > b Then letters = letters.Substring(a, b)
+        If letters.Length > maxLetters Then letters = letters.Substring(start, maxLetters)
         If letters <> box.Text Then
             box.Text = letters
             box.SelectionStart = letters.Length

@@ -429,16 +429,13 @@ Public Class frmReport
         Dim myConnectionInfo As New CrystalDecisions.Shared.ConnectionInfo
         Dim table As CrystalDecisions.CrystalReports.Engine.Table
         Dim tableLogonInfo As CrystalDecisions.Shared.TableLogOnInfo
-        Dim tableLogonInfos As CrystalDecisions.Shared.TableLogOnInfos = New CrystalDecisions.Shared.TableLogOnInfos()
         tableLogonInfo = New CrystalDecisions.Shared.TableLogOnInfo()
         With myConnectionInfo
             .DatabaseName = RMadule.appPath
         End With
-        Dim tabs As CrystalDecisions.CrystalReports.Engine.Tables
-        tabs = crpt.Database.Tables
         ' Logon info is read from each table, changed and written back with ApplyLogOnInfo.
         ' Assigning to table.LogOnInfo alone would not reach the engine.
-        For Each table In tabs
+        For Each table In crpt.Database.Tables
             tableLogonInfo = table.LogOnInfo
             tableLogonInfo.ConnectionInfo.DatabaseName = myConnectionInfo.DatabaseName
             table.ApplyLogOnInfo(tableLogonInfo)
@@ -452,12 +449,12 @@ Public Class frmReport
         Next myTab
         ' Each of these is crpt when it is of that report, else Nothing. The blocks below set the
         ' table locations of the named payment subreport inside the report shown.
-        Dim newTreatment As crptPurchase_info_logo = TryCast(crpt, crptPurchase_info_logo)
-        Dim newTreatment1 As crptPurchase_info = TryCast(crpt, crptPurchase_info)
-        Dim newTreatment3 As crptDespence_info = TryCast(crpt, crptDespence_info)
-        Dim newTreatment2 As crptDespence_info_logo = TryCast(crpt, crptDespence_info_logo)
-        Dim newTreatment4 As CRT_INVOICE_BRITISH = TryCast(crpt, CRT_INVOICE_BRITISH)
-        Dim newTreatment5 As CRT_INVOICE_BRITISH_logo = TryCast(crpt, CRT_INVOICE_BRITISH_logo)
+        Dim purchaseInfoLogo As crptPurchase_info_logo = TryCast(crpt, crptPurchase_info_logo)
+        Dim purchaseInfo As crptPurchase_info = TryCast(crpt, crptPurchase_info)
+        Dim despenceInfo As crptDespence_info = TryCast(crpt, crptDespence_info)
+        Dim despenceInfoLogo As crptDespence_info_logo = TryCast(crpt, crptDespence_info_logo)
+        Dim invoiceBritish As CRT_INVOICE_BRITISH = TryCast(crpt, CRT_INVOICE_BRITISH)
+        Dim invoiceBritishLogo As CRT_INVOICE_BRITISH_logo = TryCast(crpt, CRT_INVOICE_BRITISH_logo)
         Dim i As Object
         ' If a subreport name is not found or a table cannot be moved, the error is dropped so
         ' that the chosen report still opens. Each block has its own Try, so one failure does not
@@ -465,30 +462,30 @@ Public Class frmReport
         Try
             ' OpenSubreport is called on every pass, and the tables are reached by index from 0 to
             ' Count - 1. A subreport with no tables runs the loop zero times.
-            For i = 0 To newTreatment.OpenSubreport("Made").Database.Tables.Count - 1
-                newTreatment.OpenSubreport("Made").Database.Tables(i).Location = RMadule.appPath
+            For i = 0 To purchaseInfoLogo.OpenSubreport("Made").Database.Tables.Count - 1
+                purchaseInfoLogo.OpenSubreport("Made").Database.Tables(i).Location = RMadule.appPath
             Next
         Catch ex As Exception
 
         End Try
         Try
-            For i = 0 To newTreatment1.OpenSubreport("Made").Database.Tables.Count - 1
-                newTreatment1.OpenSubreport("Made").Database.Tables(i).Location = RMadule.appPath
+            For i = 0 To purchaseInfo.OpenSubreport("Made").Database.Tables.Count - 1
+                purchaseInfo.OpenSubreport("Made").Database.Tables(i).Location = RMadule.appPath
             Next
         Catch ex As Exception
 
         End Try
         ' The Despence_info reports name their payment subreport "Despensepay", not "Made".
         Try
-            For i = 0 To newTreatment3.OpenSubreport("Despensepay").Database.Tables.Count - 1
-                newTreatment3.OpenSubreport("Despensepay").Database.Tables(i).Location = RMadule.appPath
+            For i = 0 To despenceInfo.OpenSubreport("Despensepay").Database.Tables.Count - 1
+                despenceInfo.OpenSubreport("Despensepay").Database.Tables(i).Location = RMadule.appPath
             Next
         Catch ex As Exception
 
         End Try
         Try
-            For i = 0 To newTreatment2.OpenSubreport("Despensepay").Database.Tables.Count - 1
-                newTreatment2.OpenSubreport("Despensepay").Database.Tables(i).Location = RMadule.appPath
+            For i = 0 To despenceInfoLogo.OpenSubreport("Despensepay").Database.Tables.Count - 1
+                despenceInfoLogo.OpenSubreport("Despensepay").Database.Tables(i).Location = RMadule.appPath
             Next
         Catch ex As Exception
 
@@ -496,15 +493,15 @@ Public Class frmReport
 
         ' Both British invoice layouts name their payment subreport "ctr_payment".
         Try
-            For i = 0 To newTreatment4.OpenSubreport("ctr_payment").Database.Tables.Count - 1
-                newTreatment4.OpenSubreport("ctr_payment").Database.Tables(i).Location = RMadule.appPath
+            For i = 0 To invoiceBritish.OpenSubreport("ctr_payment").Database.Tables.Count - 1
+                invoiceBritish.OpenSubreport("ctr_payment").Database.Tables(i).Location = RMadule.appPath
             Next
         Catch ex As Exception
 
         End Try
         Try
-            For i = 0 To newTreatment5.OpenSubreport("ctr_payment").Database.Tables.Count - 1
-                newTreatment5.OpenSubreport("ctr_payment").Database.Tables(i).Location = RMadule.appPath
+            For i = 0 To invoiceBritishLogo.OpenSubreport("ctr_payment").Database.Tables.Count - 1
+                invoiceBritishLogo.OpenSubreport("ctr_payment").Database.Tables(i).Location = RMadule.appPath
             Next
         Catch ex As Exception
 
