@@ -124,12 +124,9 @@ Public Class frmApp
     Dim Rec As Double
     Dim BR_From As String
     Dim BR_To As String
-    Dim X, y As Integer
-    Dim Time As String
+    Dim X As Integer
     Dim TimeFrom As Date
     Dim TimeTO As Date
-    Dim SpanOfHours As Short
-    Dim TotalCount As Integer
     Dim TimeF As String
     Dim TimeT As String
     If cmbZone.SelectedIndex <= 0 Then
@@ -188,8 +185,6 @@ Public Class frmApp
       Rec = TimeSpan.TotalMinutes / Interval
       X = Time2.TimeOfDay.Hours
       If Not Dr.IsClosed Then Dr.Close()
-      Dim MyFlage As Boolean = False
-      If Not Dr.IsClosed Then Dr.Close()
       State()
       ' When closing is earlier than opening the hours pass midnight, so the day is added.
       If Rec < 0 Then
@@ -204,10 +199,8 @@ Public Class frmApp
       TimeTO = Time1
       For X = 0 To Int(Rec)
         .Row = X + 1
-        TimeFrom = TimeFrom
         TimeTO = TimeFrom.AddMinutes(Interval)
         TimeT = Format(TimeFrom, "HH:mm")
-        Time = Format(TimeTO, "HH:mm")
         TimeFrom = TimeTO
         TimeF = TimeT
         Try
@@ -243,7 +236,6 @@ Public Class frmApp
     For X = 1 To grd_Apps.Rows - 1
       grd_Apps.RowHeight(X) = 800
     Next
-    Exit Sub
   End Sub
   ''' <summary>
   ''' Fills ARDayOff with day-off names and ARHolidays with date pairs, and sets Holidays when the
@@ -251,7 +243,6 @@ Public Class frmApp
   ''' </summary>
   Private Function DocHolidays(ByVal DoctorId) As Integer
     Dim X As Object
-    Dim Sql As Object
     ARDayOff.Clear()
     ARHolidays.Clear()
     State()
@@ -260,20 +251,16 @@ Public Class frmApp
     Dim Options As Byte
     Dim ApplyTo As Object
     Dim Res As Object
-    Dim r As Integer
     If Dr.IsClosed Then Dr.Close()
-    Sql = "select * from employees where empid=" & ZoneID
-    cmd.CommandText = Sql
+    cmd.CommandText = "select * from employees where empid=" & ZoneID
     Dr = cmd.ExecuteReader
     Dr.Read()
 
-    Dim N As Boolean
     Try
       ' emp_dayoff is a "|"-separated list of codes 0 to 6, mapped to names starting with
       ' Saturday. A code outside that range is kept as stored text. A null field or a missing row
       ' throws into the outer Catch and leaves ARDayOff empty.
       Res = Split(Dr("emp_dayoff"), "|")
-      Dim day As String = Date.Today.DayOfWeek
       For X = 0 To Res.Length - 1
 
         Try
@@ -309,8 +296,7 @@ Public Class frmApp
     If Dr.IsClosed Then Dr.Close()
 
     State()
-    Sql = "select * from Holidays "
-    cmd.CommandText = Sql
+    cmd.CommandText = "select * from Holidays "
     Dr = cmd.ExecuteReader
     While Dr.Read
       Options = Dr("options")
@@ -322,7 +308,6 @@ Public Class frmApp
         ' are skipped, and only entries equal to ZoneID apply. A row with bad data is skipped by
         ' the Catch.
         ApplyTo = Split(Dr("ApplyTo"), ",")
-        r = DtPicker.Value.DayOfWeek
         For X = 0 To ApplyTo.Length - 1
           If ApplyTo(X) = "" Then Continue For
           If ApplyTo(X) <> ZoneID Then Continue For
@@ -339,7 +324,7 @@ Public Class frmApp
                 ARHolidays.Add(DateT)
               End If
             Case 2
-              If CInt(DtPicker.Value.Day) >= CInt(DateF.Day) And CInt(DtPicker.Value.Day) <= CInt(DateT.Day) Then
+              If DtPicker.Value.Day >= DateF.Day And DtPicker.Value.Day <= DateT.Day Then
                 Holidays = DtPicker.Value.DayOfWeek
                 ARHolidays.Add(DateF)
                 ARHolidays.Add(DateT)
@@ -348,12 +333,12 @@ Public Class frmApp
                 ARHolidays.Add(DateT)
               End If
             Case 3
-              If CInt(DtPicker.Value.Day) >= CInt(DateF.Day) And CInt(DtPicker.Value.Day) <= CInt(DateT.Day) Then
-                If CInt(DtPicker.Value.Year) = CInt(DateF.Year) And DtPicker.Value >= DateF Then
+              If DtPicker.Value.Day >= DateF.Day And DtPicker.Value.Day <= DateT.Day Then
+                If DtPicker.Value.Year = DateF.Year And DtPicker.Value >= DateF Then
                   Holidays = DtPicker.Value.DayOfWeek
                   ARHolidays.Add(DateF)
                   ARHolidays.Add(DateT)
-                ElseIf Not CInt(DtPicker.Value.Year) = CInt(DateF.Year) Then
+                ElseIf Not DtPicker.Value.Year = DateF.Year Then
                   Holidays = DtPicker.Value.DayOfWeek
                   ARHolidays.Add(DateF)
                   ARHolidays.Add(DateT)
@@ -377,24 +362,17 @@ Public Class frmApp
   ''' covers.
   ''' </summary>
   Private Sub LoadAppointments()
-    Dim PRi As Object
-    Dim PT As Object
-    Dim x As Object
     Dim Days As String
     Dim TimeFrom As Date
     Dim TimeTo As Date
     Dim CellTime As Date
     Dim Count As Integer
-    Dim ColBegin As Integer
-    Dim IsRow As Boolean
     Dim FCount As Integer
     Dim CmdFlex As OleDb.OleDbCommand
     Dim Order As String
     Order = " order by   appointments.app_time_from"
     Dim SelectedCell, ColCounter As Integer
     Dim Color As Integer
-    Dim Notes As String
-    Dim TimeStart, TimeEnd As String
     If dbs.Tables.Contains("SQLAPP") Then
       dbs.Tables.Remove("SQLAPP")
     End If
@@ -412,7 +390,6 @@ Public Class frmApp
     cmd.Parameters.AddWithValue("@app_date_modified", DtPicker.Value.Date)
     Dr = cmd.ExecuteReader
     cmd.Parameters.Clear()
-    Dim PrevCol As Integer = 0
     ' A second command is needed for the invoice lookups because Dr, opened on cmd, stays open
     ' through the whole loop.
     CmdFlex = New OleDb.OleDbCommand
@@ -481,15 +458,12 @@ Public Class frmApp
               ' App_Status.Color is stored as a packed ARGB Integer.
               grd_Apps.CellBackColor = System.Drawing.Color.FromArgb(Color)
             End If
-            If Not grd_Apps.Text = "Break" Then
-            End If
             grd_Apps.Col = 0
           End If
         Next
       Catch ex As Exception
 
       End Try
-      Continue While
     End While
   End Sub
   ''' <summary>
@@ -501,7 +475,6 @@ Public Class frmApp
     Dim Da As String
     Dim NewDa As String
     Dim ARow As Integer = 0
-    Dim PRow As Integer = 0
     Dim DayNo, ColNo As Object
     For x As Integer = 0 To BreakRow.Count - 1
       ARow = BreakRow(x)
@@ -516,7 +489,6 @@ Public Class frmApp
         grd_Apps.Row = ARow
         grd_Apps.CellBackColor = BreakColor
       Next
-      PRow = ARow
     Next
     For DayNo = 0 To ARDayOff.Count - 1
       With grd_Apps
@@ -540,12 +512,8 @@ Public Class frmApp
   ''' Keeps the grid 10 pixels narrower and 40 pixels shorter than its group box.
   ''' </summary>
   Private Sub GRbApp_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles GRbApp.Resize
-    Dim W As Integer
-    Dim H As Integer
-    W = GRbApp.Size.Width - 10
-    H = GRbApp.Size.Height - 40
-    grd_Apps.Width = W
-    grd_Apps.Height = H
+    grd_Apps.Width = GRbApp.Size.Width - 10
+    grd_Apps.Height = GRbApp.Size.Height - 40
   End Sub
   Private Sub cmbDoctor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZone.SelectedIndexChanged
 
@@ -639,7 +607,6 @@ ERR_Renamed:
   Private Sub grd_Apps_MouseUpEvent(ByVal sender As Object, ByVal e As AxMSFlexGridLib.DMSFlexGridEvents_MouseUpEvent) Handles grd_Apps.MouseUpEvent
     Dim TimeF, TimeT, CellText, FromDate, Days As String
     Dim ToDate As Date
-    Dim RowIndex As Integer
     Dim Status As Integer
     Dim TableZoneId, TableId As Integer
     Dim d, m, y, RemainDay As Integer
@@ -664,10 +631,9 @@ ERR_Renamed:
           .Col = MoveCol
           .Row = MoveRow
         End With
-        RowIndex = grd_Apps.Rows
         ' The last row is labelled with the closing time itself, so a click there opens no
         ' booking.
-        If grd_Apps.Row = RowIndex - 1 Then Exit Sub
+        If grd_Apps.Row = grd_Apps.Rows - 1 Then Exit Sub
         FrmAPP_Info.MdiParent = Main
         FrmAPP_Info.Show()
         Dim CommId As Integer = 0
@@ -694,7 +660,7 @@ ERR_Renamed:
           While Dr.Read
             CommId = Dr("Id")
             FrmAPP_Info.CustomerID = CommId
-            If Dr("PersonCompany") = 0 Then
+            If Dr("PersonCompany") = OwnerType_Enum.OwnerPerson Then
               FrmAPP_Info.ChkPerson.Checked = True
             Else
               FrmAPP_Info.ChkPerson.Checked = False
@@ -889,7 +855,7 @@ ERR_Renamed:
         .RowHeight(0) = 300
         .CellForeColor = Color.Navy
         .WordWrap = True
-        .CellAlignment = 3
+        .CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignCenterTop
         .AllowUserResizing = MSFlexGridLib.AllowUserResizeSettings.flexResizeBoth
 
       End With
@@ -1188,12 +1154,12 @@ ERR_Renamed:
     cmd.ExecuteNonQuery()
     Dim CellH As Integer = 225
     Dim CellW As Integer = 1665
-    If Trim(Me.TxtCellHight.Text = "") Then
+    If Trim(Me.TxtCellHight.Text) = "" Then
       CellH = 0
     Else
       CellH = Me.TxtCellHight.Text
     End If
-    If Trim(Me.TxtCellWidth.Text = "") Then
+    If Trim(Me.TxtCellWidth.Text) = "" Then
       CellW = 0
     Else
       CellW = Me.TxtCellWidth.Text
@@ -1227,12 +1193,12 @@ ERR_Renamed:
     Dim CellW As Integer = 1665
     Me.TxtCellHight.Text = CellH.ToString
     Me.TxtCellWidth.Text = CellW.ToString
-    If Trim(Me.TxtCellHight.Text = "") Then
+    If Trim(Me.TxtCellHight.Text) = "" Then
       CellH = 0
     Else
       CellH = Me.TxtCellHight.Text
     End If
-    If Trim(Me.TxtCellHight.Text = "") Then
+    If Trim(Me.TxtCellHight.Text) = "" Then
       CellW = 0
     Else
       CellW = Me.TxtCellWidth.Text
@@ -1299,19 +1265,14 @@ ERR_Renamed:
   End Sub
   Private Sub PASESR()
 
-    Dim rec
-    Dim All As Boolean = False
     Try
       ' An empty search returns without showing the panel.
       If Trim(Me.TxtSeCustomer.Text) = "" Then
-        rec = 0
-
         Exit Sub
       End If
-      All = IsNumeric(Trim(Me.TxtSeCustomer.Text))
       ' Text made only of digits switches PatientSearch to its numeric mode. The index of cmbrec
       ' is passed as it stands, 0 being "All Records".
-      GrdCustomer.DataSource = PatientSearch(All, cmbrec.SelectedIndex, Trim(TxtSeCustomer.Text))
+      GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(Me.TxtSeCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtSeCustomer.Text))
       With GrdCustomer
         ' Hiding columns by position expects at least eight columns. If fewer come back, the Catch
         ' skips the rest but the panel is still shown.
