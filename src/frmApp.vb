@@ -59,7 +59,7 @@ Public Class frmApp
     FrmAPP_Info.Close()
   End Sub
 
-  Private Sub MyAppointments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmApp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Cursor = Cursors.WaitCursor
 
     frmLoad(Me)
@@ -117,11 +117,11 @@ Public Class frmApp
     Holidays = 0
     DayOff = 0
     BuildGrid()
-    Dim Time1 As Date
-    Dim Time2 As Date
+    Dim CloseTime As Date
+    Dim OpenTime As Date
     Dim TimeSpan As System.TimeSpan
     Dim Interval As Integer
-    Dim Rec As Double
+    Dim SlotSteps As Double
     Dim BR_From As String
     Dim BR_To As String
     Dim X As Integer
@@ -155,8 +155,8 @@ Public Class frmApp
       Dr.Read()
       ' With an empty Setup table the grid keeps only the headers BuildGrid wrote.
       If Not Dr.HasRows Then Exit Sub
-      Time2 = Format(Dr("setup_clinic_start"), "HH:mm")
-      Time1 = Format(Dr("setup_clinic_end"), "HH:mm")
+      OpenTime = Format(Dr("setup_clinic_start"), "HH:mm")
+      CloseTime = Format(Dr("setup_clinic_end"), "HH:mm")
       Interval = Dr("Setup_Interval")
       Try
         BR_From = Format(CDate(Dr("setup_Break_from")), "HH:mm")
@@ -179,25 +179,24 @@ Public Class frmApp
         Case 4
           Interval = 60
       End Select
-      ' Time2 holds the opening time and Time1 the closing time. Example: 12:00 to 23:00 with
-      ' 30-minute slots gives 660 / 30 = 22 steps.
-      TimeSpan = Time1.TimeOfDay - Time2.TimeOfDay
-      Rec = TimeSpan.TotalMinutes / Interval
-      X = Time2.TimeOfDay.Hours
+      ' Example: 12:00 to 23:00 with 30-minute slots gives 660 / 30 = 22 steps.
+      TimeSpan = CloseTime.TimeOfDay - OpenTime.TimeOfDay
+      SlotSteps = TimeSpan.TotalMinutes / Interval
+      X = OpenTime.TimeOfDay.Hours
       If Not Dr.IsClosed Then Dr.Close()
       State()
       ' When closing is earlier than opening the hours pass midnight, so the day is added.
-      If Rec < 0 Then
-        Rec = Rec + 1440 / Interval
+      If SlotSteps < 0 Then
+        SlotSteps = SlotSteps + 1440 / Interval
       End If
-      ' One header row plus Rec + 1 slot rows: 22 steps give 24 rows, labelled 12:00 through 23:00
-      ' in rows 1 to 23. Only whole steps count, so no row starts after closing.
-      .Rows = Int(Rec) + 2
+      ' One header row plus SlotSteps + 1 slot rows: 22 steps give 24 rows, labelled 12:00 through
+      ' 23:00 in rows 1 to 23. Only whole steps count, so no row starts after closing.
+      .Rows = Int(SlotSteps) + 2
       .Col = 0
 
-      TimeFrom = Time2
-      TimeTO = Time1
-      For X = 0 To Int(Rec)
+      TimeFrom = OpenTime
+      TimeTO = CloseTime
+      For X = 0 To Int(SlotSteps)
         .Row = X + 1
         TimeTO = TimeFrom.AddMinutes(Interval)
         TimeT = Format(TimeFrom, "HH:mm")
@@ -367,12 +366,12 @@ Public Class frmApp
     Dim TimeTo As Date
     Dim CellTime As Date
     Dim Count As Integer
-    Dim FCount As Integer
+    Dim AppId As Integer
     Dim CmdFlex As OleDb.OleDbCommand
     Dim Order As String
     Order = " order by   appointments.app_time_from"
     Dim SelectedCell, ColCounter As Integer
-    Dim Color As Integer
+    Dim StatusArgb As Integer
     If dbs.Tables.Contains("SQLAPP") Then
       dbs.Tables.Remove("SQLAPP")
     End If
@@ -396,20 +395,19 @@ Public Class frmApp
     Dim FoundInvoice As Boolean = False
     CmdFlex.Connection = cn
     CmdFlex.CommandType = CommandType.Text
-    Dim PrevCustomer As String = ""
+    Dim TableName As String = ""
     While Dr.Read
 
       TimeFrom = CDate(Format(Dr("app_time_from"), "t"))
       TimeTo = CDate(Format(Dr("app_time_to"), "t"))
       Days = Format(Dr("app_date_modified"), "dddd")
 
-      FCount = Dr("appId")
-      ' PrevCustomer holds the table name, matched against header row 0 to find the booking's
-      ' column.
-      PrevCustomer = Dr("Table_Name")
+      AppId = Dr("appId")
+      ' The table name is matched against header row 0 to find the booking's column.
+      TableName = Dr("Table_Name")
       ' One Invoices query runs per appointment; any row whose Inv_Paid_App equals the appId marks
       ' the booking as invoiced.
-      CmdFlex.CommandText = "Select * from Invoices where Inv_Paid_App=" & FCount
+      CmdFlex.CommandText = "Select * from Invoices where Inv_Paid_App=" & AppId
       Dim drInvoice As OleDbDataReader = CmdFlex.ExecuteReader
 
       If drInvoice.HasRows Then
@@ -425,7 +423,7 @@ Public Class frmApp
       For ColCounter = 1 To grd_Apps.Cols - 1
         grd_Apps.Row = 0
         grd_Apps.Col = ColCounter
-        If grd_Apps.Text = PrevCustomer Then
+        If grd_Apps.Text = TableName Then
           SelectedCell = ColCounter
         End If
       Next
@@ -449,14 +447,14 @@ Public Class frmApp
             grd_Apps.MergeCol(SelectedCell) = True
             grd_Apps.MergeCells = MergeCellsSettings.flexMergeRestrictColumns
             grd_Apps.FixedAlignment(1) = AlignmentSettings.flexAlignLeftCenter
-            Color = Dr("Color")
+            StatusArgb = Dr("Color")
             ' HasInvoice takes precedence over the status colour. MouseUp compares the cell colour
             ' with HasInvoice to disable the invoice button, so no status colour may equal it.
             If FoundInvoice Then
               grd_Apps.CellBackColor = HasInvoice
             Else
               ' App_Status.Color is stored as a packed ARGB Integer.
-              grd_Apps.CellBackColor = System.Drawing.Color.FromArgb(Color)
+              grd_Apps.CellBackColor = System.Drawing.Color.FromArgb(StatusArgb)
             End If
             grd_Apps.Col = 0
           End If
@@ -515,7 +513,7 @@ Public Class frmApp
     grd_Apps.Width = GRbApp.Size.Width - 10
     grd_Apps.Height = GRbApp.Size.Height - 40
   End Sub
-  Private Sub cmbDoctor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZone.SelectedIndexChanged
+  Private Sub cmbZone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZone.SelectedIndexChanged
 
     ' ZoneID 0 is the placeholder entry; only the title is reset and the old grid stays.
     ZoneID = GetItemData(cmbZone, -1)
@@ -636,30 +634,30 @@ ERR_Renamed:
         If grd_Apps.Row = grd_Apps.Rows - 1 Then Exit Sub
         FrmAPP_Info.MdiParent = Main
         FrmAPP_Info.Show()
-        Dim CommId As Integer = 0
+        Dim FoundCustomerId As Integer = 0
         If Not grd_Apps.Text = "" Then
-          Dim Db As Object = grd_Apps.Text.Split(Chr(13))
-          FrmAPP_Info.TxtCustomer.Text = Db(0).ToString.TrimEnd
-          Dim db1 = Db(1).Split(":")
+          Dim CellLines As Object = grd_Apps.Text.Split(Chr(13))
+          FrmAPP_Info.TxtCustomer.Text = CellLines(0).ToString.TrimEnd
+          Dim MobileParts = CellLines(1).Split(":")
           FrmAPP_Info.PnlCustomer.Visible = False
-          FrmAPP_Info.TxtMobile.Text = db1(1)
+          FrmAPP_Info.TxtMobile.Text = MobileParts(1)
           ' OLE DB parameters are positional: the two values bind to the two ? marks in order,
           ' whatever their names. If several customers share the name, the last row read wins. If
-          ' none match, CommId stays 0 and the slot opens as a new booking.
+          ' none match, FoundCustomerId stays 0 and the slot opens as a new booking.
           Sql = "select * from CustomerFile  where Customer_Name = ? or Company_Name= ?"
           State()
           If Not Dr.IsClosed Then Dr.Close()
           cmd.CommandText = Sql
           cmd.Parameters.Clear()
-          cmd.Parameters.AddWithValue("@Customer_Name", Db(0).ToString.TrimEnd)
-          cmd.Parameters.AddWithValue("@Company_Name", Db(0).ToString.TrimEnd)
+          cmd.Parameters.AddWithValue("@Customer_Name", CellLines(0).ToString.TrimEnd)
+          cmd.Parameters.AddWithValue("@Company_Name", CellLines(0).ToString.TrimEnd)
           Dr = cmd.ExecuteReader
           ' cmd is shared, so its parameters are cleared right after execution; later plain-text
           ' commands on it would otherwise carry them.
           cmd.Parameters.Clear()
           While Dr.Read
-            CommId = Dr("Id")
-            FrmAPP_Info.CustomerID = CommId
+            FoundCustomerId = Dr("Id")
+            FrmAPP_Info.CustomerID = FoundCustomerId
             If Dr("PersonCompany") = OwnerType_Enum.OwnerPerson Then
               FrmAPP_Info.ChkPerson.Checked = True
             Else
@@ -766,9 +764,9 @@ ERR_Renamed:
             .CmbTo.Text = TimeT
           End If
         End With
-        Dim SelectedCombo As Integer = 0
+        Dim FoundAppId As Integer = 0
 
-        If Not CommId = 0 Then
+        If Not FoundCustomerId = 0 Then
           State()
           If Not Dr.IsClosed Then Dr.Close()
           cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & " and App_Zone_Id=" & TableZoneId & " and app_date_modified= ? and app_time_from=#" & TimeF & " #"
@@ -778,7 +776,7 @@ ERR_Renamed:
           cmd.Parameters.Clear()
           While Dr.Read
             FrmAPP_Info.AppID = Dr("appId")
-            SelectedCombo = Dr("appId")
+            FoundAppId = Dr("appId")
             Notes = IIf(IsDBNull(Dr("Notes")), " ", Dr("Notes"))
             TimeF = Format(Dr("app_time_from"), "HH:mm")
             TimeT = Format(Dr("app_time_to"), "HH:mm")
@@ -786,7 +784,7 @@ ERR_Renamed:
           End While
           ' If no booking starts exactly at the clicked slot, as for a click inside a multi-slot
           ' booking, the booking of that table that day whose time span holds the slot is taken.
-          If SelectedCombo = 0 Then
+          If FoundAppId = 0 Then
             State()
             If Not Dr.IsClosed Then Dr.Close()
             cmd.CommandText = "Select * from appointments where  App_Table_Id=" & TableId & " and App_Zone_Id=" & TableZoneId & " and app_date_modified= ? and app_time_from<=? and app_time_to>?"
@@ -881,7 +879,7 @@ ERR_Renamed:
   End Sub
 
 
-  Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDONEDOC.CheckedChanged
+  Private Sub RDONEDOC_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDONEDOC.CheckedChanged
     If RDONEDOC.Checked = True Then
       btn2.Visible = False
       RDALL.Checked = False
@@ -894,7 +892,7 @@ ERR_Renamed:
       Label32.Visible = True
     End If
   End Sub
-  Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDALL.CheckedChanged
+  Private Sub RDALL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDALL.CheckedChanged
     If RDALL.Checked = True Then
       CmbPrintTables.SelectedIndex = 0
       RDONEDOC.Checked = False
@@ -909,7 +907,7 @@ ERR_Renamed:
     End If
   End Sub
 
-  Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn2.Click
+  Private Sub btn2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn2.Click
     ReportState()
     Gs_SelectionFormula = ""
     Dim DateFrom As String
@@ -1042,7 +1040,7 @@ ERR_Renamed:
     PnlSearch.Visible = False
   End Sub
 
-  Private Sub TSMSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblSearach.Click
+  Private Sub LblSearach_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblSearach.Click
     PnlSearch.Visible = True
     PnlGraph.Visible = False
     PnlPrint.Visible = False
@@ -1053,7 +1051,7 @@ ERR_Renamed:
     PnlSearch.Location = p
   End Sub
 
-  Private Sub TSMPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblPrint.Click
+  Private Sub LblPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblPrint.Click
     PnlSearch.Visible = False
     PnlGraph.Visible = False
     PnlPrint.Visible = True
@@ -1064,7 +1062,7 @@ ERR_Renamed:
     PnlPrint.Location = p
   End Sub
 
-  Private Sub TSMGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblGraph.Click
+  Private Sub LblGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblGraph.Click
     PnlSearch.Visible = False
     PnlGraph.Visible = True
     PnlPrint.Visible = False
@@ -1132,7 +1130,7 @@ ERR_Renamed:
     End With
   End Sub
 
-  Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdOptCancel.Click
+  Private Sub CmdOptCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdOptCancel.Click
     PnlOptions.Visible = False
   End Sub
 
