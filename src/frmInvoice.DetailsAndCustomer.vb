@@ -251,14 +251,12 @@ Partial Public Class frmInvoice
     End Sub
 
     Private Sub PASESR()
-        Dim VN As Boolean = False
         Try
             If Trim(TxtCustomer.Text) = "" Then
                 CustomerID = 0
                 Exit Sub
             Else
-                VN = IsNumeric(Trim(TxtCustomer.Text))
-                GrdCustomer.DataSource = PatientSearch(VN, cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
+                GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(TxtCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
                 With Me.GrdCustomer
                     .Columns(0).Visible = False
                     .Columns(3).Visible = False

@@ -2,9 +2,7 @@ Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        Dim R As Boolean = True
-        R = TextValidation(Me)
-        If R = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         '------------------------------------------------------------
@@ -124,8 +122,7 @@ Partial Public Class frmInvoice
                 Try
                     ' The new customer's id is taken as the highest ID right after the insert. If
                     ' the query throws, 1 is used.
-                    Dim str As Object = "Select Max(ID) from CustomerFile"
-                    cmd.CommandText = str
+                    cmd.CommandText = "Select Max(ID) from CustomerFile"
                     CustomerID = cmd.ExecuteScalar
                 Catch ex As Exception
                     CustomerID = 1
@@ -445,9 +442,7 @@ p1:
             If Dr.IsClosed = False Then Dr.Close()
 
 
-            Dim snds As String = " A new " & Me.cmbScrType.Text & " wase saved successfully!"
-
-            MsgBox(snds, MsgBoxStyle.Information, Clinic)
+            MsgBox(" A new " & Me.cmbScrType.Text & " wase saved successfully!", MsgBoxStyle.Information, Clinic)
 
 
         End If

@@ -142,7 +142,7 @@ Partial Public Class frmInvoice
         ApplyFormat(dtpFrom)
         ApplyFormat(dtpTo)
         'End dtp
-        txtNotes.Text = PublicNotes.ToString
+        txtNotes.Text = PublicNotes
         TxtDelivery.Text = PublicDelivery
         TxtService.Text = publicService
         TXtTax1.Text = PublicTax1
@@ -328,7 +328,6 @@ Partial Public Class frmInvoice
                 ' as the items added above.
                 cmbScrType.SelectedIndex = Inv
                 '*****MD Edit******
-                Dim Total As Double
                 State()
                 DropTemp()
 
@@ -345,8 +344,7 @@ Partial Public Class frmInvoice
                 If Dr.IsClosed = False Then Dr.Close()
                 Sql = " Select Sum(Temp_Amount) as Total from Temp_Menu"
                 cmd.CommandText = Sql
-                Total = Val(cmd.ExecuteScalar & "")
-                TxtTotal_Menu.Text = Total
+                TxtTotal_Menu.Text = Val(cmd.ExecuteScalar & "")
 
                 '**Tax
                 Sql = "Select * from Setup"
@@ -434,7 +432,7 @@ Partial Public Class frmInvoice
                 Else
                     ' Otherwise balance = net - paid, e.g. 115 - 40 = 75. A negative result means
                     ' an overpayment.
-                    txtBalance.Text = CDbl(Val(txtNetFees.Text) - Val(txtPaid.Text))
+                    txtBalance.Text = Val(txtNetFees.Text) - Val(txtPaid.Text)
                 End If
                 Select Case Val(txtPaid.Text)
                     ' "0 And (...)" is a bitwise And on numbers, so it always evaluates to 0 and

@@ -141,7 +141,7 @@ Partial Public Class frmInvoice
         ' The base price is rounded to 2 places before the text comparisons below. A label is
         ' Gainsboro on an exact text match and LightSteelBlue otherwise, so "100" and "100.00"
         ' count as different.
-        lblabprice.Text = CDbl(Math.Round(CDbl(lblabprice.Text), 2))
+        lblabprice.Text = Math.Round(CDbl(lblabprice.Text), 2)
         If lblaserviceprice.Text = lblabprice.Text Then
             lblaserviceprice.BackColor = Color.Gainsboro
         Else

@@ -112,7 +112,7 @@ Partial Public Class frmInvoice
         ApplyFormat(dtpTo)
         TxtTotal_Menu.ReadOnly = True
         'Load setups 25/11/2012
-        txtNotes.Text = PublicNotes.ToString
+        txtNotes.Text = PublicNotes
         TxtDelivery.Text = PublicDelivery
         TxtService.Text = publicService
         TXtTax1.Text = PublicTax1

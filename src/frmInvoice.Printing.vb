@@ -365,9 +365,7 @@ Partial Public Class frmInvoice
         pAdd.Visible = False
     End Sub
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        Dim val As Boolean = True
-        val = TextValidation(Me)
-        If val = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         ' A blank mode is rejected, and the error is shown beside the payment mode combo.

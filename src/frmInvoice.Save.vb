@@ -18,9 +18,7 @@ Partial Public Class frmInvoice
   ''' </summary>
   Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
     Dim A, Ser As Byte
-    Dim Valid As Boolean = True
-    Valid = TextValidation(Me)
-    If Valid = False Then Exit Sub
+    If TextValidation(Me) = False Then Exit Sub
     If MoSch.Access_Invoices = False Then
       If MsgBox("This Module is allowed only in a higher version !, " & _
             "Would you like to register your version now?!", MsgBoxStyle.Information + MsgBoxStyle.YesNo, Clinic) = (MsgBoxResult.Yes) Then
@@ -180,8 +178,7 @@ Partial Public Class frmInvoice
       Try
         ' The new customer's ID is taken as the largest ID in CustomerFile. If this query throws,
         ' CustomerID falls back to 1.
-        Dim SelectP As Object = "Select Max(ID) from CustomerFile"
-        cmd.CommandText = SelectP
+        cmd.CommandText = "Select Max(ID) from CustomerFile"
         CustomerID = CInt(cmd.ExecuteScalar)
       Catch exp As Exception
         CustomerID = 1
