@@ -335,9 +335,9 @@ Partial Public Class frmInvoice
 
     Private Sub GrdCustomer_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdCustomer.CellClick
         If ChkPerson.Checked Then
-            Type = 0
+            Type = OwnerType_Enum.OwnerPerson
         Else
-            Type = 1
+            Type = OwnerType_Enum.OwnerCompany
         End If
 
         Try
@@ -365,9 +365,9 @@ Partial Public Class frmInvoice
 
     Private Sub ChkPerson_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkPerson.CheckedChanged
         If ChkPerson.Checked Then
-            Type = 0
+            Type = OwnerType_Enum.OwnerPerson
         Else
-            Type = 1
+            Type = OwnerType_Enum.OwnerCompany
         End If
     End Sub
 

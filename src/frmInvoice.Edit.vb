@@ -88,11 +88,11 @@ Partial Public Class frmInvoice
                 ' A checked ChkPerson stores type 0 and the name in Customer_Name. Otherwise type
                 ' 1 stores it in Company_Name.
                 If ChkPerson.Checked = True Then
-                    Type = 0
+                    Type = OwnerType_Enum.OwnerPerson
                 Else
-                    Type = 1
+                    Type = OwnerType_Enum.OwnerCompany
                 End If
-                If Type = 0 Then
+                If Type = OwnerType_Enum.OwnerPerson Then
                     Sql = "insert into CustomerFile(Customer_Name,Mobile,PersonCompany,Date_Created,Address,Area,Sec,House,Floor,Apt,Notes)"
                     Sql = Sql & " values(?,?," & Type & ",'" & Format(Date.Today, LocalFormat) & "'"
                     Sql = Sql & ",?,?,?,?,?,?,?)"
@@ -130,14 +130,14 @@ Partial Public Class frmInvoice
 
             Else
                 If ChkPerson.Checked = True Then
-                    Type = 0
+                    Type = OwnerType_Enum.OwnerPerson
                 Else
-                    Type = 1
+                    Type = OwnerType_Enum.OwnerCompany
                 End If
                 ' The command shares one OLE DB connection, which cannot run another command while
                 ' a reader is open.
                 If Dr.IsClosed = False Then Dr.Close()
-                If Type = 0 Then
+                If Type = OwnerType_Enum.OwnerPerson Then
 
                     Sql = "Update CustomerFile set Customer_Name=?,Mobile=?,PersonCompany=" & Type
                     Sql = Sql & ",Address=?,Area=?,Sec=?"
@@ -290,8 +290,8 @@ Partial Public Class frmInvoice
 
             Dim psaved As Boolean = False
 
-            ' The extra payment step is skipped when screen type index 1 is selected.
-            If cmbScrType.SelectedIndex <> 1 Then
+            ' The extra payment step is skipped when Quotation is selected.
+            If cmbScrType.SelectedIndex <> Mods.Quotation Then
                 Try
                     If (Me.TxtInsPaid.Text <> "" Or Me.TxtInsPaid.Text <> "0") And (Me.TxtPpaid.Text <> "" Or Me.TxtPpaid.Text <> "0") Then
                         Dim P, PP As Double

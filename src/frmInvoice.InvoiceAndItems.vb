@@ -80,7 +80,7 @@ Partial Public Class frmInvoice
         cmbScrType.Items.Add("Reciept")
         cmbScrType.Items.Add("Balance Payment")
         cmbScrType.SelectedIndex = 0
-        Inv = 0
+        Inv = Mods.Invoice
 
 
         cmbgraph.SelectedIndex = 0
@@ -248,7 +248,7 @@ Partial Public Class frmInvoice
     Private Sub gridViewInv_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridViewInv.CellClick
         Clicks = True
 
-        Inv = 0
+        Inv = Mods.Invoice
         cmdPrintInvo.Enabled = True
         FormValidate(Me)
         cmdSave.Enabled = False
@@ -305,13 +305,13 @@ Partial Public Class frmInvoice
 
                 cmbScrType.Items.Clear()
                 Select Case Inv
-                    Case 0
+                    Case Mods.Invoice
                         Label7.Text = "Invoice"
                         cmdPrintInvo.Text = "Print Invoice"
-                    Case 1
+                    Case Mods.Quotation
                         Label7.Text = "Qoutation"
                         cmdPrintInvo.Text = "Print Qoutation"
-                    Case 2
+                    Case Mods.Receipt
                         Label7.Text = "Receipt"
                         cmdPrintInvo.Text = "Print Receipt"
                 End Select

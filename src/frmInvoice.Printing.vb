@@ -271,11 +271,11 @@ Partial Public Class frmInvoice
         Dim Grand As String = ""
         If cmdEdit.Enabled = True Then
             Select Case cmbScrType.SelectedIndex
-                Case 0
+                Case Mods.Invoice
                     Grand = Grand & " and {invoices.inv_inv}=0"
-                Case 1
+                Case Mods.Quotation
                     Grand = Grand & " and {invoices.inv_inv}=1"
-                Case 2
+                Case Mods.Receipt
                     Grand = Grand & " and {invoices.inv_inv}=2"
             End Select
         End If

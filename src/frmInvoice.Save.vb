@@ -152,11 +152,11 @@ Partial Public Class frmInvoice
       ' Type 0 (person) stores the name in Customer_Name; Type 1 (company) stores it in
       ' Company_Name. The same value is written to PersonCompany.
       If ChkPerson.Checked = True Then
-        Type = 0
+        Type = OwnerType_Enum.OwnerPerson
       Else
-        Type = 1
+        Type = OwnerType_Enum.OwnerCompany
       End If
-      If Type = 0 Then
+      If Type = OwnerType_Enum.OwnerPerson Then
         Sql = "insert into CustomerFile(Customer_Name,Mobile,PersonCompany,Date_Created,Address,Area,Sec,House,Floor,Apt,Notes)"
         Sql = Sql & " values(?,?," & Type & ",'" & Format(Date.Today, LocalFormat) & "'"
         Sql = Sql & ",?,?,?"
@@ -185,11 +185,11 @@ Partial Public Class frmInvoice
       End Try
     Else ' update
       If ChkPerson.Checked = True Then
-        Type = 0
+        Type = OwnerType_Enum.OwnerPerson
       Else
-        Type = 1
+        Type = OwnerType_Enum.OwnerCompany
       End If
-      If Type = 0 Then
+      If Type = OwnerType_Enum.OwnerPerson Then
         Sql = "Update CustomerFile set Customer_Name=?,Mobile=?,PersonCompany=" & Type & ""
         Sql = Sql & ",Address=?,Area=?,Sec=?"
         Sql = Sql & ",House=?,Floor=?,Apt=?,Notes=? where Id = " & CustomerID
@@ -240,9 +240,9 @@ Partial Public Class frmInvoice
     inv_ID = CInt(Dr("inv_id"))
     If Dr.IsClosed = False Then Dr.Close()
     cmd.Parameters.Clear()
-    ' When cmbScrType index 1 is selected, no payment row is written, though inv_paid is still
+    ' When Quotation is selected, no payment row is written, though inv_paid is still
     ' stored on the invoice.
-    If cmbScrType.SelectedIndex <> 1 Then
+    If cmbScrType.SelectedIndex <> Mods.Quotation Then
       cmd.CommandText = "insert into inv_payments(inv_id,inv_pay_date,inv_pay_notes,inv_pay_pat,inv_pay_ins,inv_pay_modeid,inv_pay_madebyid,inv_pay_date_created,inv_pay_date_modified) values(" & inv_ID & ",'" & Format(dtpDate.Value, LocalFormat) & "',?,?,0," & GetItemData(cmbPayMode, -1) & ",'" & EmpId & "','" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "')"
       cmd.Parameters.Clear()
       AddSqlParam(txtNotes.Text)

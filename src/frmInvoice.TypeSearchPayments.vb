@@ -176,17 +176,17 @@ y:
         Dim POint As New System.Drawing.Point
         ' While cmdSave is enabled, Receipt and Balance Payment are refused and the combo falls
         ' back to Invoice.
-        If cmbScrType.SelectedIndex = 2 And cmdSave.Enabled = True Then
+        If cmbScrType.SelectedIndex = Mods.Receipt And cmdSave.Enabled = True Then
             MsgBox("You cannot make a new Reciept without making it's Invoice!", MsgBoxStyle.Information, Clinic)
-            cmbScrType.SelectedIndex = 0
+            cmbScrType.SelectedIndex = Mods.Invoice
             Exit Sub
         End If
-        If cmbScrType.SelectedIndex = 3 And cmdSave.Enabled = True Then
+        If cmbScrType.SelectedIndex = Mods.Payment And cmdSave.Enabled = True Then
             MsgBox("Please Select The Record You want to pay for!", MsgBoxStyle.Information, Clinic)
-            cmbScrType.SelectedIndex = 0
+            cmbScrType.SelectedIndex = Mods.Invoice
             Exit Sub
         End If
-        If cmbScrType.SelectedIndex = 3 Then
+        If cmbScrType.SelectedIndex = Mods.Payment Then
             If Inv = Mods.Quotation Then
                 cmbScrType.SelectedIndex = Mods.Quotation
                 Exit Sub
@@ -210,13 +210,13 @@ y:
             cmbScrTypeB.Items.Clear()
 
             Select Case Inv
-                Case 0
+                Case Mods.Invoice
                     Label7.Text = "Invoice"
                     cmdPrintInvo.Text = "Print Invoice"
-                Case 1
+                Case Mods.Quotation
                     Label7.Text = "Qoutation"
                     cmdPrintInvo.Text = "Print Qoutation"
-                Case 2
+                Case Mods.Receipt
                     Label7.Text = "Receipt"
                     cmdPrintInvo.Text = "Print Receipt"
             End Select
@@ -228,7 +228,7 @@ y:
             ' cmbScrTypeB_SelectedIndexChanged, which leaves the balance panel open only when Type
             ' is Payment and "Balance Payment" is selected.
             Type = Mods.Payment
-            cmbScrTypeB.SelectedIndex = 3
+            cmbScrTypeB.SelectedIndex = Mods.Payment
             TxtInv.Text = txtBalance.Text
             TxtInv.Text = Balance
             TxtBalanceB.Text = txtBalance.Text
@@ -243,13 +243,13 @@ y:
             End If
 
             Select Case cmbScrType.SelectedIndex
-                Case 0
+                Case Mods.Invoice
                     Label7.Text = "Invoice"
                     cmdPrintInvo.Text = "Print Invoice"
-                Case 1
+                Case Mods.Quotation
                     Label7.Text = "Qoutation"
                     cmdPrintInvo.Text = "Print Qoutation"
-                Case 2
+                Case Mods.Receipt
                     Label7.Text = "Receipt"
                     cmdPrintInvo.Text = "Print Receipt"
             End Select
