@@ -3,7 +3,7 @@ Imports System.Management 'Add Reference --> .Net --> System.Management
 Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdDelete_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         If cmbPayMode.SelectedIndex = 0 Then Exit Sub
         Call State()
         If Not Dr.IsClosed Then Dr.Close()
@@ -36,7 +36,7 @@ Partial Public Class frmInvoice
         frmReport.Show()
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdprintgraph.Click
+    Private Sub cmdprintgraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdprintgraph.Click
         Me.Cursor = Cursors.WaitCursor
 
         ReportState()

@@ -259,7 +259,7 @@ Partial Public Class frmInvoice
         Try
             With gridViewInv
                 cmdSave.Enabled = False
-                Dim ID, DocId As Integer
+                Dim PaymentCount, DocId As Integer
                 Dim ColCount As Integer
                 ColCount = .Columns.Count
                 Dim RowIndex As Short
@@ -296,8 +296,8 @@ Partial Public Class frmInvoice
                 State()
                 If Dr.IsClosed = False Then Dr.Close()
                 cmd.CommandText = "Select count(inv_pay_id) from inv_payments where inv_id= " & inv_ID
-                ID = cmd.ExecuteScalar
-                If ID = 1 Then
+                PaymentCount = cmd.ExecuteScalar
+                If PaymentCount = 1 Then
                     txtPaid.Enabled = True
                 Else
                     txtPaid.Enabled = False
@@ -475,7 +475,7 @@ Partial Public Class frmInvoice
         If txtPaid.Text = "0" Then txtPaid.Enabled = True
 
     End Sub
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
+    Private Sub TxtAmount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
         IsNumber(TxtAmount)
         ' An empty box is set back to "0". Setting Text raises this handler once more with "0".
         If TxtAmount.Text = "" Then TxtAmount.Text = "0"

@@ -4,7 +4,7 @@ Partial Public Class frmInvoice
 
     Private Sub LBLAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBLAdd.Click
         Dim NQty, oQty, ID, oAmount As Integer
-        Dim Update As Boolean
+        Dim IsNew As Boolean
 
 
         ' Runs the price-leave step first so the taxes are added to the price even when the user
@@ -25,14 +25,14 @@ Partial Public Class frmInvoice
             State()
 
             ' An item already in the temporary table has its quantity merged into the existing row
-            ' instead of being added again. Update = True here means a new row is inserted.
+            ' instead of being added again. IsNew = True here means a new row is inserted.
             Sql = "Select * from TeMP_Treate where inv_treatid=" & ATreatId(CmbMenu.SelectedIndex)
 
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
 
             If Dr.HasRows = False Then
-                Update = True
+                IsNew = True
             Else
                 Dr.Read()
 
@@ -43,14 +43,14 @@ Partial Public Class frmInvoice
                 NQty = CInt(oQty + Val(TxtAmount.Text))
                 oAmount = CInt(Dr.Item("Amount"))
                 oAmount = CInt(NQty * Val(TxtPrice.Text))
-                Update = False
+                IsNew = False
                 inv_ID = Dr.Item("inv_id")
             End If
 
             ' The reader must be closed before the shared command runs another statement on the
             ' same connection.
             Dr.Close()
-            If Update Then
+            If IsNew Then
                 Try
 
                     ' While an invoice is being edited, its current id is kept. Otherwise the

@@ -268,18 +268,18 @@ Partial Public Class frmInvoice
         ReportState()
 
         Gs_SelectionFormula = ""
-        Dim Grand As String = ""
+        Dim Formula As String = ""
         If cmdEdit.Enabled = True Then
             Select Case cmbScrType.SelectedIndex
                 Case Mods.Invoice
-                    Grand = Grand & " and {invoices.inv_inv}=0"
+                    Formula = Formula & " and {invoices.inv_inv}=0"
                 Case Mods.Quotation
-                    Grand = Grand & " and {invoices.inv_inv}=1"
+                    Formula = Formula & " and {invoices.inv_inv}=1"
                 Case Mods.Receipt
-                    Grand = Grand & " and {invoices.inv_inv}=2"
+                    Formula = Formula & " and {invoices.inv_inv}=2"
             End Select
         End If
-        If Grand <> "" Then Gs_SelectionFormula = Grand.Substring(5)
+        If Formula <> "" Then Gs_SelectionFormula = Formula.Substring(5)
         Gd_Report = ReportsType.PBalance
         frmReport.Show()
 
@@ -302,14 +302,14 @@ Partial Public Class frmInvoice
             Sql = "Select * from Invoices where inv_patientid=" & CustomerID
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
-            Dim MaxId As New ArrayList
+            Dim InvoiceIds As New ArrayList
             While Dr.Read
-                MaxId.Add(Dr("inv_id"))
+                InvoiceIds.Add(Dr("inv_id"))
             End While
             Dr.Close()
             Dim myValue As String = "("
-            For i = 0 To MaxId.Count - 1
-                myValue = myValue & MaxId.Item(i) & ","
+            For i = 0 To InvoiceIds.Count - 1
+                myValue = myValue & InvoiceIds.Item(i) & ","
             Next
             ' Builds the IN list from the collected ids. For example, ids 4 and 7 give "(4,7)",
             ' and no invoices give "()".

@@ -17,7 +17,7 @@ Partial Public Class frmInvoice
   ''' customer, then the invoice, payment, amount and menu items, and finally a form reset.
   ''' </summary>
   Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-    Dim A, Ser As Byte
+    Dim Deliv, Ser As Byte
     If TextValidation(Me) = False Then Exit Sub
     If MoSch.Access_Invoices = False Then
       If MsgBox("This Module is allowed only in a higher version !, " & _
@@ -204,9 +204,9 @@ Partial Public Class frmInvoice
       cmd.Parameters.Clear()
     End If
     If ChkDelivery.Checked = True Then
-      A = 1
+      Deliv = 1
     Else
-      A = 0
+      Deliv = 0
     End If
     If ChkService.Checked = True Then
       Ser = 1
@@ -214,7 +214,7 @@ Partial Public Class frmInvoice
       Ser = 0
     End If
     If txtPaid.Text = "" Then txtPaid.Text = "0"
-    cmd.CommandText = "insert into invoices(inv_number,inv_patientid,inv_doctorid,inv_date,inv_modeid,inv_madeby,inv_discount,inv_paid,inv_notes,inv_status,inv_datecreated,inv_datemodified,inv_inv,Inv_Paid_App,Inv_Order_Type,Inv_TablId,Inv_Balance,Inv_Delivery,Inv_Service,Inv_NetTotal,Inv_Tax1Val,Inv_Tax2Val,Inv_DeliveryVal,Inv_ServiceVal) values(?," & CustomerID & "," & GetItemData(cmbEmployee, -1) & ",'" & Format(dtpDate.Value, LocalFormat) & "'," & GetItemData(cmbPayMode, -1) & "," & EmpId & ",?,?,?," & stat & ",'" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & "," & GetItemData(cmbOrder, -1) & "," & GetItemData(CmbTable, -1) & ",?," & A & "," & Ser & ",?," & InvoiceTax1 & "," & InvoiceTax2 & "," & InvoiceDelivery & "," & InviceService & ")"
+    cmd.CommandText = "insert into invoices(inv_number,inv_patientid,inv_doctorid,inv_date,inv_modeid,inv_madeby,inv_discount,inv_paid,inv_notes,inv_status,inv_datecreated,inv_datemodified,inv_inv,Inv_Paid_App,Inv_Order_Type,Inv_TablId,Inv_Balance,Inv_Delivery,Inv_Service,Inv_NetTotal,Inv_Tax1Val,Inv_Tax2Val,Inv_DeliveryVal,Inv_ServiceVal) values(?," & CustomerID & "," & GetItemData(cmbEmployee, -1) & ",'" & Format(dtpDate.Value, LocalFormat) & "'," & GetItemData(cmbPayMode, -1) & "," & EmpId & ",?,?,?," & stat & ",'" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & "," & GetItemData(cmbOrder, -1) & "," & GetItemData(CmbTable, -1) & ",?," & Deliv & "," & Ser & ",?," & InvoiceTax1 & "," & InvoiceTax2 & "," & InvoiceDelivery & "," & InviceService & ")"
     cmd.Parameters.Clear()
     AddSqlParam(txtinvoice.Text)
     ' The six AddSqlParam calls fill the six ? markers of the insert above in order: number,

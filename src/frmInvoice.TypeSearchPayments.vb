@@ -11,8 +11,8 @@ Partial Public Class frmInvoice
 
 
     Private Sub AddAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddAll.Click
-        Dim Records As Integer
-        Dim Tests As Boolean
+        Dim Qty As Integer
+        Dim IsNew As Boolean
         Dim ID, Amounts As Integer
 
         If CmbMenu.Items.Count = 2 Or CmbMenu.Items.Count = 0 Then
@@ -33,7 +33,7 @@ Partial Public Class frmInvoice
         For x = 0 To CmbMenu.Items.Count - 2
             If x = 0 Then GoTo y
             Amounts = 0
-            Records = 0
+            Qty = 0
             ID = 0
             ' One row per item in TeMP_Treate: an item already listed gets its quantity and amount
             ' raised; otherwise a new row is inserted under the next invoice id.
@@ -41,22 +41,22 @@ Partial Public Class frmInvoice
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
             If Dr.HasRows = False Then
-                Tests = True
+                IsNew = True
                 Amounts = Val(TxtAmount.Text) * APrice(x)
             Else
                 Dr.Read()
                 ID = Dr("id")
-                Records = Dr("inv_qty")
-                Records += Val(TxtAmount.Text)
+                Qty = Dr("inv_qty")
+                Qty += Val(TxtAmount.Text)
                 Amounts = Dr("Amount")
                 Amounts += Val(TxtAmount.Text) * ATPrice(x)
-                Tests = False
+                IsNew = False
                 inv_ID = Dr("inv_id")
             End If
             Dr.Close()
 
             If Clicks Then
-                If Tests = True Then
+                If IsNew = True Then
                     Try
                         Sql = "Select max(inv_id) from invoices"
                         cmd.CommandText = Sql
@@ -73,12 +73,12 @@ Partial Public Class frmInvoice
                     cmd.CommandText = Sql
                     cmd.ExecuteNonQuery()
                 Else
-                    Sql = "Update TeMP_Treate set inv_qty=" & Records & ",inv_price=" & ATPrice(x) & ",Amount= " & Amounts & " where Id=" & ID
+                    Sql = "Update TeMP_Treate set inv_qty=" & Qty & ",inv_price=" & ATPrice(x) & ",Amount= " & Amounts & " where Id=" & ID
                     cmd.CommandText = Sql
                     cmd.ExecuteNonQuery()
                 End If
             Else
-                If Tests = True Then
+                If IsNew = True Then
                     Try
                         Sql = "Select max(inv_id) from invoices"
                         cmd.CommandText = Sql
@@ -92,7 +92,7 @@ Partial Public Class frmInvoice
                     cmd.CommandText = Sql
                     cmd.ExecuteNonQuery()
                 Else
-                    Sql = "Update TeMP_Treate set inv_qty=" & Records & ",inv_price=" & APrice(x) & ",Amount= " & Records * APrice(x) & " where Id=" & ID
+                    Sql = "Update TeMP_Treate set inv_qty=" & Qty & ",inv_price=" & APrice(x) & ",Amount= " & Qty * APrice(x) & " where Id=" & ID
                     cmd.CommandText = Sql
                     cmd.ExecuteNonQuery()
                 End If
@@ -470,31 +470,31 @@ y:
     Private Sub cmbpinvoice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbpinvoice.SelectedIndexChanged
         lblptype.Text = ""
         lblptype.Visible = False
-        Dim Indexer, BlnaceT As Integer
+        Dim InvoiceId, BlnaceT As Integer
         Dim Selecter As String
-        Dim Spaya As New ArrayList
-        ' Indexer 0 means all invoices of CustomerID. Their ids are joined into an IN list, e.g.
+        Dim InvoiceIds As New ArrayList
+        ' InvoiceId 0 means all invoices of CustomerID. Their ids are joined into an IN list, e.g.
         ' ids 12 and 15 give "(12,15)".
         Selecter = "("
         If ds.Tables.Contains("Paid") Then ds.Tables.Remove("Paid")
         ' IsClosed is compared as 0, meaning False. The shared reader is closed before the command
         ' runs again.
         If Dr.IsClosed = 0 Then Dr.Close()
-        Indexer = GetItemData(cmbpinvoice, -1)
-        If Indexer <> 0 Then
-            Sql = "SELECT * from inv_payments where inv_id = " & Indexer
+        InvoiceId = GetItemData(cmbpinvoice, -1)
+        If InvoiceId <> 0 Then
+            Sql = "SELECT * from inv_payments where inv_id = " & InvoiceId
         Else
             State()
             Sql = "Select * from Invoices where inv_patientid=" & CustomerID
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
             Do While Dr.Read
-                Spaya.Add(Dr("inv_id"))
+                InvoiceIds.Add(Dr("inv_id"))
             Loop
             Dr.Close()
 
-            For t = 0 To Spaya.Count - 1
-                Selecter = Selecter & Spaya.Item(t) & ","
+            For t = 0 To InvoiceIds.Count - 1
+                Selecter = Selecter & InvoiceIds.Item(t) & ","
             Next
             If Selecter.EndsWith(",") Then Selecter = Selecter.Substring(0, Selecter.Length - 1)
             Selecter = Selecter & ")"
@@ -525,10 +525,10 @@ y:
             .Columns(9).Visible = False
         End With
 
-        If Indexer = 0 Then
+        If InvoiceId = 0 Then
             Sql = "SELECT sum(Inv_NetTotal) as Total from invoices where inv_id in " & Selecter
         Else
-            Sql = "SELECT Inv_NetTotal as Total from invoices where inv_id = " & Indexer
+            Sql = "SELECT Inv_NetTotal as Total from invoices where inv_id = " & InvoiceId
         End If
         State()
         If Dr.IsClosed = 0 Then Dr.Close()
@@ -545,10 +545,10 @@ y:
             Catch ex As Exception
                 lblPamount.Text = "0"
             End Try
-            If Indexer = 0 Then
+            If InvoiceId = 0 Then
                 Sql = "SELECT sum(inv_pay_pat)  as Total from inv_payments where inv_id in " & Selecter
             Else
-                Sql = "SELECT sum(inv_pay_pat) as Total from inv_payments where inv_id = " & Indexer
+                Sql = "SELECT sum(inv_pay_pat) as Total from inv_payments where inv_id = " & InvoiceId
             End If
             State()
             If Dr.IsClosed = 0 Then Dr.Close()
