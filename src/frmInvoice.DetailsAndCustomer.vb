@@ -410,7 +410,7 @@ Partial Public Class frmInvoice
         TxtSearchCat.AutoCompleteCustomSource = ColMenuCat
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If Trim(TxtSearchCat.Text) = "" = False Then
+        If Trim(TxtSearchCat.Text) <> "" Then
             'Code
             LoadCombo(ChkCode, "Treatments", "select treatid as code,Code as name from Treatments INNER JOIN menu_category ON Treatments.Category = menu_category.CatId where Exp_Name='" & Replace(Trim(TxtSearchCat.Text), "'", "''") & "' order by treat_name", "", 0)
 

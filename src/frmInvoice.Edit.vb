@@ -357,7 +357,6 @@ p1:
 
         Else
             State()
-            Dim currentid As Integer = inv_ID
             If Dr.IsClosed = False Then Dr.Close()
             ' A number counts as taken if it exists for the selected screen type or for type 2.
             ' Any match stops the save.
@@ -394,10 +393,6 @@ p1:
             Dr.Read()
             inv_ID = Dr("d")
             If Dr.IsClosed = False Then Dr.Close()
-            If cmbScrType.SelectedIndex = 2 Then
-            End If
-
-            Dim psaved As Boolean = False
 
             ' The first payment row records txtPaid as inv_pay_pat and 0 as inv_pay_ins.
             ' Parameters are the date, the notes, then paid.

@@ -202,7 +202,6 @@ Partial Public Class frmInvoice
         State()
         Sql = "SELECT * from Rights where empId=" & DocId
         cmd.CommandText = Sql
-        cmd.CommandText = Sql
         Dr = cmd.ExecuteReader
 
         If Dr.HasRows = False Then
@@ -260,8 +259,6 @@ Partial Public Class frmInvoice
             With gridViewInv
                 cmdSave.Enabled = False
                 Dim PaymentCount, DocId As Integer
-                Dim ColCount As Integer
-                ColCount = .Columns.Count
                 Dim RowIndex As Short
                 RowIndex = .CurrentCell.RowIndex
                 ' Grid columns are read by position. These indexes (0 number, 1 employee, 2

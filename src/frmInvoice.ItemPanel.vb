@@ -55,9 +55,7 @@ Partial Public Class frmInvoice
 
                     ' While an invoice is being edited, its current id is kept. Otherwise the
                     ' highest invoice id is used.
-                    If cmdEdit.Enabled = True Then
-                        inv_ID = inv_ID
-                    Else
+                    If cmdEdit.Enabled = False Then
                         Sql = "Select max(inv_id) from invoices"
 
                         cmd.CommandText = Sql
@@ -66,8 +64,7 @@ Partial Public Class frmInvoice
                 Catch ex As InvalidCastException
 
                     CreateInv()
-                    inv_ID = 0
-                    inv_ID = inv_ID + 1
+                    inv_ID = 1
                 End Try
 
                 Sql = "Insert Into TeMP_Treate(inv_id,inv_treatid,inv_qty,inv_price,Amount) " & "values(" & inv_ID & "," & ATreatId(CmbMenu.SelectedIndex) & ",@qty,@price,@amount)"

@@ -5,9 +5,6 @@ Partial Public Class frmInvoice
 
     'Required by the Windows Form Designer
 
-    ''' <summary>
-    ''' Each variable listed here gets its own new ArrayList, so the lists never share contents.
-    ''' </summary>
     Dim AInsPrice, AGrpPrice, AServicePrice, ATax1, Atax2, ABPrice, ATPrice, Tax1Txt, Tax2Txt As New ArrayList
     Dim Checked As Boolean = False
     Dim Out As Boolean = False

@@ -117,7 +117,6 @@ Partial Public Class frmInvoice
         TxtService.Text = publicService
         TXtTax1.Text = PublicTax1
         TxtTax2.Text = PublicTax2
-        ' TaxType is a Byte, so the tax type must lie between 0 and 255.
         TaxType = PublicTaxType
         TxtCustomer.Focus()
         Cursor = Cursors.Default

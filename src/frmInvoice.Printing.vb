@@ -29,10 +29,8 @@ Partial Public Class frmInvoice
     End Sub
     Private Sub cmdPrintInvo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintInvo.Click
         ReportState()
-        Dim rpt As Object
         Dim tbl As CrystalDecisions.CrystalReports.Engine.Table
         Dim loginfo As CrystalDecisions.Shared.TableLogOnInfo
-        Dim loginfos As CrystalDecisions.Shared.TableLogOnInfos
         Dim tbls As CrystalDecisions.CrystalReports.Engine.Tables
 
 
@@ -58,8 +56,8 @@ Partial Public Class frmInvoice
         Gs_SelectionFormula = "'"
         State()
 
-        ' The shared cmd runs on one connection, and Connector/NET allows only one open reader per
-        ' connection, so any earlier reader must be closed before this one.
+        ' The shared cmd runs on one connection, and an OleDb connection to Jet allows only one open
+        ' reader, so any earlier reader must be closed before this one.
         If Not Dr.IsClosed Then Dr.Close()
         Sql = "select Setup.setup_logo from Setup"
         cmd.CommandText = Sql
@@ -82,18 +80,15 @@ Partial Public Class frmInvoice
                 Case "Print Invoice"
                     Gs_SelectionFormula = "{invoices.inv_ID}=" & inv_ID
                     Gd_Report = ReportsType.INVOICE_BRITISH_logo
-                    rpt = inv_ID
                     frmReport.Show()
                 Case "Print Receipt"
                     Gs_SelectionFormula = "{invoices.inv_ID}=" & inv_ID
                     Gd_Report = ReportsType.INVOICE_BRITISH_logo
-                    rpt = inv_ID
                     frmReport.Show()
 
                 Case "Print Qoutation"
                     Gs_SelectionFormula = "{invoices.inv_ID}=" & inv_ID
                     Gd_Report = ReportsType.Qoutation_BRITISH_logo
-                    rpt = inv_ID
                     frmReport.Show()
             End Select
         Else
@@ -132,7 +127,6 @@ Partial Public Class frmInvoice
                         objrpt.OpenSubreport("crpttest.rpt").SetDataSource(zDs)
 
                         Dim Conn As New CrystalDecisions.Shared.ConnectionInfo
-                        loginfos = New CrystalDecisions.Shared.TableLogOnInfos
                         loginfo = New CrystalDecisions.Shared.TableLogOnInfo
                         With Conn
                             .DatabaseName = appPath
@@ -169,7 +163,6 @@ Partial Public Class frmInvoice
                         objrpt.OpenSubreport("crpttest.rpt").SetDataSource(zDs)
 
                         Dim Conn As New CrystalDecisions.Shared.ConnectionInfo
-                        loginfos = New CrystalDecisions.Shared.TableLogOnInfos
                         loginfo = New CrystalDecisions.Shared.TableLogOnInfo
                         With Conn
                             .DatabaseName = DataPath
@@ -204,7 +197,6 @@ Partial Public Class frmInvoice
                         objrpt.OpenSubreport("crpttest.rpt").SetDataSource(zDs)
 
                         Dim Conn As New CrystalDecisions.Shared.ConnectionInfo
-                        loginfos = New CrystalDecisions.Shared.TableLogOnInfos
                         loginfo = New CrystalDecisions.Shared.TableLogOnInfo
                         With Conn
                             .DatabaseName = DataPath
@@ -315,7 +307,7 @@ Partial Public Class frmInvoice
             ' and no invoices give "()".
             If myValue.EndsWith(",") Then myValue = myValue.Substring(0, myValue.Length - 1)
             myValue = myValue & ")"
-            ' An empty IN () is a MySQL syntax error, so "(0)" keeps the query valid when the
+            ' An empty IN () is a Jet SQL syntax error, so "(0)" keeps the query valid when the
             ' customer has no invoices.
             If myValue = "()" Then myValue = "(0)"
             Sql = "SELECT * from inv_payments where inv_id in " & myValue

@@ -470,16 +470,15 @@ y:
     Private Sub cmbpinvoice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbpinvoice.SelectedIndexChanged
         lblptype.Text = ""
         lblptype.Visible = False
-        Dim InvoiceId, BlnaceT As Integer
+        Dim InvoiceId As Integer
         Dim Selecter As String
         Dim InvoiceIds As New ArrayList
         ' InvoiceId 0 means all invoices of CustomerID. Their ids are joined into an IN list, e.g.
         ' ids 12 and 15 give "(12,15)".
         Selecter = "("
         If ds.Tables.Contains("Paid") Then ds.Tables.Remove("Paid")
-        ' IsClosed is compared as 0, meaning False. The shared reader is closed before the command
-        ' runs again.
-        If Dr.IsClosed = 0 Then Dr.Close()
+        ' The shared reader is closed before the command runs again.
+        If Dr.IsClosed = False Then Dr.Close()
         InvoiceId = GetItemData(cmbpinvoice, -1)
         If InvoiceId <> 0 Then
             Sql = "SELECT * from inv_payments where inv_id = " & InvoiceId
@@ -531,7 +530,7 @@ y:
             Sql = "SELECT Inv_NetTotal as Total from invoices where inv_id = " & InvoiceId
         End If
         State()
-        If Dr.IsClosed = 0 Then Dr.Close()
+        If Dr.IsClosed = False Then Dr.Close()
         cmd.CommandText = Sql
         Dr = cmd.ExecuteReader
         If Not Dr.HasRows Then
@@ -551,7 +550,7 @@ y:
                 Sql = "SELECT sum(inv_pay_pat) as Total from inv_payments where inv_id = " & InvoiceId
             End If
             State()
-            If Dr.IsClosed = 0 Then Dr.Close()
+            If Dr.IsClosed = False Then Dr.Close()
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
             If Not Dr.HasRows Then

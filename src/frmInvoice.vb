@@ -98,10 +98,6 @@ Partial Public Class frmInvoice
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
 
-    ''' <summary>
-    ''' String fields start as Nothing, not as an empty string. The Visual Basic = operator treats
-    ''' Nothing as equal to "", but calling a member such as .Length or .Trim on Nothing throws.
-    ''' </summary>
     Dim chkTretment As String
     Dim InsNum As String
     ''' <summary>
@@ -110,29 +106,11 @@ Partial Public Class frmInvoice
     ''' </summary>
     Dim inv_ID As Integer
     Dim PatId As Integer
-    ''' <summary>
-    ''' A single Dim line with several names and one As clause gives every name on the line that
-    ''' type. Here all six are Integer.
-    ''' </summary>
     Dim DocId, InsId, LoadOthers, RowID, Temp_ID, GroupId As Integer
-    ''' <summary>
-    ''' These Double fields start at 0.0. Dividing a Double by zero throws no exception. It gives
-    ''' Infinity, or NaN when the numerator is also zero, and that value then spreads through any
-    ''' total built from it. For example, 10 / 0.0 is Infinity and 0 / 0.0 is NaN.
-    ''' </summary>
     Dim InsPrice, InsPercent, GroupPrice, groupPercent As Double
     Dim Tax1, tax2, Ins, GRP, ServicePrice, Price, PayEdit As Double
     Dim Amount, TotalAmount, Discount, Balance As Double
-    ''' <summary>
-    ''' Inv and Type2 are Byte, like [Type]. They share its 0 to 255 range and its overflow
-    ''' behaviour.
-    ''' </summary>
     Dim Inv, Type2 As Byte
-    ''' <summary>
-    ''' PaidApp and CustomerID are Public, so other classes can read or set them on an instance of
-    ''' this form. Every field declared with Dim at class level is Private to this class and its
-    ''' partial parts.
-    ''' </summary>
     Public PaidApp As Integer
     ''' <summary>
     ''' The invoice amounts are Double. Most decimal fractions cannot be stored in them exactly; for
