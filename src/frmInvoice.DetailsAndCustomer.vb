@@ -3,7 +3,7 @@ Imports System.Management 'Add Reference --> .Net --> System.Management
 Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdDelete_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         If cmbPayMode.SelectedIndex = 0 Then Exit Sub
         Call State()
         If Not Dr.IsClosed Then Dr.Close()
@@ -36,7 +36,7 @@ Partial Public Class frmInvoice
         frmReport.Show()
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdprintgraph.Click
+    Private Sub cmdprintgraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdprintgraph.Click
         Me.Cursor = Cursors.WaitCursor
 
         ReportState()
@@ -251,14 +251,12 @@ Partial Public Class frmInvoice
     End Sub
 
     Private Sub PASESR()
-        Dim VN As Boolean = False
         Try
             If Trim(TxtCustomer.Text) = "" Then
                 CustomerID = 0
                 Exit Sub
             Else
-                VN = IsNumeric(Trim(TxtCustomer.Text))
-                GrdCustomer.DataSource = PatientSearch(VN, cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
+                GrdCustomer.DataSource = PatientSearch(IsNumeric(Trim(TxtCustomer.Text)), cmbrec.SelectedIndex, Trim(TxtCustomer.Text))
                 With Me.GrdCustomer
                     .Columns(0).Visible = False
                     .Columns(3).Visible = False
@@ -337,9 +335,9 @@ Partial Public Class frmInvoice
 
     Private Sub GrdCustomer_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdCustomer.CellClick
         If ChkPerson.Checked Then
-            Type = 0
+            Type = OwnerType_Enum.OwnerPerson
         Else
-            Type = 1
+            Type = OwnerType_Enum.OwnerCompany
         End If
 
         Try
@@ -367,9 +365,9 @@ Partial Public Class frmInvoice
 
     Private Sub ChkPerson_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkPerson.CheckedChanged
         If ChkPerson.Checked Then
-            Type = 0
+            Type = OwnerType_Enum.OwnerPerson
         Else
-            Type = 1
+            Type = OwnerType_Enum.OwnerCompany
         End If
     End Sub
 
@@ -412,7 +410,7 @@ Partial Public Class frmInvoice
         TxtSearchCat.AutoCompleteCustomSource = ColMenuCat
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If Trim(TxtSearchCat.Text) = "" = False Then
+        If Trim(TxtSearchCat.Text) <> "" Then
             'Code
             LoadCombo(ChkCode, "Treatments", "select treatid as code,Code as name from Treatments INNER JOIN menu_category ON Treatments.Category = menu_category.CatId where Exp_Name='" & Replace(Trim(TxtSearchCat.Text), "'", "''") & "' order by treat_name", "", 0)
 

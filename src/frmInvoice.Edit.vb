@@ -2,9 +2,7 @@ Partial Public Class frmInvoice
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        Dim R As Boolean = True
-        R = TextValidation(Me)
-        If R = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         '------------------------------------------------------------
@@ -90,11 +88,11 @@ Partial Public Class frmInvoice
                 ' A checked ChkPerson stores type 0 and the name in Customer_Name. Otherwise type
                 ' 1 stores it in Company_Name.
                 If ChkPerson.Checked = True Then
-                    Type = 0
+                    Type = OwnerType_Enum.OwnerPerson
                 Else
-                    Type = 1
+                    Type = OwnerType_Enum.OwnerCompany
                 End If
-                If Type = 0 Then
+                If Type = OwnerType_Enum.OwnerPerson Then
                     Sql = "insert into CustomerFile(Customer_Name,Mobile,PersonCompany,Date_Created,Address,Area,Sec,House,Floor,Apt,Notes)"
                     Sql = Sql & " values(?,?," & Type & ",'" & Format(Date.Today, LocalFormat) & "'"
                     Sql = Sql & ",?,?,?,?,?,?,?)"
@@ -124,8 +122,7 @@ Partial Public Class frmInvoice
                 Try
                     ' The new customer's id is taken as the highest ID right after the insert. If
                     ' the query throws, 1 is used.
-                    Dim str As Object = "Select Max(ID) from CustomerFile"
-                    cmd.CommandText = str
+                    cmd.CommandText = "Select Max(ID) from CustomerFile"
                     CustomerID = cmd.ExecuteScalar
                 Catch ex As Exception
                     CustomerID = 1
@@ -133,14 +130,14 @@ Partial Public Class frmInvoice
 
             Else
                 If ChkPerson.Checked = True Then
-                    Type = 0
+                    Type = OwnerType_Enum.OwnerPerson
                 Else
-                    Type = 1
+                    Type = OwnerType_Enum.OwnerCompany
                 End If
                 ' The command shares one OLE DB connection, which cannot run another command while
                 ' a reader is open.
                 If Dr.IsClosed = False Then Dr.Close()
-                If Type = 0 Then
+                If Type = OwnerType_Enum.OwnerPerson Then
 
                     Sql = "Update CustomerFile set Customer_Name=?,Mobile=?,PersonCompany=" & Type
                     Sql = Sql & ",Address=?,Area=?,Sec=?"
@@ -293,8 +290,8 @@ Partial Public Class frmInvoice
 
             Dim psaved As Boolean = False
 
-            ' The extra payment step is skipped when screen type index 1 is selected.
-            If cmbScrType.SelectedIndex <> 1 Then
+            ' The extra payment step is skipped when Quotation is selected.
+            If cmbScrType.SelectedIndex <> Mods.Quotation Then
                 Try
                     If (Me.TxtInsPaid.Text <> "" Or Me.TxtInsPaid.Text <> "0") And (Me.TxtPpaid.Text <> "" Or Me.TxtPpaid.Text <> "0") Then
                         Dim P, PP As Double
@@ -360,7 +357,6 @@ p1:
 
         Else
             State()
-            Dim currentid As Integer = inv_ID
             If Dr.IsClosed = False Then Dr.Close()
             ' A number counts as taken if it exists for the selected screen type or for type 2.
             ' Any match stops the save.
@@ -397,10 +393,6 @@ p1:
             Dr.Read()
             inv_ID = Dr("d")
             If Dr.IsClosed = False Then Dr.Close()
-            If cmbScrType.SelectedIndex = 2 Then
-            End If
-
-            Dim psaved As Boolean = False
 
             ' The first payment row records txtPaid as inv_pay_pat and 0 as inv_pay_ins.
             ' Parameters are the date, the notes, then paid.
@@ -445,9 +437,7 @@ p1:
             If Dr.IsClosed = False Then Dr.Close()
 
 
-            Dim snds As String = " A new " & Me.cmbScrType.Text & " wase saved successfully!"
-
-            MsgBox(snds, MsgBoxStyle.Information, Clinic)
+            MsgBox(" A new " & Me.cmbScrType.Text & " wase saved successfully!", MsgBoxStyle.Information, Clinic)
 
 
         End If

@@ -80,7 +80,7 @@ Partial Public Class frmInvoice
         cmbScrType.Items.Add("Reciept")
         cmbScrType.Items.Add("Balance Payment")
         cmbScrType.SelectedIndex = 0
-        Inv = 0
+        Inv = Mods.Invoice
 
 
         cmbgraph.SelectedIndex = 0
@@ -142,7 +142,7 @@ Partial Public Class frmInvoice
         ApplyFormat(dtpFrom)
         ApplyFormat(dtpTo)
         'End dtp
-        txtNotes.Text = PublicNotes.ToString
+        txtNotes.Text = PublicNotes
         TxtDelivery.Text = PublicDelivery
         TxtService.Text = publicService
         TXtTax1.Text = PublicTax1
@@ -202,7 +202,6 @@ Partial Public Class frmInvoice
         State()
         Sql = "SELECT * from Rights where empId=" & DocId
         cmd.CommandText = Sql
-        cmd.CommandText = Sql
         Dr = cmd.ExecuteReader
 
         If Dr.HasRows = False Then
@@ -248,7 +247,7 @@ Partial Public Class frmInvoice
     Private Sub gridViewInv_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridViewInv.CellClick
         Clicks = True
 
-        Inv = 0
+        Inv = Mods.Invoice
         cmdPrintInvo.Enabled = True
         FormValidate(Me)
         cmdSave.Enabled = False
@@ -259,9 +258,7 @@ Partial Public Class frmInvoice
         Try
             With gridViewInv
                 cmdSave.Enabled = False
-                Dim ID, DocId As Integer
-                Dim ColCount As Integer
-                ColCount = .Columns.Count
+                Dim PaymentCount, DocId As Integer
                 Dim RowIndex As Short
                 RowIndex = .CurrentCell.RowIndex
                 ' Grid columns are read by position. These indexes (0 number, 1 employee, 2
@@ -296,8 +293,8 @@ Partial Public Class frmInvoice
                 State()
                 If Dr.IsClosed = False Then Dr.Close()
                 cmd.CommandText = "Select count(inv_pay_id) from inv_payments where inv_id= " & inv_ID
-                ID = cmd.ExecuteScalar
-                If ID = 1 Then
+                PaymentCount = cmd.ExecuteScalar
+                If PaymentCount = 1 Then
                     txtPaid.Enabled = True
                 Else
                     txtPaid.Enabled = False
@@ -305,13 +302,13 @@ Partial Public Class frmInvoice
 
                 cmbScrType.Items.Clear()
                 Select Case Inv
-                    Case 0
+                    Case Mods.Invoice
                         Label7.Text = "Invoice"
                         cmdPrintInvo.Text = "Print Invoice"
-                    Case 1
+                    Case Mods.Quotation
                         Label7.Text = "Qoutation"
                         cmdPrintInvo.Text = "Print Qoutation"
-                    Case 2
+                    Case Mods.Receipt
                         Label7.Text = "Receipt"
                         cmdPrintInvo.Text = "Print Receipt"
                 End Select
@@ -328,7 +325,6 @@ Partial Public Class frmInvoice
                 ' as the items added above.
                 cmbScrType.SelectedIndex = Inv
                 '*****MD Edit******
-                Dim Total As Double
                 State()
                 DropTemp()
 
@@ -345,8 +341,7 @@ Partial Public Class frmInvoice
                 If Dr.IsClosed = False Then Dr.Close()
                 Sql = " Select Sum(Temp_Amount) as Total from Temp_Menu"
                 cmd.CommandText = Sql
-                Total = Val(cmd.ExecuteScalar & "")
-                TxtTotal_Menu.Text = Total
+                TxtTotal_Menu.Text = Val(cmd.ExecuteScalar & "")
 
                 '**Tax
                 Sql = "Select * from Setup"
@@ -434,7 +429,7 @@ Partial Public Class frmInvoice
                 Else
                     ' Otherwise balance = net - paid, e.g. 115 - 40 = 75. A negative result means
                     ' an overpayment.
-                    txtBalance.Text = CDbl(Val(txtNetFees.Text) - Val(txtPaid.Text))
+                    txtBalance.Text = Val(txtNetFees.Text) - Val(txtPaid.Text)
                 End If
                 Select Case Val(txtPaid.Text)
                     ' "0 And (...)" is a bitwise And on numbers, so it always evaluates to 0 and
@@ -477,7 +472,7 @@ Partial Public Class frmInvoice
         If txtPaid.Text = "0" Then txtPaid.Enabled = True
 
     End Sub
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
+    Private Sub TxtAmount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
         IsNumber(TxtAmount)
         ' An empty box is set back to "0". Setting Text raises this handler once more with "0".
         If TxtAmount.Text = "" Then TxtAmount.Text = "0"

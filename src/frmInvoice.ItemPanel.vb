@@ -4,7 +4,7 @@ Partial Public Class frmInvoice
 
     Private Sub LBLAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBLAdd.Click
         Dim NQty, oQty, ID, oAmount As Integer
-        Dim Update As Boolean
+        Dim IsNew As Boolean
 
 
         ' Runs the price-leave step first so the taxes are added to the price even when the user
@@ -25,14 +25,14 @@ Partial Public Class frmInvoice
             State()
 
             ' An item already in the temporary table has its quantity merged into the existing row
-            ' instead of being added again. Update = True here means a new row is inserted.
+            ' instead of being added again. IsNew = True here means a new row is inserted.
             Sql = "Select * from TeMP_Treate where inv_treatid=" & ATreatId(CmbMenu.SelectedIndex)
 
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
 
             If Dr.HasRows = False Then
-                Update = True
+                IsNew = True
             Else
                 Dr.Read()
 
@@ -43,21 +43,19 @@ Partial Public Class frmInvoice
                 NQty = CInt(oQty + Val(TxtAmount.Text))
                 oAmount = CInt(Dr.Item("Amount"))
                 oAmount = CInt(NQty * Val(TxtPrice.Text))
-                Update = False
+                IsNew = False
                 inv_ID = Dr.Item("inv_id")
             End If
 
             ' The reader must be closed before the shared command runs another statement on the
             ' same connection.
             Dr.Close()
-            If Update Then
+            If IsNew Then
                 Try
 
                     ' While an invoice is being edited, its current id is kept. Otherwise the
                     ' highest invoice id is used.
-                    If cmdEdit.Enabled = True Then
-                        inv_ID = inv_ID
-                    Else
+                    If cmdEdit.Enabled = False Then
                         Sql = "Select max(inv_id) from invoices"
 
                         cmd.CommandText = Sql
@@ -66,8 +64,7 @@ Partial Public Class frmInvoice
                 Catch ex As InvalidCastException
 
                     CreateInv()
-                    inv_ID = 0
-                    inv_ID = inv_ID + 1
+                    inv_ID = 1
                 End Try
 
                 Sql = "Insert Into TeMP_Treate(inv_id,inv_treatid,inv_qty,inv_price,Amount) " & "values(" & inv_ID & "," & ATreatId(CmbMenu.SelectedIndex) & ",@qty,@price,@amount)"
@@ -141,7 +138,7 @@ Partial Public Class frmInvoice
         ' The base price is rounded to 2 places before the text comparisons below. A label is
         ' Gainsboro on an exact text match and LightSteelBlue otherwise, so "100" and "100.00"
         ' count as different.
-        lblabprice.Text = CDbl(Math.Round(CDbl(lblabprice.Text), 2))
+        lblabprice.Text = Math.Round(CDbl(lblabprice.Text), 2)
         If lblaserviceprice.Text = lblabprice.Text Then
             lblaserviceprice.BackColor = Color.Gainsboro
         Else

@@ -112,12 +112,11 @@ Partial Public Class frmInvoice
         ApplyFormat(dtpTo)
         TxtTotal_Menu.ReadOnly = True
         'Load setups 25/11/2012
-        txtNotes.Text = PublicNotes.ToString
+        txtNotes.Text = PublicNotes
         TxtDelivery.Text = PublicDelivery
         TxtService.Text = publicService
         TXtTax1.Text = PublicTax1
         TxtTax2.Text = PublicTax2
-        ' TaxType is a Byte, so the tax type must lie between 0 and 255.
         TaxType = PublicTaxType
         TxtCustomer.Focus()
         Cursor = Cursors.Default

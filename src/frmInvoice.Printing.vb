@@ -29,10 +29,8 @@ Partial Public Class frmInvoice
     End Sub
     Private Sub cmdPrintInvo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintInvo.Click
         ReportState()
-        Dim rpt As Object
         Dim tbl As CrystalDecisions.CrystalReports.Engine.Table
         Dim loginfo As CrystalDecisions.Shared.TableLogOnInfo
-        Dim loginfos As CrystalDecisions.Shared.TableLogOnInfos
         Dim tbls As CrystalDecisions.CrystalReports.Engine.Tables
 
 
@@ -58,8 +56,8 @@ Partial Public Class frmInvoice
         Gs_SelectionFormula = "'"
         State()
 
-        ' The shared cmd runs on one connection, and Connector/NET allows only one open reader per
-        ' connection, so any earlier reader must be closed before this one.
+        ' The shared cmd runs on one connection, and an OleDb connection to Jet allows only one open
+        ' reader, so any earlier reader must be closed before this one.
         If Not Dr.IsClosed Then Dr.Close()
         Sql = "select Setup.setup_logo from Setup"
         cmd.CommandText = Sql
@@ -82,18 +80,15 @@ Partial Public Class frmInvoice
                 Case "Print Invoice"
                     Gs_SelectionFormula = "{invoices.inv_ID}=" & inv_ID
                     Gd_Report = ReportsType.INVOICE_BRITISH_logo
-                    rpt = inv_ID
                     frmReport.Show()
                 Case "Print Receipt"
                     Gs_SelectionFormula = "{invoices.inv_ID}=" & inv_ID
                     Gd_Report = ReportsType.INVOICE_BRITISH_logo
-                    rpt = inv_ID
                     frmReport.Show()
 
                 Case "Print Qoutation"
                     Gs_SelectionFormula = "{invoices.inv_ID}=" & inv_ID
                     Gd_Report = ReportsType.Qoutation_BRITISH_logo
-                    rpt = inv_ID
                     frmReport.Show()
             End Select
         Else
@@ -132,7 +127,6 @@ Partial Public Class frmInvoice
                         objrpt.OpenSubreport("crpttest.rpt").SetDataSource(zDs)
 
                         Dim Conn As New CrystalDecisions.Shared.ConnectionInfo
-                        loginfos = New CrystalDecisions.Shared.TableLogOnInfos
                         loginfo = New CrystalDecisions.Shared.TableLogOnInfo
                         With Conn
                             .DatabaseName = appPath
@@ -169,7 +163,6 @@ Partial Public Class frmInvoice
                         objrpt.OpenSubreport("crpttest.rpt").SetDataSource(zDs)
 
                         Dim Conn As New CrystalDecisions.Shared.ConnectionInfo
-                        loginfos = New CrystalDecisions.Shared.TableLogOnInfos
                         loginfo = New CrystalDecisions.Shared.TableLogOnInfo
                         With Conn
                             .DatabaseName = DataPath
@@ -204,7 +197,6 @@ Partial Public Class frmInvoice
                         objrpt.OpenSubreport("crpttest.rpt").SetDataSource(zDs)
 
                         Dim Conn As New CrystalDecisions.Shared.ConnectionInfo
-                        loginfos = New CrystalDecisions.Shared.TableLogOnInfos
                         loginfo = New CrystalDecisions.Shared.TableLogOnInfo
                         With Conn
                             .DatabaseName = DataPath
@@ -268,18 +260,18 @@ Partial Public Class frmInvoice
         ReportState()
 
         Gs_SelectionFormula = ""
-        Dim Grand As String = ""
+        Dim Formula As String = ""
         If cmdEdit.Enabled = True Then
             Select Case cmbScrType.SelectedIndex
-                Case 0
-                    Grand = Grand & " and {invoices.inv_inv}=0"
-                Case 1
-                    Grand = Grand & " and {invoices.inv_inv}=1"
-                Case 2
-                    Grand = Grand & " and {invoices.inv_inv}=2"
+                Case Mods.Invoice
+                    Formula = Formula & " and {invoices.inv_inv}=0"
+                Case Mods.Quotation
+                    Formula = Formula & " and {invoices.inv_inv}=1"
+                Case Mods.Receipt
+                    Formula = Formula & " and {invoices.inv_inv}=2"
             End Select
         End If
-        If Grand <> "" Then Gs_SelectionFormula = Grand.Substring(5)
+        If Formula <> "" Then Gs_SelectionFormula = Formula.Substring(5)
         Gd_Report = ReportsType.PBalance
         frmReport.Show()
 
@@ -302,20 +294,20 @@ Partial Public Class frmInvoice
             Sql = "Select * from Invoices where inv_patientid=" & CustomerID
             cmd.CommandText = Sql
             Dr = cmd.ExecuteReader
-            Dim MaxId As New ArrayList
+            Dim InvoiceIds As New ArrayList
             While Dr.Read
-                MaxId.Add(Dr("inv_id"))
+                InvoiceIds.Add(Dr("inv_id"))
             End While
             Dr.Close()
             Dim myValue As String = "("
-            For i = 0 To MaxId.Count - 1
-                myValue = myValue & MaxId.Item(i) & ","
+            For i = 0 To InvoiceIds.Count - 1
+                myValue = myValue & InvoiceIds.Item(i) & ","
             Next
             ' Builds the IN list from the collected ids. For example, ids 4 and 7 give "(4,7)",
             ' and no invoices give "()".
             If myValue.EndsWith(",") Then myValue = myValue.Substring(0, myValue.Length - 1)
             myValue = myValue & ")"
-            ' An empty IN () is a MySQL syntax error, so "(0)" keeps the query valid when the
+            ' An empty IN () is a Jet SQL syntax error, so "(0)" keeps the query valid when the
             ' customer has no invoices.
             If myValue = "()" Then myValue = "(0)"
             Sql = "SELECT * from inv_payments where inv_id in " & myValue
@@ -365,9 +357,7 @@ Partial Public Class frmInvoice
         pAdd.Visible = False
     End Sub
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        Dim val As Boolean = True
-        val = TextValidation(Me)
-        If val = False Then
+        If TextValidation(Me) = False Then
             Exit Sub
         End If
         ' A blank mode is rejected, and the error is shown beside the payment mode combo.

@@ -17,10 +17,8 @@ Partial Public Class frmInvoice
   ''' customer, then the invoice, payment, amount and menu items, and finally a form reset.
   ''' </summary>
   Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-    Dim A, Ser As Byte
-    Dim Valid As Boolean = True
-    Valid = TextValidation(Me)
-    If Valid = False Then Exit Sub
+    Dim Deliv, Ser As Byte
+    If TextValidation(Me) = False Then Exit Sub
     If MoSch.Access_Invoices = False Then
       If MsgBox("This Module is allowed only in a higher version !, " & _
             "Would you like to register your version now?!", MsgBoxStyle.Information + MsgBoxStyle.YesNo, Clinic) = (MsgBoxResult.Yes) Then
@@ -154,11 +152,11 @@ Partial Public Class frmInvoice
       ' Type 0 (person) stores the name in Customer_Name; Type 1 (company) stores it in
       ' Company_Name. The same value is written to PersonCompany.
       If ChkPerson.Checked = True Then
-        Type = 0
+        Type = OwnerType_Enum.OwnerPerson
       Else
-        Type = 1
+        Type = OwnerType_Enum.OwnerCompany
       End If
-      If Type = 0 Then
+      If Type = OwnerType_Enum.OwnerPerson Then
         Sql = "insert into CustomerFile(Customer_Name,Mobile,PersonCompany,Date_Created,Address,Area,Sec,House,Floor,Apt,Notes)"
         Sql = Sql & " values(?,?," & Type & ",'" & Format(Date.Today, LocalFormat) & "'"
         Sql = Sql & ",?,?,?"
@@ -180,19 +178,18 @@ Partial Public Class frmInvoice
       Try
         ' The new customer's ID is taken as the largest ID in CustomerFile. If this query throws,
         ' CustomerID falls back to 1.
-        Dim SelectP As Object = "Select Max(ID) from CustomerFile"
-        cmd.CommandText = SelectP
+        cmd.CommandText = "Select Max(ID) from CustomerFile"
         CustomerID = CInt(cmd.ExecuteScalar)
       Catch exp As Exception
         CustomerID = 1
       End Try
     Else ' update
       If ChkPerson.Checked = True Then
-        Type = 0
+        Type = OwnerType_Enum.OwnerPerson
       Else
-        Type = 1
+        Type = OwnerType_Enum.OwnerCompany
       End If
-      If Type = 0 Then
+      If Type = OwnerType_Enum.OwnerPerson Then
         Sql = "Update CustomerFile set Customer_Name=?,Mobile=?,PersonCompany=" & Type & ""
         Sql = Sql & ",Address=?,Area=?,Sec=?"
         Sql = Sql & ",House=?,Floor=?,Apt=?,Notes=? where Id = " & CustomerID
@@ -207,9 +204,9 @@ Partial Public Class frmInvoice
       cmd.Parameters.Clear()
     End If
     If ChkDelivery.Checked = True Then
-      A = 1
+      Deliv = 1
     Else
-      A = 0
+      Deliv = 0
     End If
     If ChkService.Checked = True Then
       Ser = 1
@@ -217,7 +214,7 @@ Partial Public Class frmInvoice
       Ser = 0
     End If
     If txtPaid.Text = "" Then txtPaid.Text = "0"
-    cmd.CommandText = "insert into invoices(inv_number,inv_patientid,inv_doctorid,inv_date,inv_modeid,inv_madeby,inv_discount,inv_paid,inv_notes,inv_status,inv_datecreated,inv_datemodified,inv_inv,Inv_Paid_App,Inv_Order_Type,Inv_TablId,Inv_Balance,Inv_Delivery,Inv_Service,Inv_NetTotal,Inv_Tax1Val,Inv_Tax2Val,Inv_DeliveryVal,Inv_ServiceVal) values(?," & CustomerID & "," & GetItemData(cmbEmployee, -1) & ",'" & Format(dtpDate.Value, LocalFormat) & "'," & GetItemData(cmbPayMode, -1) & "," & EmpId & ",?,?,?," & stat & ",'" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & "," & GetItemData(cmbOrder, -1) & "," & GetItemData(CmbTable, -1) & ",?," & A & "," & Ser & ",?," & InvoiceTax1 & "," & InvoiceTax2 & "," & InvoiceDelivery & "," & InviceService & ")"
+    cmd.CommandText = "insert into invoices(inv_number,inv_patientid,inv_doctorid,inv_date,inv_modeid,inv_madeby,inv_discount,inv_paid,inv_notes,inv_status,inv_datecreated,inv_datemodified,inv_inv,Inv_Paid_App,Inv_Order_Type,Inv_TablId,Inv_Balance,Inv_Delivery,Inv_Service,Inv_NetTotal,Inv_Tax1Val,Inv_Tax2Val,Inv_DeliveryVal,Inv_ServiceVal) values(?," & CustomerID & "," & GetItemData(cmbEmployee, -1) & ",'" & Format(dtpDate.Value, LocalFormat) & "'," & GetItemData(cmbPayMode, -1) & "," & EmpId & ",?,?,?," & stat & ",'" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & "," & GetItemData(cmbOrder, -1) & "," & GetItemData(CmbTable, -1) & ",?," & Deliv & "," & Ser & ",?," & InvoiceTax1 & "," & InvoiceTax2 & "," & InvoiceDelivery & "," & InviceService & ")"
     cmd.Parameters.Clear()
     AddSqlParam(txtinvoice.Text)
     ' The six AddSqlParam calls fill the six ? markers of the insert above in order: number,
@@ -243,9 +240,9 @@ Partial Public Class frmInvoice
     inv_ID = CInt(Dr("inv_id"))
     If Dr.IsClosed = False Then Dr.Close()
     cmd.Parameters.Clear()
-    ' When cmbScrType index 1 is selected, no payment row is written, though inv_paid is still
+    ' When Quotation is selected, no payment row is written, though inv_paid is still
     ' stored on the invoice.
-    If cmbScrType.SelectedIndex <> 1 Then
+    If cmbScrType.SelectedIndex <> Mods.Quotation Then
       cmd.CommandText = "insert into inv_payments(inv_id,inv_pay_date,inv_pay_notes,inv_pay_pat,inv_pay_ins,inv_pay_modeid,inv_pay_madebyid,inv_pay_date_created,inv_pay_date_modified) values(" & inv_ID & ",'" & Format(dtpDate.Value, LocalFormat) & "',?,?,0," & GetItemData(cmbPayMode, -1) & ",'" & EmpId & "','" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "')"
       cmd.Parameters.Clear()
       AddSqlParam(txtNotes.Text)
