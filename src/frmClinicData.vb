@@ -5,10 +5,6 @@ Imports RestaurantGate.MainModule
 Partial Public Class frmClinicData
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' WithEvents lets handlers declared with a Handles clause attach to these controls. Assigning
-    ''' a new control to one of these fields moves those handlers to the new instance.
-    ''' </summary>
     Friend WithEvents cmbPurchase As System.Windows.Forms.ComboBox
     Friend WithEvents txtNumPurc As System.Windows.Forms.TextBox
     Friend WithEvents PicDelete As System.Windows.Forms.PictureBox
